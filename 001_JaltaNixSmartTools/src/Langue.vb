@@ -1,0 +1,3 @@
+Public Class Langue
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class Country_Viewer
+    Inherits System.Windows.Forms.UserControl
+
+End Class
