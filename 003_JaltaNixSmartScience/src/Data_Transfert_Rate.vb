@@ -435,7 +435,7 @@ Public Class Data_Transfert_Rate
         ' Rounding happens before Display is built, so the text shows the rounded number.
         ' Math.Round throws ArgumentOutOfRangeException for a negative Decimals value. Its
         ' default midpoint rule rounds to even, so 0.125 at 2 decimals becomes 0.12.
-        Out.Value = Math.Round(Out.Value, Decimals)
+        Out.Value = System.Math.Round(Out.Value, Decimals)
         ' String.Format uses the current culture, so the decimal separator in Display depends
         ' on the thread's culture settings.
         Out.Display = String.Format("{0} {1}", Out.Value, ScaleToString(Out.Size))
@@ -448,7 +448,7 @@ Public Class Data_Transfert_Rate
     Public Shared Function DetectScale(Value As ULong) As ResultOutput
         ' Value is a whole number, so rounding to 2 decimals leaves it unchanged. Out.Value
         ' holds the raw input, not a converted figure.
-        Dim Out As New ResultOutput With {.Value = Math.Round(Value, 2)}
+        Dim Out As New ResultOutput With {.Value = System.Math.Round(Value, 2)}
         ' Select Case True runs the first Case whose condition is True. The bounds are
         ' consecutive and inclusive, so every ULong falls in exactly one branch. Inserting a
         ' range means adjusting its neighbours so no gaps or overlaps appear.
@@ -474,7 +474,7 @@ Public Class Data_Transfert_Rate
         End Select
         ' Display is built from the stored Value, rounded again to 2 decimals, with the label
         ' for the chosen Size. The interpolated string also formats with the current culture.
-        Out.Display = $"{Math.Round(Out.Value, 2)} {ScaleToString(Out.Size)}"
+        Out.Display = $"{System.Math.Round(Out.Value, 2)} {ScaleToString(Out.Size)}"
         Return Out
     End Function
     ''' <summary>

@@ -1142,7 +1142,7 @@ Public Class Digital_Storage
             ' Rounding runs after the conversion and before formatting, so Display shows the
             ' rounded figure. Math.Round throws ArgumentOutOfRangeException for a negative or too
             ' large Decimals. Exact midpoints round to even, so 0.125 at 2 decimals gives 0.12.
-            .Value = Math.Round(.Value, Decimals)
+            .Value = System.Math.Round(.Value, Decimals)
             ' String.Format uses the current culture, so the decimal separator follows the thread
             ' culture. For example, 1500 bits to Bytes gives 1500 / 8 = 187.5, shown as "187.5
             ' Bytes" where the separator is a period.
@@ -1161,7 +1161,7 @@ Public Class Digital_Storage
         With ret
             ' Value is a whole number, so rounding to 2 places leaves it unchanged. The stored
             ' result is the count as a Double, exact only up to 2^53.
-            .Value = System.Convert.ToDouble(Math.Round(Value, 2))
+            .Value = System.Convert.ToDouble(System.Math.Round(Value, 2))
             ' Cases are tested top to bottom and the first match wins. That order settles the
             ' shared peta boundaries, so the Cases must stay in ascending order.
             Select Case Value
@@ -1217,7 +1217,7 @@ Public Class Digital_Storage
                 Case Is >= Pebibyte.RangeFrom
                     .Size = 21
             End Select
-            .Display = String.Format("{0} {1}", Math.Round(.Value, 2), ScaleToString(.Size))
+            .Display = String.Format("{0} {1}", System.Math.Round(.Value, 2), ScaleToString(.Size))
         End With
         Return ret
     End Function

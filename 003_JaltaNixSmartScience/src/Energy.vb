@@ -199,7 +199,7 @@ Public Class Energy
         ' Math.Round rounds halves to even by default, so 0.125 at 2 decimals gives 0.12. Results
         ' below half of the last kept digit become 0. For example, 1 J to kilowatt hour is about
         ' 2.8e-7 and shows as 0 at the default of 2.
-        ConversionResult.Value = Math.Round(ConversionResult.Value, Decimals)
+        ConversionResult.Value = System.Math.Round(ConversionResult.Value, Decimals)
         ' String.Format uses the current thread culture, so the same result can read "1.5
         ' KiloJoule" or "1,5 KiloJoule".
         ConversionResult.Display = String.Format("{0} {1}", ConversionResult.Value, Energy.ScaleToString(ConversionResult.Size))
@@ -212,7 +212,7 @@ Public Class Energy
     ''' </summary>
     Public Shared Function DetectScale(ByVal Value As ULong) As ResultOutput
         ' Value is whole, so rounding to 2 decimals leaves it unchanged.
-        Dim ConversionResult As New ResultOutput() With {.Value = Math.Round(Value, 2)}
+        Dim ConversionResult As New ResultOutput() With {.Value = System.Math.Round(Value, 2)}
 
         ' These bounds are literals and are not read from the Range fields. Because Value is
         ' whole, every ULong lands in exactly one Case, and fractional gaps such as 1.355 to 1.356
@@ -232,7 +232,7 @@ Public Class Energy
             Case 3600000 To 105499999.999 : ConversionResult.Size = Scale.kilowatt_hour
             Case Is >= 105500000 : ConversionResult.Size = Scale.USTherm
         End Select
-        ConversionResult.Display = String.Format("{0} {1}", Math.Round(ConversionResult.Value, 2), Energy.ScaleToString(ConversionResult.Size))
+        ConversionResult.Display = String.Format("{0} {1}", System.Math.Round(ConversionResult.Value, 2), Energy.ScaleToString(ConversionResult.Size))
 
         Return ConversionResult
     End Function

@@ -71,13 +71,13 @@ Public Class Frequency
             End Select
         End If
         ConversionResult.Size = UnitOut
-        ConversionResult.Value = Math.Round(ConversionResult.Value, Decimals)
+        ConversionResult.Value = System.Math.Round(ConversionResult.Value, Decimals)
         ConversionResult.Display = String.Format("{0} {1}", ConversionResult.Value, Frequency.ScaleToString(ConversionResult.Size))
         Return ConversionResult
     End Function
 
     Public Shared Function DetectScale(ByVal Value As ULong) As ResultOutput
-        Dim ConversionResult As New ResultOutput() With {.Value = Math.Round(Value, 2)}
+        Dim ConversionResult As New ResultOutput() With {.Value = System.Math.Round(Value, 2)}
 
         ' These four cases cover every ULong: 0 to 999 Hertz, 1000 to 999999 Kilohertz, 1000000 to
         ' 999999999 Megahertz, and 1000000000 upward Gigahertz. Only the label is chosen, so 2500
@@ -88,7 +88,7 @@ Public Class Frequency
             Case 1000000 To 999999999 : ConversionResult.Size = Scale.Megahertz
             Case Is >= 1000000000 : ConversionResult.Size = Scale.Gigahertz
         End Select
-        ConversionResult.Display = String.Format("{0} {1}", Math.Round(ConversionResult.Value, 2), Frequency.ScaleToString(ConversionResult.Size))
+        ConversionResult.Display = String.Format("{0} {1}", System.Math.Round(ConversionResult.Value, 2), Frequency.ScaleToString(ConversionResult.Size))
         Return ConversionResult
     End Function
 

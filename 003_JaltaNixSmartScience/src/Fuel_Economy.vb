@@ -72,13 +72,13 @@ Public Class Fuel_Economy
             End Select
         End If
         ConversionResult.Size = UnitOut
-        ConversionResult.Value = Math.Round(ConversionResult.Value, Decimals)
+        ConversionResult.Value = System.Math.Round(ConversionResult.Value, Decimals)
         ConversionResult.Display = String.Format("{0} {1}", ConversionResult.Value, Fuel_Economy.ScaleToString(ConversionResult.Size))
         Return ConversionResult
     End Function
 
     Public Shared Function DetectScale(ByVal Value As ULong) As ResultOutput
-        Dim ConversionResult As New ResultOutput() With {.Value = Math.Round(Value, 2)}
+        Dim ConversionResult As New ResultOutput() With {.Value = System.Math.Round(Value, 2)}
 
         ' For whole input, 0 and 1 map to Imperial, 2 maps to US, 3 to 282 map to Kilometer per
         ' Litre, and 284 upward maps to Litre per 100 kilometres. Only the label is chosen; Value
@@ -89,7 +89,7 @@ Public Class Fuel_Economy
             Case 2.825 To 282.48 : ConversionResult.Size = Scale.Kilometer_per_Litre
             Case Is >= 283.48 : ConversionResult.Size = Scale.Litre_per_100_kilometres
         End Select
-        ConversionResult.Display = String.Format("{0} {1}", Math.Round(ConversionResult.Value, 2), Fuel_Economy.ScaleToString(ConversionResult.Size))
+        ConversionResult.Display = String.Format("{0} {1}", System.Math.Round(ConversionResult.Value, 2), Fuel_Economy.ScaleToString(ConversionResult.Size))
         Return ConversionResult
     End Function
 

@@ -376,7 +376,7 @@ Public Class Length
         ReturnResult.Size = UnitOut
         ' Math.Round sends midpoints to the even digit by default. A negative Decimals throws
         ' ArgumentOutOfRangeException.
-        ReturnResult.Value = Math.Round(ReturnResult.Value, Decimals)
+        ReturnResult.Value = System.Math.Round(ReturnResult.Value, Decimals)
         ' String.Format uses the current culture, so the decimal separator in Display follows the
         ' thread's culture. The label is always singular, e.g. "12 Inch".
         ReturnResult.Display = String.Format("{0} {1}", ReturnResult.Value, ScaleToString(ReturnResult.Size))
@@ -398,7 +398,7 @@ Public Class Length
         Dim ReturnResult As New ResultOutput
         ' Value stays in nanometres. Only Size and the label reflect the detected unit, so
         ' 25,400,000 comes back as Value 25400000 with Size Inch.
-        ReturnResult.Value = Math.Round(CDec(Value), 2)
+        ReturnResult.Value = System.Math.Round(CDec(Value), 2)
         Select Case True
             ' The first true case wins. The ranges start at 0 and are contiguous and
             ' non-overlapping, so every ULong matches exactly one case, and case order affects
@@ -429,7 +429,7 @@ Public Class Length
             Case Value >= Nautical_Mile.RangeFrom
                 ReturnResult.Size = 10
         End Select
-        ReturnResult.Display = String.Format("{0} {1}", Math.Round(ReturnResult.Value, 2), ScaleToString(ReturnResult.Size))
+        ReturnResult.Display = String.Format("{0} {1}", System.Math.Round(ReturnResult.Value, 2), ScaleToString(ReturnResult.Size))
         Return ReturnResult
     End Function
     ''' <summary>

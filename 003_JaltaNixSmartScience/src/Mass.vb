@@ -346,7 +346,7 @@ Public Class Mass
         ' Math.Round rounds midpoints to even by default, so 2.125 becomes 2.12. A negative
         ' Decimals throws ArgumentOutOfRangeException. Small results vanish at the default of 2
         ' decimals: 1 microgram to grams is 0.000001, which rounds to 0.
-        result.Value = Math.Round(result.Value, Decimals)
+        result.Value = System.Math.Round(result.Value, Decimals)
         ' The interpolated string formats the number with the current culture, so the decimal
         ' separator in Display depends on the thread's culture.
         result.Display = $"{result.Value} {ScaleToString(result.Size)}"
@@ -363,7 +363,7 @@ Public Class Mass
     ''' </remarks>
     Public Shared Function DetectScale(Value As UInt64) As JaltaNix.SmartTests.ResultOutput
 
-        Dim result As New JaltaNix.SmartTests.ResultOutput With {.Value = Math.Round(Value, 2)}
+        Dim result As New JaltaNix.SmartTests.ResultOutput With {.Value = System.Math.Round(Value, 2)}
         ' These band limits repeat the numbers of the shared Range fields above as literals.
         ' Changing a range means changing both places.
         Select Case Value
@@ -388,7 +388,7 @@ Public Class Mass
         End Select
 
         ' Display always uses two decimals here; there is no Decimals parameter.
-        result.Display = $"{Math.Round(result.Value, 2)} {ScaleToString(result.Size)}"
+        result.Display = $"{System.Math.Round(result.Value, 2)} {ScaleToString(result.Size)}"
 
         Return result
 

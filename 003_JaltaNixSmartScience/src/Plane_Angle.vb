@@ -201,7 +201,7 @@ Public Class Plane_Angle
         ' Math.Round rounds midpoints to even by default, and a negative Decimals throws
         ' ArgumentOutOfRangeException. With the default of 2 decimals, 1 second of arc to degrees
         ' (about 0.000278) rounds to 0.
-        result.Value = Math.Round(result.Value, Decimals)
+        result.Value = System.Math.Round(result.Value, Decimals)
         ' The number is formatted with the current culture, so the decimal separator in Display
         ' follows the thread's culture.
         result.Display = $"{result.Value} {ScaleToString(result.Size)}"
@@ -218,7 +218,7 @@ Public Class Plane_Angle
     ''' </remarks>
     Public Shared Function DetectScale(Value As UInt64) As JaltaNix.SmartTests.ResultOutput
 
-        Dim result As New JaltaNix.SmartTests.ResultOutput With {.Value = Math.Round(Value, 2)}
+        Dim result As New JaltaNix.SmartTests.ResultOutput With {.Value = System.Math.Round(Value, 2)}
         ' These are the same literal band limits used by Mass.DetectScale. This method does not
         ' read the Range fields of this class.
         Select Case Value
@@ -241,7 +241,7 @@ Public Class Plane_Angle
         End Select
 
         ' Display always uses two decimals here, whatever the caller wants.
-        result.Display = $"{Math.Round(result.Value, 2)} {ScaleToString(result.Size)}"
+        result.Display = $"{System.Math.Round(result.Value, 2)} {ScaleToString(result.Size)}"
 
         Return result
 

@@ -97,7 +97,7 @@ Public Class Pressure
 
         result.Size = UnitOut
         ' Math.Round rounds midpoints to the even digit and throws for a negative Decimals.
-        result.Value = Math.Round(result.Value, Decimals)
+        result.Value = System.Math.Round(result.Value, Decimals)
         ' The number is formatted with the current culture, so the decimal separator follows the
         ' thread's settings.
         result.Display = $"{result.Value} {ScaleToString(result.[Size])}"
@@ -106,7 +106,7 @@ Public Class Pressure
     Public Shared Function DetectScale(Value As ULong) As JaltaNix.SmartTests.ResultOutput
 
         Dim result As New JaltaNix.SmartTests.ResultOutput()
-        result.Value = Math.Round(Value, 2)
+        result.Value = System.Math.Round(Value, 2)
         ' Select Case True takes the first band that matches. Together the bands cover every
         ' ULong, so Size is always set.
         Select Case True
@@ -129,7 +129,7 @@ Public Class Pressure
             Case (Value >= 4014489278)
                 result.Size = 7
         End Select
-        result.Display = $"{Math.Round(result.Value, 2)} {ScaleToString(result.[Size])}"
+        result.Display = $"{System.Math.Round(result.Value, 2)} {ScaleToString(result.[Size])}"
         Return result
     End Function
     Public Shared Function ScaleToString(Value As Scale) As String

@@ -85,14 +85,14 @@ Public Class Speed
 
         result.Size = UnitOut
         ' Math.Round rounds midpoints to the even digit and throws for a negative Decimals.
-        result.Value = Math.Round(result.Value, Decimals)
+        result.Value = System.Math.Round(result.Value, Decimals)
         result.Display = $"{result.Value} {ScaleToString(result.[Size])}"
         Return result
     End Function
     Public Shared Function DetectScale(Value As ULong) As JaltaNix.SmartTests.ResultOutput
 
         Dim result As New JaltaNix.SmartTests.ResultOutput()
-        result.Value = Math.Round(Value, 2)
+        result.Value = System.Math.Round(Value, 2)
         ' The first matching case wins. The bands leave no gap, so every ULong gets a Size.
         Select Case True
             Case (Value <= 143)
@@ -114,7 +114,7 @@ Public Class Speed
             Case (Value >= 4014489278)
                 result.Size = 7
         End Select
-        result.Display = $"{Math.Round(result.Value, 2)} {ScaleToString(result.[Size])}"
+        result.Display = $"{System.Math.Round(result.Value, 2)} {ScaleToString(result.[Size])}"
         Return result
     End Function
     Public Shared Function ScaleToString(Value As Scale) As String

@@ -53,14 +53,14 @@ Public Class Temperature
         End If
 
         result.Size = UnitOut
-        result.Value = Math.Round(result.Value, Decimals)
+        result.Value = System.Math.Round(result.Value, Decimals)
         result.Display = $"{result.Value} {ScaleToString(result.[Size])}"
         Return result
     End Function
     Public Shared Function DetectScale(Value As ULong) As JaltaNix.SmartTests.ResultOutput
 
         Dim result As New JaltaNix.SmartTests.ResultOutput()
-        result.Value = Math.Round(Value, 2)
+        result.Value = System.Math.Round(Value, 2)
         Select Case True
             Case (Value <= 143)
                 result.Size = Scale.Celsius
@@ -81,7 +81,7 @@ Public Class Temperature
             Case (Value >= 4014489278)
                 result.Size = 7
         End Select
-        result.Display = $"{Math.Round(result.Value, 2)} {ScaleToString(result.[Size])}"
+        result.Display = $"{System.Math.Round(result.Value, 2)} {ScaleToString(result.[Size])}"
         Return result
     End Function
     Public Shared Function ScaleToString(Value As Scale) As String

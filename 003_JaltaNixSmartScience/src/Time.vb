@@ -451,7 +451,7 @@ Public Class Time
         ' The rounded number replaces Value itself, not just the display text. Math.Round throws
         ' ArgumentOutOfRangeException when Decimals is below 0 or above 15. Midpoints round to
         ' even, so 0.125 at 2 places gives 0.12.
-        roTmp.Value = Math.Round(roTmp.Value, Decimals)
+        roTmp.Value = System.Math.Round(roTmp.Value, Decimals)
         ' "{0}" formats the Double with the current culture, so the decimal separator in Display
         ' depends on the machine's settings.
         roTmp.Display = String.Format("{0} {1}",
@@ -469,7 +469,7 @@ Public Class Time
     Public Shared Function DetectScale(Value As ULong) As ResultOutput
         Dim ro As New ResultOutput
         ' Value is a whole number, so rounding it to 2 places leaves it unchanged.
-        ro.Value = Math.Round(Value, 2)
+        ro.Value = System.Math.Round(Value, 2)
 
         Select Case True
             ' Select Case True takes the first case that is true, and the bands run upward with no
@@ -489,7 +489,7 @@ Public Class Time
 
         ' Size goes through ScaleToString, so band indexes 0 to 7 display as the names of the
         ' first eight Scale members.
-        ro.Display = String.Format("{0} {1}", Math.Round(ro.Value, 2), Time.ScaleToString(ro.Size))
+        ro.Display = String.Format("{0} {1}", System.Math.Round(ro.Value, 2), Time.ScaleToString(ro.Size))
 
         Return ro
     End Function

@@ -604,7 +604,7 @@ Public Class Volume
             ' Math.Round defaults to MidpointRounding.ToEven. With 2 decimals, a value of exactly
             ' 0.125 becomes 0.12 and 0.375 becomes 0.38. Value is rounded before Display is built,
             ' so the stored number and the shown number always agree.
-            .Value = Math.Round(.Value, Decimals)
+            .Value = System.Math.Round(.Value, Decimals)
             ' String.Format uses the current culture, so under a comma-decimal culture the same
             ' result reads "37,85 Liter". Compare the numeric Value, not Display, when checking
             ' results.
@@ -622,7 +622,7 @@ Public Class Volume
         ' Going through Decimal keeps the integer exact until the final conversion. Above 2^53, a
         ' Double cannot hold every integer, so very large amounts may not keep their last digits.
         ' Rounding a whole number to 2 places leaves it unchanged.
-        Res.Value = CType(Math.Round(CType(Value, Decimal), 2), Double)
+        Res.Value = CType(System.Math.Round(CType(Value, Decimal), 2), Double)
         ' The cases are contiguous and ascending: each upper bound is one below the next lower
         ' bound, from Is <= 143 up to Is >= 4014489278. Every UInt64 therefore matches exactly one
         ' case and Size is always set. Keep them gap-free when editing. A value matching no case
@@ -652,7 +652,7 @@ Public Class Volume
         End Select
         ' Res.Value was already rounded to 2 places above, so the number shown matches the stored
         ' one. Formatting follows the current culture, as in Convert.
-        Res.Display = String.Format("{0} {1}", Math.Round(Res.Value, 2), ScaleToString(Res.Size))
+        Res.Display = String.Format("{0} {1}", System.Math.Round(Res.Value, 2), ScaleToString(Res.Size))
         Return Res
     End Function
     ''' <summary>
