@@ -155,7 +155,7 @@ Public Class Digital_Storage
                 Case Scale.Bytes
                     Select Case UnitOut
                         Case Scale.Bit
-                            .Value = Value * 0.125
+                            .Value = Value / 0.125
                         Case Scale.Kilobit
                             .Value = Value / 125
                         Case Scale.Kibibit
@@ -202,9 +202,9 @@ Public Class Digital_Storage
                 Case Scale.Kilobit
                     Select Case UnitOut
                         Case Scale.Bit
-                            .Value = Value * 0.001
+                            .Value = Value / 0.001
                         Case Scale.Bytes
-                            .Value = Value * 0.008
+                            .Value = Value / 0.008
                         Case Scale.Kibibit
                             .Value = Value / 1.024
                         Case Scale.Kilobyte
@@ -249,11 +249,11 @@ Public Class Digital_Storage
                 Case Scale.Kibibit
                     Select Case UnitOut
                         Case Scale.Bit
-                            .Value = Value * 0.0009765625
+                            .Value = Value / 0.0009765625
                         Case Scale.Bytes
-                            .Value = Value * 0.0078125
+                            .Value = Value / 0.0078125
                         Case Scale.Kilobit
-                            .Value = Value * 0.9765625
+                            .Value = Value / 0.9765625
                         Case Scale.Kilobyte
                             .Value = Value / 7.8125
                         Case Scale.Kibibbyte
@@ -296,13 +296,13 @@ Public Class Digital_Storage
                 Case Scale.Kilobyte
                     Select Case UnitOut
                         Case Scale.Bit
-                            .Value = Value * 0.000125
+                            .Value = Value / 0.000125
                         Case Scale.Bytes
-                            .Value = Value * 0.001
+                            .Value = Value / 0.001
                         Case Scale.Kilobit
-                            .Value = Value * 0.125
+                            .Value = Value / 0.125
                         Case Scale.Kibibit
-                            .Value = Value * 0.128
+                            .Value = Value / 0.128
                         Case Scale.Kibibbyte
                             .Value = Value / 1.024
                         Case Scale.Megabit
@@ -343,15 +343,15 @@ Public Class Digital_Storage
                 Case Scale.Kibibbyte
                     Select Case UnitOut
                         Case Scale.Bit
-                            .Value = Value * 0.0001220703125
+                            .Value = Value / 0.0001220703125
                         Case Scale.Bytes
-                            .Value = Value * 0.0009765625
+                            .Value = Value / 0.0009765625
                         Case Scale.Kilobit
-                            .Value = Value * 0.1220703125
+                            .Value = Value / 0.1220703125
                         Case Scale.Kibibit
-                            .Value = Value * 0.125
+                            .Value = Value / 0.125
                         Case Scale.Kilobyte
-                            .Value = Value * 0.9765625
+                            .Value = Value / 0.9765625
                         Case Scale.Megabit
                             .Value = Value / 122.0703125
                         Case Scale.Mebibit
@@ -390,17 +390,17 @@ Public Class Digital_Storage
                 Case Scale.Megabit
                     Select Case UnitOut
                         Case Scale.Bit
-                            .Value = Value * 0.000001
+                            .Value = Value / 0.000001
                         Case Scale.Bytes
-                            .Value = Value * 0.000008
+                            .Value = Value / 0.000008
                         Case Scale.Kilobit
-                            .Value = Value * 0.001
+                            .Value = Value / 0.001
                         Case Scale.Kibibit
-                            .Value = Value * 0.001024
+                            .Value = Value / 0.001024
                         Case Scale.Kilobyte
-                            .Value = Value * 0.008
+                            .Value = Value / 0.008
                         Case Scale.Kibibbyte
-                            .Value = Value * 0.008192
+                            .Value = Value / 0.008192
                         Case Scale.Mebibit
                             .Value = Value / 1.049
                         Case Scale.Megabyte
@@ -438,19 +438,19 @@ Public Class Digital_Storage
                 Case Scale.Mebibit
                     Select Case UnitOut
                         Case Scale.Bit
-                            .Value = Value * 0.000000953288846520496
+                            .Value = Value / 0.000000953288846520496
                         Case Scale.Bytes
-                            .Value = Value * 0.00000762631077216397
+                            .Value = Value / 0.00000762631077216397
                         Case Scale.Kilobit
-                            .Value = Value * 0.000953288846520496
+                            .Value = Value / 0.000953288846520496
                         Case Scale.Kibibit
-                            .Value = Value * 0.000976167778836988
+                            .Value = Value / 0.000976167778836988
                         Case Scale.Kilobyte
-                            .Value = Value * 0.00762631077216397
+                            .Value = Value / 0.00762631077216397
                         Case Scale.Kibibbyte
-                            .Value = Value * 0.0078093422306959
+                            .Value = Value / 0.0078093422306959
                         Case Scale.Megabit
-                            .Value = Value * 0.953288846520496
+                            .Value = Value / 0.953288846520496
                         Case Scale.Megabyte
                             .Value = Value / 7.62631077216397
                         Case Scale.Mebibyte
@@ -485,21 +485,21 @@ Public Class Digital_Storage
                 Case Scale.Megabyte
                     Select Case UnitOut
                         Case Scale.Bit
-                            .Value = Value * 0.000000125
+                            .Value = Value / 0.000000125
                         Case Scale.Bytes
-                            .Value = Value * 0.000001
+                            .Value = Value / 0.000001
                         Case Scale.Kilobit
-                            .Value = Value * 0.000125
+                            .Value = Value / 0.000125
                         Case Scale.Kibibit
-                            .Value = Value * 0.000128
+                            .Value = Value / 0.000128
                         Case Scale.Kilobyte
-                            .Value = Value * 0.001
+                            .Value = Value / 0.001
                         Case Scale.Kibibbyte
-                            .Value = Value * 0.001024
+                            .Value = Value / 0.001024
                         Case Scale.Megabit
-                            .Value = Value * 0.125
+                            .Value = Value / 0.125
                         Case Scale.Mebibit
-                            .Value = Value * 0.131125
+                            .Value = Value / 0.131125
                         Case Scale.Mebibyte
                             .Value = Value / 1.048625
                         Case Scale.Gigabit
@@ -532,23 +532,23 @@ Public Class Digital_Storage
                 Case Scale.Mebibyte
                     Select Case UnitOut
                         Case Scale.Bit
-                            .Value = Value * 0.000000119203719156038
+                            .Value = Value / 0.000000119203719156038
                         Case Scale.Bytes
-                            .Value = Value * 0.000000953629753248301
+                            .Value = Value / 0.000000953629753248301
                         Case Scale.Kilobit
-                            .Value = Value * 0.000119203719156038
+                            .Value = Value / 0.000119203719156038
                         Case Scale.Kibibit
-                            .Value = Value * 0.000122064608415783
+                            .Value = Value / 0.000122064608415783
                         Case Scale.Kilobyte
-                            .Value = Value * 0.000953629753248301
+                            .Value = Value / 0.000953629753248301
                         Case Scale.Kibibbyte
-                            .Value = Value * 0.000976516867326261
+                            .Value = Value / 0.000976516867326261
                         Case Scale.Megabit
-                            .Value = Value * 0.119203719156038
+                            .Value = Value / 0.119203719156038
                         Case Scale.Mebibit
-                            .Value = Value * 0.125044701394684
+                            .Value = Value / 0.125044701394684
                         Case Scale.Megabyte
-                            .Value = Value * 0.953629753248301
+                            .Value = Value / 0.953629753248301
                         Case Scale.Gigabit
                             .Value = Value / 119.203719156038
                         Case Scale.Gibibit
@@ -579,25 +579,25 @@ Public Class Digital_Storage
                 Case Scale.Gigabit
                     Select Case UnitOut
                         Case Scale.Bit
-                            .Value = Value * 0.000000001
+                            .Value = Value / 0.000000001
                         Case Scale.Bytes
-                            .Value = Value * 0.000000008
+                            .Value = Value / 0.000000008
                         Case Scale.Kilobit
-                            .Value = Value * 0.000001
+                            .Value = Value / 0.000001
                         Case Scale.Kibibit
-                            .Value = Value * 0.000001024
+                            .Value = Value / 0.000001024
                         Case Scale.Kilobyte
-                            .Value = Value * 0.000008
+                            .Value = Value / 0.000008
                         Case Scale.Kibibbyte
-                            .Value = Value * 0.000008192
+                            .Value = Value / 0.000008192
                         Case Scale.Megabit
-                            .Value = Value * 0.001
+                            .Value = Value / 0.001
                         Case Scale.Mebibit
-                            .Value = Value * 0.001049
+                            .Value = Value / 0.001049
                         Case Scale.Megabyte
-                            .Value = Value * 0.008
+                            .Value = Value / 0.008
                         Case Scale.Mebibyte
-                            .Value = Value * 0.008389
+                            .Value = Value / 0.008389
                         Case Scale.Gibibit
                             .Value = Value / 1.074
                         Case Scale.Gigabyte
@@ -626,27 +626,27 @@ Public Class Digital_Storage
                 Case Scale.Gibibit
                     Select Case UnitOut
                         Case Scale.Bit
-                            .Value = Value * 0.000000000931098696461825
+                            .Value = Value / 0.000000000931098696461825
                         Case Scale.Bytes
-                            .Value = Value * 0.0000000074487895716946
+                            .Value = Value / 0.0000000074487895716946
                         Case Scale.Kilobit
-                            .Value = Value * 0.000000931098696461825
+                            .Value = Value / 0.000000931098696461825
                         Case Scale.Kibibit
-                            .Value = Value * 0.000000953445065176909
+                            .Value = Value / 0.000000953445065176909
                         Case Scale.Kilobyte
-                            .Value = Value * 0.0000074487895716946
+                            .Value = Value / 0.0000074487895716946
                         Case Scale.Kibibbyte
-                            .Value = Value * 0.00000762756052141527
+                            .Value = Value / 0.00000762756052141527
                         Case Scale.Megabit
-                            .Value = Value * 0.000931098696461825
+                            .Value = Value / 0.000931098696461825
                         Case Scale.Mebibit
-                            .Value = Value * 0.000976722532588454
+                            .Value = Value / 0.000976722532588454
                         Case Scale.Megabyte
-                            .Value = Value * 0.0074487895716946
+                            .Value = Value / 0.0074487895716946
                         Case Scale.Mebibyte
-                            .Value = Value * 0.00781098696461825
+                            .Value = Value / 0.00781098696461825
                         Case Scale.Gigabit
-                            .Value = Value * 0.931098696461825
+                            .Value = Value / 0.931098696461825
                         Case Scale.Gigabyte
                             .Value = Value / 7.4487895716946
                         Case Scale.Gibibyte
@@ -673,29 +673,29 @@ Public Class Digital_Storage
                 Case Scale.Gigabyte
                     Select Case UnitOut
                         Case Scale.Bit
-                            .Value = Value * 0.000000000125
+                            .Value = Value / 0.000000000125
                         Case Scale.Bytes
-                            .Value = Value * 0.000000001
+                            .Value = Value / 0.000000001
                         Case Scale.Kilobit
-                            .Value = Value * 0.000000125
+                            .Value = Value / 0.000000125
                         Case Scale.Kibibit
-                            .Value = Value * 0.000000128
+                            .Value = Value / 0.000000128
                         Case Scale.Kilobyte
-                            .Value = Value * 0.000001
+                            .Value = Value / 0.000001
                         Case Scale.Kibibbyte
-                            .Value = Value * 0.000001024
+                            .Value = Value / 0.000001024
                         Case Scale.Megabit
-                            .Value = Value * 0.000125
+                            .Value = Value / 0.000125
                         Case Scale.Mebibit
-                            .Value = Value * 0.000131125
+                            .Value = Value / 0.000131125
                         Case Scale.Megabyte
-                            .Value = Value * 0.001
+                            .Value = Value / 0.001
                         Case Scale.Mebibyte
-                            .Value = Value * 0.001048625
+                            .Value = Value / 0.001048625
                         Case Scale.Gigabit
-                            .Value = Value * 0.125
+                            .Value = Value / 0.125
                         Case Scale.Gibibit
-                            .Value = Value * 0.13425
+                            .Value = Value / 0.13425
                         Case Scale.Gibibyte
                             .Value = Value / 1.07375
                         Case Scale.Terabit
@@ -720,31 +720,31 @@ Public Class Digital_Storage
                 Case Scale.Gibibyte
                     Select Case UnitOut
                         Case Scale.Bit
-                            .Value = Value * 0.000000000116414435389988
+                            .Value = Value / 0.000000000116414435389988
                         Case Scale.Bytes
-                            .Value = Value * 0.000000000931315483119907
+                            .Value = Value / 0.000000000931315483119907
                         Case Scale.Kilobit
-                            .Value = Value * 0.000000116414435389988
+                            .Value = Value / 0.000000116414435389988
                         Case Scale.Kibibit
-                            .Value = Value * 0.000000119208381839348
+                            .Value = Value / 0.000000119208381839348
                         Case Scale.Kilobyte
-                            .Value = Value * 0.000000931315483119907
+                            .Value = Value / 0.000000931315483119907
                         Case Scale.Kibibbyte
-                            .Value = Value * 0.000000953667054714785
+                            .Value = Value / 0.000000953667054714785
                         Case Scale.Megabit
-                            .Value = Value * 0.000116414435389988
+                            .Value = Value / 0.000116414435389988
                         Case Scale.Mebibit
-                            .Value = Value * 0.000122118742724098
+                            .Value = Value / 0.000122118742724098
                         Case Scale.Megabyte
-                            .Value = Value * 0.000931315483119907
+                            .Value = Value / 0.000931315483119907
                         Case Scale.Mebibyte
-                            .Value = Value * 0.000976600698486612
+                            .Value = Value / 0.000976600698486612
                         Case Scale.Gigabit
-                            .Value = Value * 0.116414435389988
+                            .Value = Value / 0.116414435389988
                         Case Scale.Gibibit
-                            .Value = Value * 0.125029103608848
+                            .Value = Value / 0.125029103608848
                         Case Scale.Gigabyte
-                            .Value = Value * 0.931315483119907
+                            .Value = Value / 0.931315483119907
                         Case Scale.Terabit
                             .Value = Value / 116.414435389988
                         Case Scale.Tebibit
@@ -767,33 +767,33 @@ Public Class Digital_Storage
                 Case Scale.Terabit
                     Select Case UnitOut
                         Case Scale.Bit
-                            .Value = Value * 0.000000000001
+                            .Value = Value / 0.000000000001
                         Case Scale.Bytes
-                            .Value = Value * 0.000000000008
+                            .Value = Value / 0.000000000008
                         Case Scale.Kilobit
-                            .Value = Value * 0.000000001
+                            .Value = Value / 0.000000001
                         Case Scale.Kibibit
-                            .Value = Value * 0.000000001024
+                            .Value = Value / 0.000000001024
                         Case Scale.Kilobyte
-                            .Value = Value * 0.000000008
+                            .Value = Value / 0.000000008
                         Case Scale.Kibibbyte
-                            .Value = Value * 0.000000008192
+                            .Value = Value / 0.000000008192
                         Case Scale.Megabit
-                            .Value = Value * 0.000001
+                            .Value = Value / 0.000001
                         Case Scale.Mebibit
-                            .Value = Value * 0.000001049
+                            .Value = Value / 0.000001049
                         Case Scale.Megabyte
-                            .Value = Value * 0.000008
+                            .Value = Value / 0.000008
                         Case Scale.Mebibyte
-                            .Value = Value * 0.000008389
+                            .Value = Value / 0.000008389
                         Case Scale.Gigabit
-                            .Value = Value * 0.001
+                            .Value = Value / 0.001
                         Case Scale.Gibibit
-                            .Value = Value * 0.001074
+                            .Value = Value / 0.001074
                         Case Scale.Gigabyte
-                            .Value = Value * 0.008
+                            .Value = Value / 0.008
                         Case Scale.Gibibyte
-                            .Value = Value * 0.00859
+                            .Value = Value / 0.00859
                         Case Scale.Tebibit
                             .Value = Value / 1.1
                         Case Scale.Terabyte
@@ -814,35 +814,35 @@ Public Class Digital_Storage
                 Case Scale.Tebibit
                     Select Case UnitOut
                         Case Scale.Bit
-                            .Value = Value * 0.000000000000909090909090909
+                            .Value = Value / 0.000000000000909090909090909
                         Case Scale.Bytes
-                            .Value = Value * 0.00000000000727272727272727
+                            .Value = Value / 0.00000000000727272727272727
                         Case Scale.Kilobit
-                            .Value = Value * 0.000000000909090909090909
+                            .Value = Value / 0.000000000909090909090909
                         Case Scale.Kibibit
-                            .Value = Value * 0.000000000930909090909091
+                            .Value = Value / 0.000000000930909090909091
                         Case Scale.Kilobyte
-                            .Value = Value * 0.00000000727272727272727
+                            .Value = Value / 0.00000000727272727272727
                         Case Scale.Kibibbyte
-                            .Value = Value * 0.00000000744727272727273
+                            .Value = Value / 0.00000000744727272727273
                         Case Scale.Megabit
-                            .Value = Value * 0.000000909090909090909
+                            .Value = Value / 0.000000909090909090909
                         Case Scale.Mebibit
-                            .Value = Value * 0.000000953636363636364
+                            .Value = Value / 0.000000953636363636364
                         Case Scale.Megabyte
-                            .Value = Value * 0.00000727272727272727
+                            .Value = Value / 0.00000727272727272727
                         Case Scale.Mebibyte
-                            .Value = Value * 0.00000762636363636364
+                            .Value = Value / 0.00000762636363636364
                         Case Scale.Gigabit
-                            .Value = Value * 0.000909090909090909
+                            .Value = Value / 0.000909090909090909
                         Case Scale.Gibibit
-                            .Value = Value * 0.000976363636363636
+                            .Value = Value / 0.000976363636363636
                         Case Scale.Gigabyte
-                            .Value = Value * 0.00727272727272727
+                            .Value = Value / 0.00727272727272727
                         Case Scale.Gibibyte
-                            .Value = Value * 0.00780909090909091
+                            .Value = Value / 0.00780909090909091
                         Case Scale.Terabit
-                            .Value = Value * 0.909090909090909
+                            .Value = Value / 0.909090909090909
                         Case Scale.Terabyte
                             .Value = Value / 7.27272727272727
                         Case Scale.Tebibyte
@@ -861,37 +861,37 @@ Public Class Digital_Storage
                 Case Scale.Terabyte
                     Select Case UnitOut
                         Case Scale.Bit
-                            .Value = Value * 0.000000000000125
+                            .Value = Value / 0.000000000000125
                         Case Scale.Bytes
-                            .Value = Value * 0.000000000001
+                            .Value = Value / 0.000000000001
                         Case Scale.Kilobit
-                            .Value = Value * 0.000000000125
+                            .Value = Value / 0.000000000125
                         Case Scale.Kibibit
-                            .Value = Value * 0.000000000128
+                            .Value = Value / 0.000000000128
                         Case Scale.Kilobyte
-                            .Value = Value * 0.000000001
+                            .Value = Value / 0.000000001
                         Case Scale.Kibibbyte
-                            .Value = Value * 0.000000001024
+                            .Value = Value / 0.000000001024
                         Case Scale.Megabit
-                            .Value = Value * 0.000000125
+                            .Value = Value / 0.000000125
                         Case Scale.Mebibit
-                            .Value = Value * 0.000000131125
+                            .Value = Value / 0.000000131125
                         Case Scale.Megabyte
-                            .Value = Value * 0.000001
+                            .Value = Value / 0.000001
                         Case Scale.Mebibyte
-                            .Value = Value * 0.000001048625
+                            .Value = Value / 0.000001048625
                         Case Scale.Gigabit
-                            .Value = Value * 0.000125
+                            .Value = Value / 0.000125
                         Case Scale.Gibibit
-                            .Value = Value * 0.00013425
+                            .Value = Value / 0.00013425
                         Case Scale.Gigabyte
-                            .Value = Value * 0.001
+                            .Value = Value / 0.001
                         Case Scale.Gibibyte
-                            .Value = Value * 0.00107375
+                            .Value = Value / 0.00107375
                         Case Scale.Terabit
-                            .Value = Value * 0.125
+                            .Value = Value / 0.125
                         Case Scale.Tebibit
-                            .Value = Value * 0.1375
+                            .Value = Value / 0.1375
                         Case Scale.Tebibyte
                             .Value = Value / 1.0995
                         Case Scale.Petabit
@@ -908,39 +908,39 @@ Public Class Digital_Storage
                 Case Scale.Tebibyte
                     Select Case UnitOut
                         Case Scale.Bit
-                            .Value = Value * 0.00000000000011368804001819
+                            .Value = Value / 0.00000000000011368804001819
                         Case Scale.Bytes
-                            .Value = Value * 0.000000000000909504320145521
+                            .Value = Value / 0.000000000000909504320145521
                         Case Scale.Kilobit
-                            .Value = Value * 0.00000000011368804001819
+                            .Value = Value / 0.00000000011368804001819
                         Case Scale.Kibibit
-                            .Value = Value * 0.000000000116416552978627
+                            .Value = Value / 0.000000000116416552978627
                         Case Scale.Kilobyte
-                            .Value = Value * 0.000000000909504320145521
+                            .Value = Value / 0.000000000909504320145521
                         Case Scale.Kibibbyte
-                            .Value = Value * 0.000000000931332423829013
+                            .Value = Value / 0.000000000931332423829013
                         Case Scale.Megabit
-                            .Value = Value * 0.00000011368804001819
+                            .Value = Value / 0.00000011368804001819
                         Case Scale.Mebibit
-                            .Value = Value * 0.000000119258753979081
+                            .Value = Value / 0.000000119258753979081
                         Case Scale.Megabyte
-                            .Value = Value * 0.000000909504320145521
+                            .Value = Value / 0.000000909504320145521
                         Case Scale.Mebibyte
-                            .Value = Value * 0.000000953728967712597
+                            .Value = Value / 0.000000953728967712597
                         Case Scale.Gigabit
-                            .Value = Value * 0.00011368804001819
+                            .Value = Value / 0.00011368804001819
                         Case Scale.Gibibit
-                            .Value = Value * 0.000122100954979536
+                            .Value = Value / 0.000122100954979536
                         Case Scale.Gigabyte
-                            .Value = Value * 0.000909504320145521
+                            .Value = Value / 0.000909504320145521
                         Case Scale.Gibibyte
-                            .Value = Value * 0.000976580263756253
+                            .Value = Value / 0.000976580263756253
                         Case Scale.Terabit
-                            .Value = Value * 0.11368804001819
+                            .Value = Value / 0.11368804001819
                         Case Scale.Tebibit
-                            .Value = Value * 0.125056844020009
+                            .Value = Value / 0.125056844020009
                         Case Scale.Terabyte
-                            .Value = Value * 0.909504320145521
+                            .Value = Value / 0.909504320145521
                         Case Scale.Petabit
                             .Value = Value / 113.68804001819
                         Case Scale.Pebibit
@@ -955,41 +955,41 @@ Public Class Digital_Storage
                 Case Scale.Petabit
                     Select Case UnitOut
                         Case Scale.Bit
-                            .Value = Value * 0.000000000000001
+                            .Value = Value / 0.000000000000001
                         Case Scale.Bytes
-                            .Value = Value * 0.000000000000008
+                            .Value = Value / 0.000000000000008
                         Case Scale.Kilobit
-                            .Value = Value * 0.000000000001
+                            .Value = Value / 0.000000000001
                         Case Scale.Kibibit
-                            .Value = Value * 0.000000000001024
+                            .Value = Value / 0.000000000001024
                         Case Scale.Kilobyte
-                            .Value = Value * 0.000000000008
+                            .Value = Value / 0.000000000008
                         Case Scale.Kibibbyte
-                            .Value = Value * 0.000000000008192
+                            .Value = Value / 0.000000000008192
                         Case Scale.Megabit
-                            .Value = Value * 0.000000001
+                            .Value = Value / 0.000000001
                         Case Scale.Mebibit
-                            .Value = Value * 0.000000001049
+                            .Value = Value / 0.000000001049
                         Case Scale.Megabyte
-                            .Value = Value * 0.000000008
+                            .Value = Value / 0.000000008
                         Case Scale.Mebibyte
-                            .Value = Value * 0.000000008389
+                            .Value = Value / 0.000000008389
                         Case Scale.Gigabit
-                            .Value = Value * 0.000001
+                            .Value = Value / 0.000001
                         Case Scale.Gibibit
-                            .Value = Value * 0.000001074
+                            .Value = Value / 0.000001074
                         Case Scale.Gigabyte
-                            .Value = Value * 0.000008
+                            .Value = Value / 0.000008
                         Case Scale.Gibibyte
-                            .Value = Value * 0.00000859
+                            .Value = Value / 0.00000859
                         Case Scale.Terabit
-                            .Value = Value * 0.001
+                            .Value = Value / 0.001
                         Case Scale.Tebibit
-                            .Value = Value * 0.0011
+                            .Value = Value / 0.0011
                         Case Scale.Terabyte
-                            .Value = Value * 0.008
+                            .Value = Value / 0.008
                         Case Scale.Tebibyte
-                            .Value = Value * 0.008796
+                            .Value = Value / 0.008796
                         Case Scale.Pebibit
                             .Value = Value / 1.126
                         Case Scale.Petabyte
@@ -1002,43 +1002,43 @@ Public Class Digital_Storage
                 Case Scale.Pebibit
                     Select Case UnitOut
                         Case Scale.Bit
-                            .Value = Value * 0.00000000000000088809946714032
+                            .Value = Value / 0.00000000000000088809946714032
                         Case Scale.Bytes
-                            .Value = Value * 0.00000000000000710479573712256
+                            .Value = Value / 0.00000000000000710479573712256
                         Case Scale.Kilobit
-                            .Value = Value * 0.00000000000088809946714032
+                            .Value = Value / 0.00000000000088809946714032
                         Case Scale.Kibibit
-                            .Value = Value * 0.000000000000909413854351687
+                            .Value = Value / 0.000000000000909413854351687
                         Case Scale.Kilobyte
-                            .Value = Value * 0.00000000000710479573712256
+                            .Value = Value / 0.00000000000710479573712256
                         Case Scale.Kibibbyte
-                            .Value = Value * 0.0000000000072753108348135
+                            .Value = Value / 0.0000000000072753108348135
                         Case Scale.Megabit
-                            .Value = Value * 0.00000000088809946714032
+                            .Value = Value / 0.00000000088809946714032
                         Case Scale.Mebibit
-                            .Value = Value * 0.000000000931616341030195
+                            .Value = Value / 0.000000000931616341030195
                         Case Scale.Megabyte
-                            .Value = Value * 0.00000000710479573712256
+                            .Value = Value / 0.00000000710479573712256
                         Case Scale.Mebibyte
-                            .Value = Value * 0.00000000745026642984014
+                            .Value = Value / 0.00000000745026642984014
                         Case Scale.Gigabit
-                            .Value = Value * 0.00000088809946714032
+                            .Value = Value / 0.00000088809946714032
                         Case Scale.Gibibit
-                            .Value = Value * 0.000000953818827708703
+                            .Value = Value / 0.000000953818827708703
                         Case Scale.Gigabyte
-                            .Value = Value * 0.00000710479573712256
+                            .Value = Value / 0.00000710479573712256
                         Case Scale.Gibibyte
-                            .Value = Value * 0.00000762877442273535
+                            .Value = Value / 0.00000762877442273535
                         Case Scale.Terabit
-                            .Value = Value * 0.00088809946714032
+                            .Value = Value / 0.00088809946714032
                         Case Scale.Tebibit
-                            .Value = Value * 0.000976909413854352
+                            .Value = Value / 0.000976909413854352
                         Case Scale.Terabyte
-                            .Value = Value * 0.00710479573712256
+                            .Value = Value / 0.00710479573712256
                         Case Scale.Tebibyte
-                            .Value = Value * 0.00781172291296625
+                            .Value = Value / 0.00781172291296625
                         Case Scale.Petabit
-                            .Value = Value * 0.88809946714032
+                            .Value = Value / 0.88809946714032
                         Case Scale.Petabyte
                             .Value = Value / 7.10479573712256
                         Case Scale.Pebibyte
@@ -1049,92 +1049,92 @@ Public Class Digital_Storage
                 Case Scale.Petabyte
                     Select Case UnitOut
                         Case Scale.Bit
-                            .Value = Value * 0.000000000000000125
+                            .Value = Value / 0.000000000000000125
                         Case Scale.Bytes
-                            .Value = Value * 0.000000000000001
+                            .Value = Value / 0.000000000000001
                         Case Scale.Kilobit
-                            .Value = Value * 0.000000000000125
+                            .Value = Value / 0.000000000000125
                         Case Scale.Kibibit
-                            .Value = Value * 0.000000000000128
+                            .Value = Value / 0.000000000000128
                         Case Scale.Kilobyte
-                            .Value = Value * 0.000000000001
+                            .Value = Value / 0.000000000001
                         Case Scale.Kibibbyte
-                            .Value = Value * 0.000000000001024
+                            .Value = Value / 0.000000000001024
                         Case Scale.Megabit
-                            .Value = Value * 0.000000000125
+                            .Value = Value / 0.000000000125
                         Case Scale.Mebibit
-                            .Value = Value * 0.000000000131125
+                            .Value = Value / 0.000000000131125
                         Case Scale.Megabyte
-                            .Value = Value * 0.000000001
+                            .Value = Value / 0.000000001
                         Case Scale.Mebibyte
-                            .Value = Value * 0.000000001048625
+                            .Value = Value / 0.000000001048625
                         Case Scale.Gigabit
-                            .Value = Value * 0.000000125
+                            .Value = Value / 0.000000125
                         Case Scale.Gibibit
-                            .Value = Value * 0.00000013425
+                            .Value = Value / 0.00000013425
                         Case Scale.Gigabyte
-                            .Value = Value * 0.000001
+                            .Value = Value / 0.000001
                         Case Scale.Gibibyte
-                            .Value = Value * 0.00000107375
+                            .Value = Value / 0.00000107375
                         Case Scale.Terabit
-                            .Value = Value * 0.000125
+                            .Value = Value / 0.000125
                         Case Scale.Tebibit
-                            .Value = Value * 0.0001375
+                            .Value = Value / 0.0001375
                         Case Scale.Terabyte
-                            .Value = Value * 0.001
+                            .Value = Value / 0.001
                         Case Scale.Tebibyte
-                            .Value = Value * 0.0010995
+                            .Value = Value / 0.0010995
                         Case Scale.Petabit
-                            .Value = Value * 0.125
+                            .Value = Value / 0.125
                         Case Scale.Pebibit
-                            .Value = Value * 0.14075
+                            .Value = Value / 0.14075
                         Case Scale.Pebibyte
                             .Value = Value / 1.125875
                     End Select
                 Case Scale.Pebibyte
                     Select Case UnitOut
                         Case Scale.Bit
-                            .Value = Value * 0.00000000000000011102475852115
+                            .Value = Value / 0.00000000000000011102475852115
                         Case Scale.Bytes
-                            .Value = Value * 0.000000000000000888198068169202
+                            .Value = Value / 0.000000000000000888198068169202
                         Case Scale.Kilobit
-                            .Value = Value * 0.00000000000011102475852115
+                            .Value = Value / 0.00000000000011102475852115
                         Case Scale.Kibibit
-                            .Value = Value * 0.000000000000113689352725658
+                            .Value = Value / 0.000000000000113689352725658
                         Case Scale.Kilobyte
-                            .Value = Value * 0.000000000000888198068169202
+                            .Value = Value / 0.000000000000888198068169202
                         Case Scale.Kibibbyte
-                            .Value = Value * 0.000000000000909514821805263
+                            .Value = Value / 0.000000000000909514821805263
                         Case Scale.Megabit
-                            .Value = Value * 0.00000000011102475852115
+                            .Value = Value / 0.00000000011102475852115
                         Case Scale.Mebibit
-                            .Value = Value * 0.000000000116464971688687
+                            .Value = Value / 0.000000000116464971688687
                         Case Scale.Megabyte
-                            .Value = Value * 0.000000000888198068169202
+                            .Value = Value / 0.000000000888198068169202
                         Case Scale.Mebibyte
-                            .Value = Value * 0.000000000931386699233929
+                            .Value = Value / 0.000000000931386699233929
                         Case Scale.Gigabit
-                            .Value = Value * 0.00000011102475852115
+                            .Value = Value / 0.00000011102475852115
                         Case Scale.Gibibit
-                            .Value = Value * 0.000000119240590651715
+                            .Value = Value / 0.000000119240590651715
                         Case Scale.Gigabyte
-                            .Value = Value * 0.000000888198068169202
+                            .Value = Value / 0.000000888198068169202
                         Case Scale.Gibibyte
-                            .Value = Value * 0.00000095370267569668
+                            .Value = Value / 0.00000095370267569668
                         Case Scale.Terabit
-                            .Value = Value * 0.00011102475852115
+                            .Value = Value / 0.00011102475852115
                         Case Scale.Tebibit
-                            .Value = Value * 0.000122127234373265
+                            .Value = Value / 0.000122127234373265
                         Case Scale.Terabyte
-                            .Value = Value * 0.000888198068169202
+                            .Value = Value / 0.000888198068169202
                         Case Scale.Tebibyte
-                            .Value = Value * 0.000976573775952037
+                            .Value = Value / 0.000976573775952037
                         Case Scale.Petabit
-                            .Value = Value * 0.11102475852115
+                            .Value = Value / 0.11102475852115
                         Case Scale.Pebibit
-                            .Value = Value * 0.125013878094815
+                            .Value = Value / 0.125013878094815
                         Case Scale.Petabyte
-                            .Value = Value * 0.888198068169202
+                            .Value = Value / 0.888198068169202
                     End Select
             End Select
             End If

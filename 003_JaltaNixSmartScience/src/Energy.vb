@@ -76,7 +76,7 @@ Public Class Energy
 
                 Case Scale.Joule
                     Select Case UnitOut
-                        Case Scale.Electronvolt : ConversionResult.Value = Value * 1.60205062479974E-19
+                        Case Scale.Electronvolt : ConversionResult.Value = Value / 1.60205062479974E-19
                         Case Scale.Foot_pound : ConversionResult.Value = Value / 1.356
                         ' This row divides by the joules in one target unit. For example, 4184 J /
                         ' 4.184 gives 1000 Gram Calorie, and 3600000 J / 3600000 gives 1 kilowatt
@@ -92,8 +92,8 @@ Public Class Energy
 
                 Case Scale.Foot_pound
                     Select Case UnitOut
-                        Case Scale.Electronvolt : ConversionResult.Value = Value * 1.18175372252423E-19
-                        Case Scale.Joule : ConversionResult.Value = Value * 0.737463126843658
+                        Case Scale.Electronvolt : ConversionResult.Value = Value / 1.18175372252423E-19
+                        Case Scale.Joule : ConversionResult.Value = Value / 0.737463126843658
                         Case Scale.GramCalorie : ConversionResult.Value = Value / 3.086
                         Case Scale.KiloJoule : ConversionResult.Value = Value / 738
                         Case Scale.BritishThermalUnit : ConversionResult.Value = Value / 778
@@ -105,9 +105,9 @@ Public Class Energy
 
                 Case Scale.GramCalorie
                     Select Case UnitOut
-                        Case Scale.Electronvolt : ConversionResult.Value = Value * 1.0842459069717E-19
-                        Case Scale.Joule : ConversionResult.Value = Value * 0.239005736137667
-                        Case Scale.Foot_pound : ConversionResult.Value = Value * 0.324044069993519
+                        Case Scale.Electronvolt : ConversionResult.Value = Value / 1.0842459069717E-19
+                        Case Scale.Joule : ConversionResult.Value = Value / 0.239005736137667
+                        Case Scale.Foot_pound : ConversionResult.Value = Value / 0.324044069993519
                         Case Scale.KiloJoule : ConversionResult.Value = Value / 239
                         Case Scale.BritishThermalUnit : ConversionResult.Value = Value / 252
                         Case Scale.Watt_hour : ConversionResult.Value = Value / 860
@@ -118,10 +118,10 @@ Public Class Energy
 
                 Case Scale.KiloJoule
                     Select Case UnitOut
-                        Case Scale.Electronvolt : ConversionResult.Value = Value * 1.0842459069717E-19
-                        Case Scale.Joule : ConversionResult.Value = Value * 0.001
-                        Case Scale.Foot_pound : ConversionResult.Value = Value * 0.0013550135501355
-                        Case Scale.GramCalorie : ConversionResult.Value = Value * 0.00418410041841004
+                        Case Scale.Electronvolt : ConversionResult.Value = Value / 1.0842459069717E-19
+                        Case Scale.Joule : ConversionResult.Value = Value / 0.001
+                        Case Scale.Foot_pound : ConversionResult.Value = Value / 0.0013550135501355
+                        Case Scale.GramCalorie : ConversionResult.Value = Value / 0.00418410041841004
                         Case Scale.BritishThermalUnit : ConversionResult.Value = Value / 1.055
                         Case Scale.Watt_hour : ConversionResult.Value = Value / 3.6
                         Case Scale.KiloCalorie : ConversionResult.Value = Value / 4.184
@@ -131,11 +131,11 @@ Public Class Energy
 
                 Case Scale.BritishThermalUnit
                     Select Case UnitOut
-                        Case Scale.Electronvolt : ConversionResult.Value = Value * 1.0842459069717E-19
-                        Case Scale.Joule : ConversionResult.Value = Value * 0.000947867298578199
-                        Case Scale.Foot_pound : ConversionResult.Value = Value * 0.0012853470437018
-                        Case Scale.GramCalorie : ConversionResult.Value = Value * 0.00396825396825397
-                        Case Scale.KiloJoule : ConversionResult.Value = Value * 0.947867298578199
+                        Case Scale.Electronvolt : ConversionResult.Value = Value / 1.0842459069717E-19
+                        Case Scale.Joule : ConversionResult.Value = Value / 0.000947867298578199
+                        Case Scale.Foot_pound : ConversionResult.Value = Value / 0.0012853470437018
+                        Case Scale.GramCalorie : ConversionResult.Value = Value / 0.00396825396825397
+                        Case Scale.KiloJoule : ConversionResult.Value = Value / 0.947867298578199
                         Case Scale.Watt_hour : ConversionResult.Value = Value / 3.412
                         Case Scale.KiloCalorie : ConversionResult.Value = Value / 3.966
                         Case Scale.kilowatt_hour : ConversionResult.Value = Value / 3412
@@ -144,12 +144,12 @@ Public Class Energy
 
                 Case Scale.Watt_hour
                     Select Case UnitOut
-                        Case Scale.Electronvolt : ConversionResult.Value = Value * 4.45014062444373E-26
-                        Case Scale.Joule : ConversionResult.Value = Value * 0.000277777777777778
-                        Case Scale.Foot_pound : ConversionResult.Value = Value * 0.000376647834274953
-                        Case Scale.GramCalorie : ConversionResult.Value = Value * 0.00116279069767442
-                        Case Scale.KiloJoule : ConversionResult.Value = Value * 0.277777777777778
-                        Case Scale.BritishThermalUnit : ConversionResult.Value = Value * 0.293083235638921
+                        Case Scale.Electronvolt : ConversionResult.Value = Value / 4.45014062444373E-26
+                        Case Scale.Joule : ConversionResult.Value = Value / 0.000277777777777778
+                        Case Scale.Foot_pound : ConversionResult.Value = Value / 0.000376647834274953
+                        Case Scale.GramCalorie : ConversionResult.Value = Value / 0.00116279069767442
+                        Case Scale.KiloJoule : ConversionResult.Value = Value / 0.277777777777778
+                        Case Scale.BritishThermalUnit : ConversionResult.Value = Value / 0.293083235638921
                         Case Scale.KiloCalorie : ConversionResult.Value = Value / 1.162
                         Case Scale.kilowatt_hour : ConversionResult.Value = Value / 1000
                         Case Scale.USTherm : ConversionResult.Value = Value / 29300
@@ -157,41 +157,41 @@ Public Class Energy
 
                 Case Scale.KiloCalorie
                     Select Case UnitOut
-                        Case Scale.Electronvolt : ConversionResult.Value = Value * 1.0842459069717E-19
-                        Case Scale.Joule : ConversionResult.Value = Value * 0.000239005736137667
-                        Case Scale.Foot_pound : ConversionResult.Value = Value * 0.000324044069993519
-                        Case Scale.GramCalorie : ConversionResult.Value = Value * 0.001
-                        Case Scale.KiloJoule : ConversionResult.Value = Value * 0.239005736137667
-                        Case Scale.BritishThermalUnit : ConversionResult.Value = Value * 0.252143217347453
-                        Case Scale.Watt_hour : ConversionResult.Value = Value * 0.860585197934596
+                        Case Scale.Electronvolt : ConversionResult.Value = Value / 1.0842459069717E-19
+                        Case Scale.Joule : ConversionResult.Value = Value / 0.000239005736137667
+                        Case Scale.Foot_pound : ConversionResult.Value = Value / 0.000324044069993519
+                        Case Scale.GramCalorie : ConversionResult.Value = Value / 0.001
+                        Case Scale.KiloJoule : ConversionResult.Value = Value / 0.239005736137667
+                        Case Scale.BritishThermalUnit : ConversionResult.Value = Value / 0.252143217347453
+                        Case Scale.Watt_hour : ConversionResult.Value = Value / 0.860585197934596
                         Case Scale.kilowatt_hour : ConversionResult.Value = Value / 860
                         Case Scale.USTherm : ConversionResult.Value = Value / 25210
                     End Select
 
                 Case Scale.kilowatt_hour
                     Select Case UnitOut
-                        Case Scale.Electronvolt : ConversionResult.Value = Value * 1.0842459069717E-19
-                        Case Scale.Joule : ConversionResult.Value = Value * 2.77777777777778E-07
-                        Case Scale.Foot_pound : ConversionResult.Value = Value * 0.000000376647834274953
-                        Case Scale.GramCalorie : ConversionResult.Value = Value * 0.00000116222174958538
-                        Case Scale.KiloJoule : ConversionResult.Value = Value * 0.00116279069767442
-                        Case Scale.BritishThermalUnit : ConversionResult.Value = Value * 0.000293083235638921
-                        Case Scale.Watt_hour : ConversionResult.Value = Value * 0.001
-                        Case Scale.KiloCalorie : ConversionResult.Value = Value * 0.00116279069767442
+                        Case Scale.Electronvolt : ConversionResult.Value = Value / 1.0842459069717E-19
+                        Case Scale.Joule : ConversionResult.Value = Value / 2.77777777777778E-07
+                        Case Scale.Foot_pound : ConversionResult.Value = Value / 0.000000376647834274953
+                        Case Scale.GramCalorie : ConversionResult.Value = Value / 0.00000116222174958538
+                        Case Scale.KiloJoule : ConversionResult.Value = Value / 0.00116279069767442
+                        Case Scale.BritishThermalUnit : ConversionResult.Value = Value / 0.000293083235638921
+                        Case Scale.Watt_hour : ConversionResult.Value = Value / 0.001
+                        Case Scale.KiloCalorie : ConversionResult.Value = Value / 0.00116279069767442
                         Case Scale.USTherm : ConversionResult.Value = Value / 29.3
                     End Select
 
                 Case Scale.USTherm
                     Select Case UnitOut
-                        Case Scale.Electronvolt : ConversionResult.Value = Value * 1.0842459069717E-19
-                        Case Scale.Joule : ConversionResult.Value = Value * 0.00000000947867298578199
-                        Case Scale.Foot_pound : ConversionResult.Value = Value * 0.000000012853470437018
-                        Case Scale.GramCalorie : ConversionResult.Value = Value * 0.0000000396667988893296
-                        Case Scale.KiloJoule : ConversionResult.Value = Value * 0.00000948047023132347
-                        Case Scale.BritishThermalUnit : ConversionResult.Value = Value * 0.0000100024005761383
-                        Case Scale.Watt_hour : ConversionResult.Value = Value * 0.0000341296928327645
-                        Case Scale.KiloCalorie : ConversionResult.Value = Value * 0.0000396667988893296
-                        Case Scale.kilowatt_hour : ConversionResult.Value = Value * 0.0341296928327645
+                        Case Scale.Electronvolt : ConversionResult.Value = Value / 1.0842459069717E-19
+                        Case Scale.Joule : ConversionResult.Value = Value / 0.00000000947867298578199
+                        Case Scale.Foot_pound : ConversionResult.Value = Value / 0.000000012853470437018
+                        Case Scale.GramCalorie : ConversionResult.Value = Value / 0.0000000396667988893296
+                        Case Scale.KiloJoule : ConversionResult.Value = Value / 0.00000948047023132347
+                        Case Scale.BritishThermalUnit : ConversionResult.Value = Value / 0.0000100024005761383
+                        Case Scale.Watt_hour : ConversionResult.Value = Value / 0.0000341296928327645
+                        Case Scale.KiloCalorie : ConversionResult.Value = Value / 0.0000396667988893296
+                        Case Scale.kilowatt_hour : ConversionResult.Value = Value / 0.0341296928327645
                     End Select
             End Select
         End If

@@ -49,23 +49,23 @@ Public Class Frequency
 
                 Case Scale.Kilohertz
                     Select Case UnitOut
-                        Case Scale.Hertz : ConversionResult.Value = Value * 0.001
+                        Case Scale.Hertz : ConversionResult.Value = Value / 0.001
                         Case Scale.Megahertz : ConversionResult.Value = Value / 1000
                         Case Scale.Gigahertz : ConversionResult.Value = Value / 1000000
                     End Select
 
                 Case Scale.Megahertz
                     Select Case UnitOut
-                        Case Scale.Hertz : ConversionResult.Value = Value * 0.000001
-                        Case Scale.Kilohertz : ConversionResult.Value = Value * 0.001
+                        Case Scale.Hertz : ConversionResult.Value = Value / 0.000001
+                        Case Scale.Kilohertz : ConversionResult.Value = Value / 0.001
                         Case Scale.Gigahertz : ConversionResult.Value = Value / 1000
                     End Select
 
                 Case Scale.Gigahertz
                     Select Case UnitOut
-                        Case Scale.Hertz : ConversionResult.Value = Value * 0.000000001
-                        Case Scale.Kilohertz : ConversionResult.Value = Value * 0.000001
-                        Case Scale.Megahertz : ConversionResult.Value = Value * 0.001
+                        Case Scale.Hertz : ConversionResult.Value = Value / 0.000000001
+                        Case Scale.Kilohertz : ConversionResult.Value = Value / 0.000001
+                        Case Scale.Megahertz : ConversionResult.Value = Value / 0.001
                     End Select
 
             End Select

@@ -125,7 +125,7 @@ Public Class Length
             Case Scale.Micrometre
                 Select Case UnitOut
                     Case Scale.Nanometre '1 µm = 1,000 nm
-                        ReturnResult.Value = Value * 0.001
+                        ReturnResult.Value = Value / 0.001
                     Case Scale.Millimetre '1 µm = 0.0010000000000000 mm
                         ReturnResult.Value = Value / 1000
                     Case Scale.Centimetre 'µm to cm: 1 µm × 10-4 = 0.00010000000000000 cm
@@ -150,9 +150,9 @@ Public Class Length
             Case Scale.Millimetre
                 Select Case UnitOut
                     Case Scale.Nanometre 'mm to nm, decimal: 1 mm = 1,000,000 nm
-                        ReturnResult.Value = Value * 0.000001
+                        ReturnResult.Value = Value / 0.000001
                     Case Scale.Micrometre ' 1 mm = 1,000 µm
-                        ReturnResult.Value = Value * 0.001
+                        ReturnResult.Value = Value / 0.001
                     Case Scale.Centimetre '1 mm = 0.1 cm
                         ReturnResult.Value = Value / 10
                     Case Scale.Inch ' 1 mm = 0.039370078740157 in
@@ -174,11 +174,11 @@ Public Class Length
             Case Scale.Centimetre
                 Select Case UnitOut
                     Case Scale.Nanometre ' cm to nm: 1 cm = 10,000,000 nm
-                        ReturnResult.Value = Value * 0.0000001
+                        ReturnResult.Value = Value / 0.0000001
                     Case Scale.Micrometre ' cm to µm: 1 cm = 10,000 µm
-                        ReturnResult.Value = Value * 0.0001
+                        ReturnResult.Value = Value / 0.0001
                     Case Scale.Millimetre ' cm to mm: 1 cm = 10 mm
-                        ReturnResult.Value = Value * 0.1
+                        ReturnResult.Value = Value / 0.1
                     Case Scale.Inch ' cm to in: 1 cm = 0.39370078740157 in
                         ' 2.54, 30.48 and 91.44 cm per inch, foot and yard. For example, 254 cm
                         ' gives 100 in.
@@ -199,13 +199,13 @@ Public Class Length
             Case Scale.Inch
                 Select Case UnitOut
                     Case Scale.Nanometre 'in to nm: 1 in = 39,370,078.740157 nm
-                        ReturnResult.Value = Value * 0.00000003937007874015748
+                        ReturnResult.Value = Value / 0.00000003937007874015748
                     Case Scale.Micrometre ' in to µm: 1 in = 39,370.078740157 µm
-                        ReturnResult.Value = Value * 0.00003937007874015748
+                        ReturnResult.Value = Value / 0.00003937007874015748
                     Case Scale.Millimetre 'in to mm: 1 in = 39.370078740157 mm
-                        ReturnResult.Value = Value * 0.039370078740157480
+                        ReturnResult.Value = Value / 0.039370078740157480
                     Case Scale.Centimetre 'in to cm: 1 in = 0.39370078740157 cm
-                        ReturnResult.Value = Value * 0.393700787401575
+                        ReturnResult.Value = Value / 0.393700787401575
                     Case Scale.Foot 'in to ft: 1 in = 0.083333333333333 ft
                         ' 12 in per foot and 36 in per yard. For example, 30 in gives 2.5 ft.
                         ReturnResult.Value = Value / 12
@@ -225,15 +225,15 @@ Public Class Length
             Case Scale.Foot
                 Select Case UnitOut
                     Case Scale.Nanometre '   ft to nm: 1 ft = 304,800,000 nm
-                        ReturnResult.Value = Value * 0.00000000328083989501312
+                        ReturnResult.Value = Value / 0.00000000328083989501312
                     Case Scale.Micrometre '  ft to µm: 1 ft = 304,800 µm
-                        ReturnResult.Value = Value * 0.00000328083989501312
+                        ReturnResult.Value = Value / 0.00000328083989501312
                     Case Scale.Millimetre '  ft to mm: 1 ft = 304.8 mm
-                        ReturnResult.Value = Value * 0.00328083989501312
+                        ReturnResult.Value = Value / 0.00328083989501312
                     Case Scale.Centimetre ' ft to cm: 1 ft = 30.48 cm
-                        ReturnResult.Value = Value * 0.0328083989501312
+                        ReturnResult.Value = Value / 0.0328083989501312
                     Case Scale.Inch ' ft to in: 1 ft = 12 in
-                        ReturnResult.Value = Value * 0.0833333333333333
+                        ReturnResult.Value = Value / 0.0833333333333333
                     Case Scale.Yard ' ft to yd: 1 ft = 0.33333333333333 yd
                         ReturnResult.Value = Value / 3
                     Case Scale.Metre ' ft to m: 1 ft = 0.3048 m
@@ -250,17 +250,17 @@ Public Class Length
             Case Scale.Yard
                 Select Case UnitOut
                     Case Scale.Nanometre '   yd to nm: 1 yd = 914,400,000 nm
-                        ReturnResult.Value = Value * 0.00000000109361329833771
+                        ReturnResult.Value = Value / 0.00000000109361329833771
                     Case Scale.Micrometre '  yd to µm: 1 yd = 914,400 µm
-                        ReturnResult.Value = Value * 0.00000109361329833771
+                        ReturnResult.Value = Value / 0.00000109361329833771
                     Case Scale.Millimetre '  yd to mm: 1 yd = 914.4 mm
-                        ReturnResult.Value = Value * 0.00109361329833771
+                        ReturnResult.Value = Value / 0.00109361329833771
                     Case Scale.Centimetre '  yd to cm: 1 yd = 91.44 cm
-                        ReturnResult.Value = Value * 0.0109361329833771
+                        ReturnResult.Value = Value / 0.0109361329833771
                     Case Scale.Inch ' yd to in: 1 yd = 36 in
-                        ReturnResult.Value = Value * 0.0277777777777778
+                        ReturnResult.Value = Value / 0.0277777777777778
                     Case Scale.Foot ' yd to ft: 1 yd = 3 ft
-                        ReturnResult.Value = Value * 0.333333333333333
+                        ReturnResult.Value = Value / 0.333333333333333
                     Case Scale.Metre '  yd to m: 1 yd = 0.9144 m
                         ' 1.09361329833771 is 1 / 0.9144, so 100 yd gives 91.44 m.
                         ReturnResult.Value = Value / 1.09361329833771
@@ -274,19 +274,19 @@ Public Class Length
             Case Scale.Metre
                 Select Case UnitOut
                     Case Scale.Nanometre '   m to nm: 1 m = 1,000,000,000 nm
-                        ReturnResult.Value = Value * 0.000000001
+                        ReturnResult.Value = Value / 0.000000001
                     Case Scale.Micrometre '  m to µm: 1 m = 1,000,000 µm
-                        ReturnResult.Value = Value * 0.000001
+                        ReturnResult.Value = Value / 0.000001
                     Case Scale.Millimetre '  m to mm: 1 m = 1,000 mm
-                        ReturnResult.Value = Value * 0.001
+                        ReturnResult.Value = Value / 0.001
                     Case Scale.Centimetre '  m to cm: 1 m = 100 cm
-                        ReturnResult.Value = Value * 0.01
+                        ReturnResult.Value = Value / 0.01
                     Case Scale.Inch '  m to in: 1 m = 39.370078740157 in
-                        ReturnResult.Value = Value * 0.0254
+                        ReturnResult.Value = Value / 0.0254
                     Case Scale.Foot '  m to ft: 1 m = 3.2808398950131 ft
-                        ReturnResult.Value = Value * 0.3048
+                        ReturnResult.Value = Value / 0.3048
                     Case Scale.Yard '  m to yd: 1 m = 1.0936132983377 yd
-                        ReturnResult.Value = Value * 0.9144
+                        ReturnResult.Value = Value / 0.9144
                     Case Scale.Kilometre '  m to km: 1 m = 0.001 km
                         ReturnResult.Value = Value / 1000
                     Case Scale.Mile '  m to mi: 1 m = 0.00062137119223733 mi
@@ -299,21 +299,21 @@ Public Class Length
             Case Scale.Kilometre
                 Select Case UnitOut
                     Case Scale.Nanometre '  km to nm: 1 km = 1,000,000,000,000 nm
-                        ReturnResult.Value = Value * 0.000000000001
+                        ReturnResult.Value = Value / 0.000000000001
                     Case Scale.Micrometre ' km to µm: 1 km = 1,000,000,000 µm
-                        ReturnResult.Value = Value * 0.000000001
+                        ReturnResult.Value = Value / 0.000000001
                     Case Scale.Millimetre '  km to mm: 1 km = 1,000,000 mm
-                        ReturnResult.Value = Value * 0.000001
+                        ReturnResult.Value = Value / 0.000001
                     Case Scale.Centimetre '  km to cm: 1 km = 100,000 cm
-                        ReturnResult.Value = Value * 0.00001
+                        ReturnResult.Value = Value / 0.00001
                     Case Scale.Inch ' km to in: 1 km = 39370.078740157 in
-                        ReturnResult.Value = Value * 0.0000254
+                        ReturnResult.Value = Value / 0.0000254
                     Case Scale.Foot '  km to ft: 1 km = 3280.83989501312 ft
-                        ReturnResult.Value = Value * 0.0003048
+                        ReturnResult.Value = Value / 0.0003048
                     Case Scale.Yard ' km to yd: 1 km = 1093.61329833771 yd
-                        ReturnResult.Value = Value * 0.0009144
+                        ReturnResult.Value = Value / 0.0009144
                     Case Scale.Metre ' km to m: 1 km = 1000 m
-                        ReturnResult.Value = Value * 0.001
+                        ReturnResult.Value = Value / 0.001
                     Case Scale.Mile ' km to mi: 1 km = 0.62137119223733 mi
                         ' 1.609 km per mile. For example, 16 km gives 9.944, shown as 9.94.
                         ReturnResult.Value = Value / 1.609
@@ -323,23 +323,23 @@ Public Class Length
             Case Scale.Mile
                 Select Case UnitOut
                     Case Scale.Nanometre '  mi to nm: 1 mi = 1,609,000,000,000 nm
-                        ReturnResult.Value = Value * 0.000000000000621504039776259
+                        ReturnResult.Value = Value / 0.000000000000621504039776259
                     Case Scale.Micrometre ' mi to µm: 1 mi = 1,609,000,000 µm
-                        ReturnResult.Value = Value * 0.000000000621504039776258
+                        ReturnResult.Value = Value / 0.000000000621504039776258
                     Case Scale.Millimetre '  mi to mm: 1 mi = 1,609,000 mm
-                        ReturnResult.Value = Value * 0.000000621504039776259
+                        ReturnResult.Value = Value / 0.000000621504039776259
                     Case Scale.Centimetre '  mi to cm: 1 mi = 160,900 cm
-                        ReturnResult.Value = Value * 0.00000621504039776259
+                        ReturnResult.Value = Value / 0.00000621504039776259
                     Case Scale.Inch ' mi to in: 1 mi = 63360 in
-                        ReturnResult.Value = Value * 0.000015786202610317
+                        ReturnResult.Value = Value / 0.000015786202610317
                     Case Scale.Foot '  mi to ft: 1 mi = 5280 ft
-                        ReturnResult.Value = Value * 0.00018943443132380390
+                        ReturnResult.Value = Value / 0.00018943443132380390
                     Case Scale.Yard ' mi to yd: 1 mi = 1760 yd
-                        ReturnResult.Value = Value * 0.000568303293971411
+                        ReturnResult.Value = Value / 0.000568303293971411
                     Case Scale.Metre ' mi to m: 1 mi = 1609 m
-                        ReturnResult.Value = Value * 0.00062150403977625870
+                        ReturnResult.Value = Value / 0.00062150403977625870
                     Case Scale.Kilometre ' mi to km: 1 mi = 1.609 km
-                        ReturnResult.Value = Value * 0.62150403977625870
+                        ReturnResult.Value = Value / 0.62150403977625870
                     Case Scale.Nautical_Mile '  mi to nmi: 1 mi = 0.86879049676025917 nmi
                         ' 1.15102548166563 is 1852 / 1609, the nautical mile over the 1609 m mile
                         ' used by the Mile range.
@@ -348,27 +348,27 @@ Public Class Length
             Case Scale.Nautical_Mile
                 Select Case UnitOut
                     Case Scale.Nanometre '  nmi to nm: 1 nmi = 1,852,000,000,000 nm
-                        ReturnResult.Value = Value * 0.000000000000539956803455724
+                        ReturnResult.Value = Value / 0.000000000000539956803455724
                     Case Scale.Micrometre ' nmi to µm: 1 nmi = 1,852,000,000 µm
-                        ReturnResult.Value = Value * 0.000000000539956803455723
+                        ReturnResult.Value = Value / 0.000000000539956803455723
                     Case Scale.Millimetre '  nmi to mm: 1 nmi = 1,852,000 mm
-                        ReturnResult.Value = Value * 0.000000539956803455723
+                        ReturnResult.Value = Value / 0.000000539956803455723
                     Case Scale.Centimetre '  nmi to cm: 1 nmi = 185,200 cm
-                        ReturnResult.Value = Value * 0.00000539956803455723
+                        ReturnResult.Value = Value / 0.00000539956803455723
                     Case Scale.Inch '  nmi to in: 1 nmi = 72,913.3858267711 in
-                        ReturnResult.Value = Value * 0.0000137149028077754
+                        ReturnResult.Value = Value / 0.0000137149028077754
                     Case Scale.Foot '  nmi to ft: 1 nmi = 6076.115485564 ft
-                        ReturnResult.Value = Value * 0.000164578833693305
+                        ReturnResult.Value = Value / 0.000164578833693305
                     Case Scale.Yard '  nmi to yd: 1 nmi = 2025.37182852143 yd
-                        ReturnResult.Value = Value * 0.000493736501079914
+                        ReturnResult.Value = Value / 0.000493736501079914
                     Case Scale.Metre '  nmi to m: 1 nmi = 1852 m
-                        ReturnResult.Value = Value * 0.000539956803455724
+                        ReturnResult.Value = Value / 0.000539956803455724
                     Case Scale.Kilometre '  nmi to km: 1 nmi = 1852 m
-                        ReturnResult.Value = Value * 0.539956803455723
+                        ReturnResult.Value = Value / 0.539956803455723
                     Case Scale.Mile '  nmi to mi:1 nmi = 1.15102548166563 mi
                         ' 0.868790496760259 is 1609 / 1852, the inverse of the divisor used from
                         ' Mile to Nautical_Mile.
-                        ReturnResult.Value = Value * 0.868790496760259
+                        ReturnResult.Value = Value / 0.868790496760259
                 End Select
         End Select
         End If

@@ -135,7 +135,7 @@ Public Class Mass
                 Case Scale.Milligram
                     Select Case UnitOut
                         Case Scale.Microgram
-                            result.Value = Value * 0.001
+                            result.Value = Value / 0.001
                         Case Scale.Gram
                             result.Value = Value / 1000
                         Case Scale.Ounce
@@ -156,9 +156,9 @@ Public Class Mass
                 Case Scale.Gram
                     Select Case UnitOut
                         Case Scale.Microgram
-                            result.Value = Value * 0.000001
+                            result.Value = Value / 0.000001
                         Case Scale.Milligram
-                            result.Value = Value * 0.001
+                            result.Value = Value / 0.001
                         Case Scale.Ounce
                             ' The gram row sets the base factors that every other row reuses:
                             ' ounce 28.35 g, pound 453.6 g, stone 6350 g, US ton 907200 g and
@@ -181,11 +181,11 @@ Public Class Mass
                 Case Scale.Ounce
                     Select Case UnitOut
                         Case Scale.Microgram
-                            result.Value = Value * (0.000001 / 28.35)
+                            result.Value = Value / (0.000001 / 28.35)
                         Case Scale.Milligram
-                            result.Value = Value * (0.001 / 28.35)
+                            result.Value = Value / (0.001 / 28.35)
                         Case Scale.Gram
-                            result.Value = Value * (1 / 28.35)
+                            result.Value = Value / (1 / 28.35)
                         Case Scale.Pound
                             ' Sixteen ounces make a pound, so 40 ounces give 2.5.
                             result.Value = Value / 16
@@ -207,13 +207,13 @@ Public Class Mass
                 Case Scale.Pound
                     Select Case UnitOut
                         Case Scale.Microgram
-                            result.Value = Value * (0.000001 / 453.6)
+                            result.Value = Value / (0.000001 / 453.6)
                         Case Scale.Milligram
-                            result.Value = Value * (0.001 / 453.6)
+                            result.Value = Value / (0.001 / 453.6)
                         Case Scale.Gram
-                            result.Value = Value * (1 / 453.6)
+                            result.Value = Value / (1 / 453.6)
                         Case Scale.Ounce
-                            result.Value = Value * 0.0625
+                            result.Value = Value / 0.0625
                         Case Scale.Kilogram
                             result.Value = Value / (1000 / 453.6)
                         Case Scale.Stone
@@ -229,15 +229,15 @@ Public Class Mass
                 Case Scale.Kilogram
                     Select Case UnitOut
                         Case Scale.Microgram
-                            result.Value = Value * 0.000000001
+                            result.Value = Value / 0.000000001
                         Case Scale.Milligram
-                            result.Value = Value * 0.000001
+                            result.Value = Value / 0.000001
                         Case Scale.Gram
-                            result.Value = Value * 0.001
+                            result.Value = Value / 0.001
                         Case Scale.Ounce
-                            result.Value = Value * 0.02835
+                            result.Value = Value / 0.02835
                         Case Scale.Pound
-                            result.Value = Value * 0.4536
+                            result.Value = Value / 0.4536
                         Case Scale.Stone
                             ' A stone is 6.35 kg, so 127 kg give 20.
                             result.Value = Value / 6.35
@@ -252,17 +252,17 @@ Public Class Mass
 
                     Select Case UnitOut
                         Case Scale.Microgram
-                            result.Value = Value * (0.000001 / 6350)
+                            result.Value = Value / (0.000001 / 6350)
                         Case Scale.Milligram
-                            result.Value = Value * (0.001 / 6350)
+                            result.Value = Value / (0.001 / 6350)
                         Case Scale.Gram
-                            result.Value = Value * (1 / 6350)
+                            result.Value = Value / (1 / 6350)
                         Case Scale.Ounce
-                            result.Value = Value * (28.35 / 6350)
+                            result.Value = Value / (28.35 / 6350)
                         Case Scale.Pound
-                            result.Value = Value * (453.6 / 6350)
+                            result.Value = Value / (453.6 / 6350)
                         Case Scale.Kilogram
-                            result.Value = Value * (1000 / 6350)
+                            result.Value = Value / (1000 / 6350)
                         Case Scale.Tonne
                             result.Value = Value / (1000000 / 6350)
                         Case Scale.US_Ton
@@ -276,19 +276,19 @@ Public Class Mass
                 Case Scale.Tonne
                     Select Case UnitOut
                         Case Scale.Microgram
-                            result.Value = Value * 0.000000000001
+                            result.Value = Value / 0.000000000001
                         Case Scale.Milligram
-                            result.Value = Value * 0.000000001
+                            result.Value = Value / 0.000000001
                         Case Scale.Gram
-                            result.Value = Value * 0.000001
+                            result.Value = Value / 0.000001
                         Case Scale.Ounce
-                            result.Value = Value * 0.00002835
+                            result.Value = Value / 0.00002835
                         Case Scale.Pound
-                            result.Value = Value * 0.0004536
+                            result.Value = Value / 0.0004536
                         Case Scale.Stone
-                            result.Value = Value * 0.00635
+                            result.Value = Value / 0.00635
                         Case Scale.Kilogram
-                            result.Value = Value * 0.001
+                            result.Value = Value / 0.001
                         Case Scale.US_Ton
                             ' A US ton is 0.9072 tonnes. One tonne gives about 1.1023, which
                             ' rounds to 1.1 with two decimals.
@@ -299,44 +299,44 @@ Public Class Mass
                 Case Scale.US_Ton
                     Select Case UnitOut
                         Case Scale.Microgram
-                            result.Value = Value * (0.000001 / 907200)
+                            result.Value = Value / (0.000001 / 907200)
                         Case Scale.Milligram
-                            result.Value = Value * (0.001 / 907200)
+                            result.Value = Value / (0.001 / 907200)
                         Case Scale.Gram
-                            result.Value = Value * (1 / 907200)
+                            result.Value = Value / (1 / 907200)
                         Case Scale.Ounce
-                            result.Value = Value * (28.35 / 907200)
+                            result.Value = Value / (28.35 / 907200)
                         Case Scale.Pound
-                            result.Value = Value * (453.6 / 907200)
+                            result.Value = Value / (453.6 / 907200)
                         Case Scale.Stone
-                            result.Value = Value * (6350 / 907200)
+                            result.Value = Value / (6350 / 907200)
                         Case Scale.Kilogram
-                            result.Value = Value * (1000 / 907200)
+                            result.Value = Value / (1000 / 907200)
                         Case Scale.Tonne
-                            result.Value = Value * (1000000 / 907200)
+                            result.Value = Value / (1000000 / 907200)
                         Case Scale.Imperial_Ton
                             result.Value = Value / (1016000 / 907200)
                     End Select
                 Case Scale.Imperial_Ton
                     Select Case UnitOut
                         Case Scale.Microgram
-                            result.Value = Value * (0.000001 / 1016000)
+                            result.Value = Value / (0.000001 / 1016000)
                         Case Scale.Milligram
-                            result.Value = Value * (0.001 / 1016000)
+                            result.Value = Value / (0.001 / 1016000)
                         Case Scale.Gram
-                            result.Value = Value * (1 / 1016000)
+                            result.Value = Value / (1 / 1016000)
                         Case Scale.Ounce
-                            result.Value = Value * (28.35 / 1016000)
+                            result.Value = Value / (28.35 / 1016000)
                         Case Scale.Pound
-                            result.Value = Value * (453.6 / 1016000)
+                            result.Value = Value / (453.6 / 1016000)
                         Case Scale.Stone
-                            result.Value = Value * (6350 / 1016000)
+                            result.Value = Value / (6350 / 1016000)
                         Case Scale.Kilogram
-                            result.Value = Value * (1000 / 1016000)
+                            result.Value = Value / (1000 / 1016000)
                         Case Scale.Tonne
-                            result.Value = Value * (1000000 / 1016000)
+                            result.Value = Value / (1000000 / 1016000)
                         Case Scale.US_Ton
-                            result.Value = Value * (907200 / 1016000)
+                            result.Value = Value / (907200 / 1016000)
                     End Select
             End Select
         End If

@@ -201,40 +201,40 @@ Public Class UnitConverterForm
             Case Info.Catalogue.Plane_Angle
                 Input_Scale.Items.Add(Plane_Angle.ScaleToString(Plane_Angle.Scale.Second_of_Arc))
                 Input_Scale.Items.Add(Plane_Angle.ScaleToString(Plane_Angle.Scale.Minute_Of_Arc))
-                Input_Scale.Items.Add(Plane_Angle.ScaleToString(Plane_Angle.Scale.Milliradian))
                 Input_Scale.Items.Add(Plane_Angle.ScaleToString(Plane_Angle.Scale.Degree))
                 Input_Scale.Items.Add(Plane_Angle.ScaleToString(Plane_Angle.Scale.Gradian))
                 Input_Scale.Items.Add(Plane_Angle.ScaleToString(Plane_Angle.Scale.Radian))
+                Input_Scale.Items.Add(Plane_Angle.ScaleToString(Plane_Angle.Scale.Milliradian))
 
                 Output_Scale.Items.Add(Plane_Angle.ScaleToString(Plane_Angle.Scale.Minute_Of_Arc))
-                Output_Scale.Items.Add(Plane_Angle.ScaleToString(Plane_Angle.Scale.Milliradian))
                 Output_Scale.Items.Add(Plane_Angle.ScaleToString(Plane_Angle.Scale.Degree))
                 Output_Scale.Items.Add(Plane_Angle.ScaleToString(Plane_Angle.Scale.Gradian))
                 Output_Scale.Items.Add(Plane_Angle.ScaleToString(Plane_Angle.Scale.Radian))
+                Output_Scale.Items.Add(Plane_Angle.ScaleToString(Plane_Angle.Scale.Milliradian))
             Case Info.Catalogue.Pressure
-                Input_Scale.Items.Add(Pressure.ScaleToString(Pressure.Scale.Pascal))
-                Input_Scale.Items.Add(Pressure.ScaleToString(Pressure.Scale.Torr))
-                Input_Scale.Items.Add(Pressure.ScaleToString(Pressure.Scale.Pound_per_SquareInch))
                 Input_Scale.Items.Add(Pressure.ScaleToString(Pressure.Scale.Bar))
+                Input_Scale.Items.Add(Pressure.ScaleToString(Pressure.Scale.Pascal))
+                Input_Scale.Items.Add(Pressure.ScaleToString(Pressure.Scale.Pound_per_SquareInch))
                 Input_Scale.Items.Add(Pressure.ScaleToString(Pressure.Scale.Standard_Atmosphere))
+                Input_Scale.Items.Add(Pressure.ScaleToString(Pressure.Scale.Torr))
 
-                Output_Scale.Items.Add(Pressure.ScaleToString(Pressure.Scale.Pascal))
-                Output_Scale.Items.Add(Pressure.ScaleToString(Pressure.Scale.Torr))
-                Output_Scale.Items.Add(Pressure.ScaleToString(Pressure.Scale.Pound_per_SquareInch))
                 Output_Scale.Items.Add(Pressure.ScaleToString(Pressure.Scale.Bar))
+                Output_Scale.Items.Add(Pressure.ScaleToString(Pressure.Scale.Pascal))
+                Output_Scale.Items.Add(Pressure.ScaleToString(Pressure.Scale.Pound_per_SquareInch))
                 Output_Scale.Items.Add(Pressure.ScaleToString(Pressure.Scale.Standard_Atmosphere))
+                Output_Scale.Items.Add(Pressure.ScaleToString(Pressure.Scale.Torr))
             Case Info.Catalogue.Speed
+                Input_Scale.Items.Add(Speed.ScaleToString(Speed.Scale.Miles_per_Hour))
+                Input_Scale.Items.Add(Speed.ScaleToString(Speed.Scale.Meter_per_Second))
                 Input_Scale.Items.Add(Speed.ScaleToString(Speed.Scale.Foot_per_Second))
                 Input_Scale.Items.Add(Speed.ScaleToString(Speed.Scale.Kilometer_per_Hour))
-                Input_Scale.Items.Add(Speed.ScaleToString(Speed.Scale.Miles_per_Hour))
                 Input_Scale.Items.Add(Speed.ScaleToString(Speed.Scale.Knot))
-                Input_Scale.Items.Add(Speed.ScaleToString(Speed.Scale.Meter_per_Second))
 
+                Output_Scale.Items.Add(Speed.ScaleToString(Speed.Scale.Miles_per_Hour))
+                Output_Scale.Items.Add(Speed.ScaleToString(Speed.Scale.Meter_per_Second))
                 Output_Scale.Items.Add(Speed.ScaleToString(Speed.Scale.Foot_per_Second))
                 Output_Scale.Items.Add(Speed.ScaleToString(Speed.Scale.Kilometer_per_Hour))
-                Output_Scale.Items.Add(Speed.ScaleToString(Speed.Scale.Miles_per_Hour))
                 Output_Scale.Items.Add(Speed.ScaleToString(Speed.Scale.Knot))
-                Output_Scale.Items.Add(Speed.ScaleToString(Speed.Scale.Meter_per_Second))
             Case Info.Catalogue.Temperature
                 Input_Scale.Items.Add(Temperature.ScaleToString(Temperature.Scale.Celsius))
                 Input_Scale.Items.Add(Temperature.ScaleToString(Temperature.Scale.Fahrenheit))
@@ -270,6 +270,9 @@ Public Class UnitConverterForm
                 Output_Scale.Items.Add(Time.ScaleToString(Time.Scale.Decade))
                 Output_Scale.Items.Add(Time.ScaleToString(Time.Scale.Century))
             Case Info.Catalogue.Volume
+                For Each Unit As Volume.Scale In [Enum].GetValues(GetType(Volume.Scale))
+                    Input_Scale.Items.Add(Volume.ScaleToString(Unit))
+                Next
         End Select
         ' Setting this raises Input_Scale_SelectedIndexChanged, because Items.Clear above left the
         ' index at -1. That handler clears Output_Scale and fills it with its own list for the
@@ -401,22 +404,22 @@ Public Class UnitConverterForm
             Case Info.Catalogue.Plane_Angle
                 Output_Scale.Items.Add(Plane_Angle.ScaleToString(Plane_Angle.Scale.Second_of_Arc))
                 Output_Scale.Items.Add(Plane_Angle.ScaleToString(Plane_Angle.Scale.Minute_Of_Arc))
-                Output_Scale.Items.Add(Plane_Angle.ScaleToString(Plane_Angle.Scale.Milliradian))
                 Output_Scale.Items.Add(Plane_Angle.ScaleToString(Plane_Angle.Scale.Degree))
                 Output_Scale.Items.Add(Plane_Angle.ScaleToString(Plane_Angle.Scale.Gradian))
                 Output_Scale.Items.Add(Plane_Angle.ScaleToString(Plane_Angle.Scale.Radian))
+                Output_Scale.Items.Add(Plane_Angle.ScaleToString(Plane_Angle.Scale.Milliradian))
             Case Info.Catalogue.Pressure
-                Output_Scale.Items.Add(Pressure.ScaleToString(Pressure.Scale.Pascal))
-                Output_Scale.Items.Add(Pressure.ScaleToString(Pressure.Scale.Torr))
-                Output_Scale.Items.Add(Pressure.ScaleToString(Pressure.Scale.Pound_per_SquareInch))
                 Output_Scale.Items.Add(Pressure.ScaleToString(Pressure.Scale.Bar))
+                Output_Scale.Items.Add(Pressure.ScaleToString(Pressure.Scale.Pascal))
+                Output_Scale.Items.Add(Pressure.ScaleToString(Pressure.Scale.Pound_per_SquareInch))
                 Output_Scale.Items.Add(Pressure.ScaleToString(Pressure.Scale.Standard_Atmosphere))
+                Output_Scale.Items.Add(Pressure.ScaleToString(Pressure.Scale.Torr))
             Case Info.Catalogue.Speed
+                Output_Scale.Items.Add(Speed.ScaleToString(Speed.Scale.Miles_per_Hour))
+                Output_Scale.Items.Add(Speed.ScaleToString(Speed.Scale.Meter_per_Second))
                 Output_Scale.Items.Add(Speed.ScaleToString(Speed.Scale.Foot_per_Second))
                 Output_Scale.Items.Add(Speed.ScaleToString(Speed.Scale.Kilometer_per_Hour))
-                Output_Scale.Items.Add(Speed.ScaleToString(Speed.Scale.Miles_per_Hour))
                 Output_Scale.Items.Add(Speed.ScaleToString(Speed.Scale.Knot))
-                Output_Scale.Items.Add(Speed.ScaleToString(Speed.Scale.Meter_per_Second))
             Case Info.Catalogue.Temperature
                 Output_Scale.Items.Add(Temperature.ScaleToString(Temperature.Scale.Celsius))
                 Output_Scale.Items.Add(Temperature.ScaleToString(Temperature.Scale.Fahrenheit))
@@ -436,6 +439,9 @@ Public Class UnitConverterForm
                 Output_Scale.Items.Add(Time.ScaleToString(Time.Scale.Century))
             Case Info.Catalogue.Volume
                 Dim scale As Volume.Scale = Input_Scale.SelectedIndex
+                For Each Unit As Volume.Scale In [Enum].GetValues(GetType(Volume.Scale))
+                    Output_Scale.Items.Add(Volume.ScaleToString(Unit))
+                Next
         End Select
         ' System.Math is written out in full because Math in this namespace binds to the type that
         ' holds UnitConverter (see Input_Decimals_ValueChanged), which would hide

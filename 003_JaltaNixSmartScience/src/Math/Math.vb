@@ -40,7 +40,7 @@ Public Class UnitConverter
                 If UnitOut > AlowMax Then UnitOut = AlowMax
                 Result = SmartScience.Area.Convert(Value, UnitIn, UnitOut, Decimals)
             Case Info.Catalogue.Data_Transfert_Rate
-                AlowMax = 7
+                AlowMax = 12
                 If UnitIn > AlowMax Then UnitIn = AlowMax
                 If UnitOut > AlowMax Then UnitOut = AlowMax
                 Result = SmartScience.Data_Transfert_Rate.Convert(Value, UnitIn, UnitOut, Decimals)
@@ -55,7 +55,7 @@ Public Class UnitConverter
                 If UnitOut > AlowMax Then UnitOut = AlowMax
                 Result = SmartScience.Energy.Convert(Value, UnitIn, UnitOut, Decimals)
             Case Info.Catalogue.Frequency
-                AlowMax = 4
+                AlowMax = 3
                 If UnitIn > AlowMax Then UnitIn = AlowMax
                 If UnitOut > AlowMax Then UnitOut = AlowMax
                 Result = SmartScience.Frequency.Convert(Value, UnitIn, UnitOut, Decimals)
