@@ -19,6 +19,14 @@ Public Class ConverterTests
     <InlineData(Catalogue.Temperature, 100UL, Temperature.Scale.Celsius, Temperature.Scale.Fahrenheit, 212.0, "212 Fahrenheit")>
     <InlineData(Catalogue.Time, 120UL, Time.Scale.Minute, Time.Scale.Hour, 2.0, "2 Hour")>
     <InlineData(Catalogue.Volume, 10UL, Volume.Scale.US_Liquid_Gallon, Volume.Scale.Liter, 37.85, "37.85 Liter")>
+    <InlineData(Catalogue.Area, 10UL, Area.Scale.yard, Area.Scale.foot, 90.0, "90 square foot")>
+    <InlineData(Catalogue.Data_Transfert_Rate, 1000UL, Data_Transfert_Rate.Scale.Gibibit, Data_Transfert_Rate.Scale.Terabit, 1.07, "1.07 Terabit per second")>
+    <InlineData(Catalogue.Energy, 1UL, Energy.Scale.kilowatt_hour, Energy.Scale.KiloJoule, 3600.0, "3600 KiloJoule")>
+    <InlineData(Catalogue.Fuel_Economy, 20UL, Fuel_Economy.Scale.Kilometer_per_Litre, Fuel_Economy.Scale.Litre_per_100_kilometres, 5.0, "5 Litre per 100 kilometers")>
+    <InlineData(Catalogue.Plane_Angle, 2UL, Plane_Angle.Scale.Radian, Plane_Angle.Scale.Milliradian, 2000.0, "2000 Milliradian")>
+    <InlineData(Catalogue.Speed, 10UL, Speed.Scale.Knot, Speed.Scale.Kilometer_per_Hour, 18.52, "18.52 Kilometer per hour")>
+    <InlineData(Catalogue.Time, 2UL, Time.Scale.Hour, Time.Scale.Minute, 120.0, "120 Minute")>
+    <InlineData(Catalogue.Volume, 10UL, Volume.Scale.Liter, Volume.Scale.US_Liquid_Gallon, 2.64, "2.64 US Liquid Gallon")>
     <InlineData(Catalogue.Temperature, 100UL, 0, 9, 373.15, "373.15 Kelvin")>
     <InlineData(Catalogue.Frequency, 1000000000UL, 0, 9, 1.0, "1 Gigahertz")>
     <InlineData(Catalogue.Data_Transfert_Rate, 8000000000000UL, 0, 99, 1.0, "1 Terabyte per second")>
@@ -31,6 +39,8 @@ Public Class ConverterTests
     <Fact>
     Public Sub DetectScaleLabelsWithoutConverting()
         Assert.Equal("2000 square meter", Area.DetectScale(2000).Display)
+        Assert.Equal("2000 Ounce", Mass.DetectScale(2000).Display)
+        Assert.Equal("2000 Gradian", Plane_Angle.DetectScale(2000).Display)
         ' Sizes past the last Scale member: Temperature prints them as digits, Pressure as nothing.
         Assert.Equal("2000 3", Temperature.DetectScale(2000).Display)
         Assert.Equal("2000000000 ", Pressure.DetectScale(2000000000).Display)

@@ -73,12 +73,31 @@ Public Class Area
                 ElseIf UnitOut = Scale.mile Then
                     result.Value = Value / 27880000
                 End If
+                'yard -> (***) | YARD -> ***
+            ElseIf UnitIn = Scale.yard Then
+                If UnitOut = Scale.inch Then
+                    result.Value = Value * 1296
+                ElseIf UnitOut = Scale.foot Then
+                    result.Value = Value * 9
+                ElseIf UnitOut = Scale.meter Then
+                    result.Value = Value / 1.196
+                ElseIf UnitOut = Scale.acre Then
+                    result.Value = Value / 4840
+                ElseIf UnitOut = Scale.hectare Then
+                    result.Value = Value / 11960
+                ElseIf UnitOut = Scale.kilometer Then
+                    result.Value = Value / 1196000
+                ElseIf UnitOut = Scale.mile Then
+                    result.Value = Value / 3098000
+                End If
                 'meter -> (***) | METER -> ***
             ElseIf UnitIn = Scale.meter Then
                 If UnitOut = Scale.inch Then
                     result.Value = Value * 1550
                 ElseIf UnitOut = Scale.foot Then
                     result.Value = Value * 10.764
+                ElseIf UnitOut = Scale.yard Then
+                    result.Value = Value * 1.196
                 ElseIf UnitOut = Scale.acre Then
                     result.Value = Value / 4047
                 ElseIf UnitOut = Scale.hectare Then

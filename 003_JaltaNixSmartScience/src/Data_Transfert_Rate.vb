@@ -312,7 +312,7 @@ Public Class Data_Transfert_Rate
                         Case Scale.Gigabyte
                             Out.Value = Value / 7.451
                         Case Scale.Terabit
-                            Out.Value = Value / 1000
+                            Out.Value = Value / 931
                         Case Scale.Tebibit
                             Out.Value = Value / 1024
                         Case Scale.Terabyte

@@ -65,13 +65,13 @@ Public Class Energy
                         ' maximum of about 1.8e19 caps this result near 2.95.
                         Case Scale.Joule : ConversionResult.Value = Value / 6.242E+18
                         Case Scale.Foot_pound : ConversionResult.Value = Value / 8.462E+18
-                        Case Scale.GramCalorie : ConversionResult.Value = Value / 9.223E+18
-                        Case Scale.KiloJoule : ConversionResult.Value = Value / 9.223E+18
-                        Case Scale.BritishThermalUnit : ConversionResult.Value = Value / 9.223E+18
+                        Case Scale.GramCalorie : ConversionResult.Value = Value / 2.611E+19
+                        Case Scale.KiloJoule : ConversionResult.Value = Value / 6.242E+21
+                        Case Scale.BritishThermalUnit : ConversionResult.Value = Value / 6.585E+21
                         Case Scale.Watt_hour : ConversionResult.Value = Value / 2.24712E+22
-                        Case Scale.KiloCalorie : ConversionResult.Value = Value / 9.223E+18
-                        Case Scale.kilowatt_hour : ConversionResult.Value = Value / 9.223E+18
-                        Case Scale.USTherm : ConversionResult.Value = Value / 9.223E+18
+                        Case Scale.KiloCalorie : ConversionResult.Value = Value / 2.611E+22
+                        Case Scale.kilowatt_hour : ConversionResult.Value = Value / 2.24712E+25
+                        Case Scale.USTherm : ConversionResult.Value = Value / 6.585E+26
                     End Select
 
                 Case Scale.Joule
@@ -105,7 +105,7 @@ Public Class Energy
 
                 Case Scale.GramCalorie
                     Select Case UnitOut
-                        Case Scale.Electronvolt : ConversionResult.Value = Value / 1.0842459069717E-19
+                        Case Scale.Electronvolt : ConversionResult.Value = Value / 3.82995021064726E-20
                         Case Scale.Joule : ConversionResult.Value = Value / 0.239005736137667
                         Case Scale.Foot_pound : ConversionResult.Value = Value / 0.324044069993519
                         Case Scale.KiloJoule : ConversionResult.Value = Value / 239
@@ -118,20 +118,20 @@ Public Class Energy
 
                 Case Scale.KiloJoule
                     Select Case UnitOut
-                        Case Scale.Electronvolt : ConversionResult.Value = Value / 1.0842459069717E-19
+                        Case Scale.Electronvolt : ConversionResult.Value = Value / 1.60205062479974E-22
                         Case Scale.Joule : ConversionResult.Value = Value / 0.001
                         Case Scale.Foot_pound : ConversionResult.Value = Value / 0.0013550135501355
                         Case Scale.GramCalorie : ConversionResult.Value = Value / 0.00418410041841004
                         Case Scale.BritishThermalUnit : ConversionResult.Value = Value / 1.055
                         Case Scale.Watt_hour : ConversionResult.Value = Value / 3.6
                         Case Scale.KiloCalorie : ConversionResult.Value = Value / 4.184
-                        Case Scale.kilowatt_hour : ConversionResult.Value = Value / 860
+                        Case Scale.kilowatt_hour : ConversionResult.Value = Value / 3600
                         Case Scale.USTherm : ConversionResult.Value = Value / 105480
                     End Select
 
                 Case Scale.BritishThermalUnit
                     Select Case UnitOut
-                        Case Scale.Electronvolt : ConversionResult.Value = Value / 1.0842459069717E-19
+                        Case Scale.Electronvolt : ConversionResult.Value = Value / 1.51860288534548E-22
                         Case Scale.Joule : ConversionResult.Value = Value / 0.000947867298578199
                         Case Scale.Foot_pound : ConversionResult.Value = Value / 0.0012853470437018
                         Case Scale.GramCalorie : ConversionResult.Value = Value / 0.00396825396825397
@@ -144,7 +144,7 @@ Public Class Energy
 
                 Case Scale.Watt_hour
                     Select Case UnitOut
-                        Case Scale.Electronvolt : ConversionResult.Value = Value / 4.45014062444373E-26
+                        Case Scale.Electronvolt : ConversionResult.Value = Value / 4.45014062444373E-23
                         Case Scale.Joule : ConversionResult.Value = Value / 0.000277777777777778
                         Case Scale.Foot_pound : ConversionResult.Value = Value / 0.000376647834274953
                         Case Scale.GramCalorie : ConversionResult.Value = Value / 0.00116279069767442
@@ -157,7 +157,7 @@ Public Class Energy
 
                 Case Scale.KiloCalorie
                     Select Case UnitOut
-                        Case Scale.Electronvolt : ConversionResult.Value = Value / 1.0842459069717E-19
+                        Case Scale.Electronvolt : ConversionResult.Value = Value / 3.82995021064726E-23
                         Case Scale.Joule : ConversionResult.Value = Value / 0.000239005736137667
                         Case Scale.Foot_pound : ConversionResult.Value = Value / 0.000324044069993519
                         Case Scale.GramCalorie : ConversionResult.Value = Value / 0.001
@@ -170,11 +170,11 @@ Public Class Energy
 
                 Case Scale.kilowatt_hour
                     Select Case UnitOut
-                        Case Scale.Electronvolt : ConversionResult.Value = Value / 1.0842459069717E-19
+                        Case Scale.Electronvolt : ConversionResult.Value = Value / 4.45014062444373E-26
                         Case Scale.Joule : ConversionResult.Value = Value / 2.77777777777778E-07
                         Case Scale.Foot_pound : ConversionResult.Value = Value / 0.000000376647834274953
                         Case Scale.GramCalorie : ConversionResult.Value = Value / 0.00000116222174958538
-                        Case Scale.KiloJoule : ConversionResult.Value = Value / 0.00116279069767442
+                        Case Scale.KiloJoule : ConversionResult.Value = Value / 0.000277777777777778
                         Case Scale.BritishThermalUnit : ConversionResult.Value = Value / 0.000293083235638921
                         Case Scale.Watt_hour : ConversionResult.Value = Value / 0.001
                         Case Scale.KiloCalorie : ConversionResult.Value = Value / 0.00116279069767442
@@ -183,7 +183,7 @@ Public Class Energy
 
                 Case Scale.USTherm
                     Select Case UnitOut
-                        Case Scale.Electronvolt : ConversionResult.Value = Value / 1.0842459069717E-19
+                        Case Scale.Electronvolt : ConversionResult.Value = Value / 1.51860288534548E-27
                         Case Scale.Joule : ConversionResult.Value = Value / 0.00000000947867298578199
                         Case Scale.Foot_pound : ConversionResult.Value = Value / 0.000000012853470437018
                         Case Scale.GramCalorie : ConversionResult.Value = Value / 0.0000000396667988893296

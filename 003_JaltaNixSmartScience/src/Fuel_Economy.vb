@@ -42,31 +42,31 @@ Public Class Fuel_Economy
                 Case Scale.Imperial_Miles_per_Gallon
                     Select Case UnitOut
                         Case Scale.US_Miles_per_Gallon : ConversionResult.Value = Value / 1.201
-                        Case Scale.Kilometer_per_Litre : ConversionResult.Value = Value / 0.353982300884956
-                        Case Scale.Litre_per_100_kilometres : ConversionResult.Value = Value / 282.481
+                        Case Scale.Kilometer_per_Litre : ConversionResult.Value = Value * 0.353982300884956
+                        Case Scale.Litre_per_100_kilometres : ConversionResult.Value = 282.481 / Value
                     End Select
 
                 Case Scale.US_Miles_per_Gallon
                     Select Case UnitOut
-                        Case Scale.Imperial_Miles_per_Gallon : ConversionResult.Value = Value * 0.832639467110741
+                        Case Scale.Imperial_Miles_per_Gallon : ConversionResult.Value = Value / 0.832639467110741
                         Case Scale.Kilometer_per_Litre : ConversionResult.Value = Value / 2.352
                         ' Example: 47 US mpg / 2.352 is about 19.983, which shows as 19.98
                         ' Kilometer per Litre at the default rounding.
-                        Case Scale.Litre_per_100_kilometres : ConversionResult.Value = Value / 235.215
+                        Case Scale.Litre_per_100_kilometres : ConversionResult.Value = 235.215 / Value
                     End Select
 
                 Case Scale.Kilometer_per_Litre
                     Select Case UnitOut
-                        Case Scale.Imperial_Miles_per_Gallon : ConversionResult.Value = Value * 0.353982300884956
-                        Case Scale.US_Miles_per_Gallon : ConversionResult.Value = Value * 0.353982300884956
-                        Case Scale.Litre_per_100_kilometres : ConversionResult.Value = Value / 100
+                        Case Scale.Imperial_Miles_per_Gallon : ConversionResult.Value = Value / 0.353982300884956
+                        Case Scale.US_Miles_per_Gallon : ConversionResult.Value = Value * 2.352
+                        Case Scale.Litre_per_100_kilometres : ConversionResult.Value = 100 / Value
                     End Select
 
                 Case Scale.Litre_per_100_kilometres
                     Select Case UnitOut
-                        Case Scale.Imperial_Miles_per_Gallon : ConversionResult.Value = Value * 0.00354006110145461
-                        Case Scale.US_Miles_per_Gallon : ConversionResult.Value = Value * 0.0042514295431839
-                        Case Scale.Kilometer_per_Litre : ConversionResult.Value = (Value * 100)
+                        Case Scale.Imperial_Miles_per_Gallon : ConversionResult.Value = 282.481 / Value
+                        Case Scale.US_Miles_per_Gallon : ConversionResult.Value = 235.215 / Value
+                        Case Scale.Kilometer_per_Litre : ConversionResult.Value = (100 / Value)
                     End Select
 
             End Select

@@ -366,22 +366,22 @@ Public Class Mass
         Dim result As New JaltaNix.SmartTests.ResultOutput With {.Value = System.Math.Round(Value, 2)}
         ' These band limits repeat the numbers of the shared Range fields above as literals.
         ' Changing a range means changing both places.
-        Select Case Value
+        Select Case True
             Case Value <= 143
                 ' Size gets a raw index from 0 to 7. ScaleToString then reads that index as a
                 ' Scale member in declaration order.
                 result.Size = 0
-            Case Value >= 144 Or Value <= 1295
+            Case Value >= 144 And Value <= 1295
                 result.Size = 1
-            Case Value >= 1296 Or Value <= 1549
+            Case Value >= 1296 And Value <= 1549
                 result.Size = 2
-            Case Value >= 1550 Or Value <= 6272638
+            Case Value >= 1550 And Value <= 6272638
                 result.Size = 3
-            Case Value >= 6272639 Or Value <= 15500028
+            Case Value >= 6272639 And Value <= 15500028
                 result.Size = 4
-            Case Value >= 15500029 Or Value <= 1550002975
+            Case Value >= 15500029 And Value <= 1550002975
                 result.Size = 5
-            Case Value >= 1550002976 Or Value <= 4014489277
+            Case Value >= 1550002976 And Value <= 4014489277
                 result.Size = 6
             Case Value >= 4014489278
                 result.Size = 7

@@ -153,13 +153,13 @@ Public Class Plane_Angle
                 Case Scale.Milliradian
                     Select Case UnitOut
                         Case Scale.Degree
-                            result.Value = Value * (0.18 * Info.Pie()) 'Milliradian to Degree
-                        Case Scale.Milliradian
-                            result.Value = Value * (2.0E-01 * Info.Pie())
+                            result.Value = Value * (0.18 / Info.Pie()) 'Milliradian to Degree
+                        Case Scale.Gradian
+                            result.Value = Value * (2.0E-01 / Info.Pie())
                         Case Scale.Minute_Of_Arc
                             result.Value = Value * 10800 / (1.0E+03 * Info.Pie()) 'Milliradian to Minute of Arc
                         Case Scale.Second_of_Arc
-                            result.Value = Value * 648000 / (1.0E+02 * Info.Pie()) 'Milliradian to Second of Arc
+                            result.Value = Value * 648000 / (1.0E+03 * Info.Pie()) 'Milliradian to Second of Arc
                         Case Scale.Radian
                             ' There are 1000 milliradians in a radian, so 2500 gives 2.5.
                             result.Value = Value / 1.0E+03 'Milliradian to Radian
@@ -185,9 +185,9 @@ Public Class Plane_Angle
                         Case Scale.Degree
                             result.Value = Value * 180 / Info.Pie()     'Radian to Degree
                         Case Scale.Gradian
-                            result.Value = Value * 200    'Radian to Gradian
+                            result.Value = Value * 200 / Info.Pie()    'Radian to Gradian
                         Case Scale.Milliradian
-                            result.Value = Value / 1.0E+03   'Radian to Milliradian
+                            result.Value = Value * 1.0E+03   'Radian to Milliradian
                         Case Scale.Second_of_Arc
                             result.Value = Value * 648000 / Info.Pie()   'Radian to Second_of_Arc
                         Case Scale.Minute_Of_Arc
@@ -221,20 +221,20 @@ Public Class Plane_Angle
         Dim result As New JaltaNix.SmartTests.ResultOutput With {.Value = System.Math.Round(Value, 2)}
         ' These are the same literal band limits used by Mass.DetectScale. This method does not
         ' read the Range fields of this class.
-        Select Case Value
+        Select Case True
             Case Value <= 143
                 result.Size = 0
-            Case Value >= 144 Or Value <= 1295
+            Case Value >= 144 And Value <= 1295
                 result.Size = 1
-            Case Value >= 1296 Or Value <= 1549
+            Case Value >= 1296 And Value <= 1549
                 result.Size = 2
-            Case Value >= 1550 Or Value <= 6272638
+            Case Value >= 1550 And Value <= 6272638
                 result.Size = 3
-            Case Value >= 6272639 Or Value <= 15500028
+            Case Value >= 6272639 And Value <= 15500028
                 result.Size = 4
-            Case Value >= 15500029 Or Value <= 1550002975
+            Case Value >= 15500029 And Value <= 1550002975
                 result.Size = 5
-            Case Value >= 1550002976 Or Value <= 4014489277
+            Case Value >= 1550002976 And Value <= 4014489277
                 result.Size = 6
             Case Value >= 4014489278
                 result.Size = 7

@@ -80,6 +80,17 @@ Public Class Speed
                         Case Scale.Knot
                             result.Value = Value / 1.852
                     End Select
+                Case Scale.Knot
+                    Select Case UnitOut
+                        Case Scale.Meter_per_Second
+                            result.Value = Value / 1.94384
+                        Case Scale.Miles_per_Hour
+                            result.Value = Value * 1.151
+                        Case Scale.Foot_per_Second
+                            result.Value = Value * 1.688
+                        Case Scale.Kilometer_per_Hour
+                            result.Value = Value * 1.852
+                    End Select
             End Select
         End If
 

@@ -148,6 +148,42 @@ Public Class Time
 
                 End If
 
+            ElseIf UnitIn = Scale.Millisecond Then
+                If UnitOut = Scale.Nanosecond Then
+                    roTmp.Value = Value * 1000000.0
+
+                ElseIf UnitOut = Scale.Microsecond Then
+                    roTmp.Value = Value * 1000
+
+                ElseIf UnitOut = Scale.Second Then
+                    roTmp.Value = Value / 1000.0
+
+                ElseIf UnitOut = Scale.Minute Then
+                    roTmp.Value = Value / 60000.0
+
+                ElseIf UnitOut = Scale.Hour Then
+                    roTmp.Value = Value / 3600000.0
+
+                ElseIf UnitOut = Scale.Day Then
+                    roTmp.Value = Value / 86400000.0
+
+                ElseIf UnitOut = Scale.Week Then
+                    roTmp.Value = Value / 604800000.0
+
+                ElseIf UnitOut = Scale.Month Then
+                    roTmp.Value = Value / 2628000000.0
+
+                ElseIf UnitOut = Scale.Year Then
+                    roTmp.Value = Value / 31540000000.0
+
+                ElseIf UnitOut = Scale.Decade Then
+                    roTmp.Value = Value / 315400000000.0
+
+                ElseIf UnitOut = Scale.Century Then
+                    roTmp.Value = Value / 3154000000000.0
+
+                End If
+
             ElseIf UnitIn = Scale.Second Then
                 If UnitOut = Scale.Nanosecond Then
                     roTmp.Value = Value * 1000000000.0
@@ -221,6 +257,42 @@ Public Class Time
 
                 ElseIf UnitOut = Scale.Century Then
                     roTmp.Value = Value / 52560000
+
+                End If
+
+            ElseIf UnitIn = Scale.Hour Then
+                If UnitOut = Scale.Nanosecond Then
+                    roTmp.Value = Value * 3600000000000.0
+
+                ElseIf UnitOut = Scale.Microsecond Then
+                    roTmp.Value = Value * 3600000000.0
+
+                ElseIf UnitOut = Scale.Millisecond Then
+                    roTmp.Value = Value * 3600000.0
+
+                ElseIf UnitOut = Scale.Second Then
+                    roTmp.Value = Value * 3600
+
+                ElseIf UnitOut = Scale.Minute Then
+                    roTmp.Value = Value * 60
+
+                ElseIf UnitOut = Scale.Day Then
+                    roTmp.Value = Value / 24.0
+
+                ElseIf UnitOut = Scale.Week Then
+                    roTmp.Value = Value / 168.0
+
+                ElseIf UnitOut = Scale.Month Then
+                    roTmp.Value = Value / 730.0
+
+                ElseIf UnitOut = Scale.Year Then
+                    roTmp.Value = Value / 8760.0
+
+                ElseIf UnitOut = Scale.Decade Then
+                    roTmp.Value = Value / 87600.0
+
+                ElseIf UnitOut = Scale.Century Then
+                    roTmp.Value = Value / 876000.0
 
                 End If
 

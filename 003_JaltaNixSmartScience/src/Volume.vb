@@ -132,7 +132,7 @@ Public Class Volume
                         Case Scale.Imperial_Cup
                             Res.Value = CType(Value * 3.331, Double)
                         Case Scale.Fluid_Ounce
-                            Res.Value = CType(Value * 33.307, Double)
+                            Res.Value = CType(Value * 32, Double)
                         Case Scale.Imperial_Tablespoon
                             Res.Value = CType(Value * 53.291, Double)
                         Case Scale.Imperial_Teaspoon
@@ -203,9 +203,9 @@ Public Class Volume
                         Case Scale.Imperial_Quart
                             Res.Value = CType(Value / 4.736, Double)
                         Case Scale.Imperial_Pint
-                            Res.Value = CType(Value / 1.201, Double)
-                        Case Scale.Imperial_Cup
                             Res.Value = CType(Value / 2.368, Double)
+                        Case Scale.Imperial_Cup
+                            Res.Value = CType(Value / 1.184, Double)
                         Case Scale.Fluid_Ounce
                             Res.Value = CType(Value * 8.115, Double)
                         Case Scale.Imperial_Tablespoon
@@ -244,7 +244,7 @@ Public Class Volume
                         Case Scale.Imperial_Cup
                             Res.Value = CType(Value / 19.215, Double)
                         Case Scale.Fluid_Ounce
-                            Res.Value = CType(Value / 1.922, Double)
+                            Res.Value = CType(Value / 2, Double)
                         Case Scale.Imperial_Tablespoon
                             Res.Value = CType(Value / 1.201, Double)
                         Case Scale.Imperial_Teaspoon
@@ -256,10 +256,47 @@ Public Class Volume
                         Case Scale.US_Teaspoon
                             Res.Value = CType(Value * 3, Double)
                     End Select
+                Case Scale.US_Teaspoon
+                    Select Case UnitOut
+                        Case Scale.US_Liquid_Gallon
+                            Res.Value = CType(Value / 768, Double)
+                        Case Scale.Milliliter
+                            Res.Value = CType(Value * 4.929, Double)
+                        Case Scale.US_Liquid_Quart
+                            Res.Value = CType(Value / 192, Double)
+                        Case Scale.US_Liquid_Pint
+                            Res.Value = CType(Value / 96, Double)
+                        Case Scale.US_Legal_Cup
+                            Res.Value = CType(Value / 48.692, Double)
+                        Case Scale.Fluid_Ounce
+                            Res.Value = CType(Value / 6, Double)
+                        Case Scale.US_Tablespoon
+                            Res.Value = CType(Value / 3, Double)
+                        Case Scale.Cubic_Meter
+                            Res.Value = CType(Value / 202884, Double)
+                        Case Scale.Liter
+                            Res.Value = CType(Value / 203, Double)
+                        Case Scale.Imperial_Gallon
+                            Res.Value = CType(Value / 922, Double)
+                        Case Scale.Imperial_Quart
+                            Res.Value = CType(Value / 230.58, Double)
+                        Case Scale.Imperial_Pint
+                            Res.Value = CType(Value / 115.29, Double)
+                        Case Scale.Imperial_Cup
+                            Res.Value = CType(Value / 57.6456, Double)
+                        Case Scale.Imperial_Tablespoon
+                            Res.Value = CType(Value / 3.603, Double)
+                        Case Scale.Imperial_Teaspoon
+                            Res.Value = CType(Value / 1.201, Double)
+                        Case Scale.Cubic_Foot
+                            Res.Value = CType(Value / 5745, Double)
+                        Case Scale.Cubic_Inch
+                            Res.Value = CType(Value / 3.325, Double)
+                    End Select
                 Case Scale.Cubic_Meter
                     Select Case UnitOut
                         Case Scale.US_Liquid_Gallon
-                            Res.Value = CType(Value * 256, Double)
+                            Res.Value = CType(Value * 264, Double)
                         Case Scale.US_Liquid_Quart
                             Res.Value = CType(Value * 1057, Double)
                         Case Scale.US_Liquid_Pint
@@ -294,26 +331,26 @@ Public Class Volume
                         Case Scale.Cubic_Inch
                             Res.Value = CType(Value * 61024, Double)
                         Case Scale.US_Teaspoon
-                            Res.Value = CType(Value / 1000, Double)
+                            Res.Value = CType(Value * 202884, Double)
                     End Select
                 Case Scale.Liter
                     Select Case UnitOut
                         Case Scale.US_Liquid_Gallon
-                            Res.Value = CType(Value / 128, Double)
+                            Res.Value = CType(Value / 3.785, Double)
                         Case Scale.US_Liquid_Quart
-                            Res.Value = CType(Value / 32, Double)
+                            Res.Value = CType(Value * 1.057, Double)
                         Case Scale.US_Liquid_Pint
-                            Res.Value = CType(Value / 16, Double)
+                            Res.Value = CType(Value * 2.113, Double)
                         Case Scale.US_Tablespoon
-                            Res.Value = CType(Value * 2, Double)
+                            Res.Value = CType(Value * 67.628, Double)
                         Case Scale.US_Legal_Cup
-                            Res.Value = CType(Value / 8.115, Double)
+                            Res.Value = CType(Value * 4.167, Double)
                         Case Scale.Fluid_Ounce
-                            Res.Value = CType(Value / 33.814, Double)
+                            Res.Value = CType(Value * 33.814, Double)
                         Case Scale.Milliliter
-                            Res.Value = CType(Value * 29.574, Double)
+                            Res.Value = CType(Value * 1000, Double)
                         Case Scale.Imperial_Gallon
-                            Res.Value = CType(Value / 154, Double)
+                            Res.Value = CType(Value / 4.546, Double)
                         Case Scale.Imperial_Quart
                             Res.Value = CType(Value / 1.137, Double)
                         Case Scale.Imperial_Pint
@@ -336,21 +373,21 @@ Public Class Volume
                 Case Scale.Fluid_Ounce
                     Select Case UnitOut
                         Case Scale.US_Liquid_Gallon
-                            Res.Value = CType(Value / 3.785, Double)
+                            Res.Value = CType(Value / 128, Double)
                         Case Scale.US_Liquid_Quart
-                            Res.Value = CType(Value / 1.057, Double)
+                            Res.Value = CType(Value / 32, Double)
                         Case Scale.US_Liquid_Pint
-                            Res.Value = CType(Value * 2.113, Double)
+                            Res.Value = CType(Value / 16, Double)
                         Case Scale.US_Tablespoon
-                            Res.Value = CType(Value * 67.628, Double)
+                            Res.Value = CType(Value * 2, Double)
                         Case Scale.US_Legal_Cup
-                            Res.Value = CType(Value * 4.167, Double)
+                            Res.Value = CType(Value / 8.115, Double)
                         Case Scale.Liter
-                            Res.Value = CType(Value * 33.814, Double)
+                            Res.Value = CType(Value / 33.814, Double)
                         Case Scale.Milliliter
-                            Res.Value = CType(Value * 1000, Double)
+                            Res.Value = CType(Value * 29.574, Double)
                         Case Scale.Imperial_Gallon
-                            Res.Value = CType(Value / 4.546, Double)
+                            Res.Value = CType(Value / 154, Double)
                         Case Scale.Imperial_Quart
                             Res.Value = CType(Value / 38.43, Double)
                         Case Scale.Imperial_Pint
@@ -364,44 +401,44 @@ Public Class Volume
                         Case Scale.Imperial_Teaspoon
                             Res.Value = CType(Value * 4.996, Double)
                         Case Scale.Cubic_Foot
-                            Res.Value = CType(Value * 958, Double)
+                            Res.Value = CType(Value / 958, Double)
                         Case Scale.Cubic_Inch
                             Res.Value = CType(Value * 1.805, Double)
                         Case Scale.US_Teaspoon
-                            Res.Value = CType(Value * 5.765, Double)
+                            Res.Value = CType(Value * 6, Double)
                     End Select
                 Case Scale.Milliliter
                     Select Case UnitOut
                         Case Scale.US_Liquid_Gallon
                             Res.Value = CType(Value / 3785, Double)
                         Case Scale.US_Liquid_Quart
-                            Res.Value = CType(Value / 1057, Double)
+                            Res.Value = CType(Value / 946, Double)
                         Case Scale.US_Liquid_Pint
-                            Res.Value = CType(Value * 2113, Double)
+                            Res.Value = CType(Value / 473, Double)
                         Case Scale.US_Tablespoon
-                            Res.Value = CType(Value * 67628, Double)
+                            Res.Value = CType(Value / 14.787, Double)
                         Case Scale.US_Legal_Cup
-                            Res.Value = CType(Value * 4167, Double)
+                            Res.Value = CType(Value / 240, Double)
                         Case Scale.Fluid_Ounce
-                            Res.Value = CType(Value * 33814, Double)
+                            Res.Value = CType(Value / 29.574, Double)
                         Case Scale.Liter
-                            Res.Value = CType(Value * 1000, Double)
+                            Res.Value = CType(Value / 1000, Double)
                         Case Scale.Imperial_Gallon
                             Res.Value = CType(Value / 4546, Double)
                         Case Scale.Imperial_Quart
-                            Res.Value = CType(Value / 3843, Double)
+                            Res.Value = CType(Value / 1137, Double)
                         Case Scale.Imperial_Pint
-                            Res.Value = CType(Value / 19215, Double)
+                            Res.Value = CType(Value / 568, Double)
                         Case Scale.Imperial_Cup
-                            Res.Value = CType(Value / 9608, Double)
+                            Res.Value = CType(Value / 284, Double)
                         Case Scale.Cubic_Meter
-                            Res.Value = CType(Value / 33814000, Double)
+                            Res.Value = CType(Value / 1000000, Double)
                         Case Scale.Imperial_Tablespoon
                             Res.Value = CType(Value / 17.758, Double)
                         Case Scale.Imperial_Teaspoon
                             Res.Value = CType(Value / 5.919, Double)
                         Case Scale.Cubic_Foot
-                            Res.Value = CType(Value * 28317, Double)
+                            Res.Value = CType(Value / 28317, Double)
                         Case Scale.Cubic_Inch
                             Res.Value = CType(Value / 16.387, Double)
                         Case Scale.US_Teaspoon
@@ -444,42 +481,79 @@ Public Class Volume
                         Case Scale.Cubic_Inch
                             Res.Value = CType(Value * 277, Double)
                     End Select
+                Case Scale.Imperial_Quart
+                    Select Case UnitOut
+                        Case Scale.US_Liquid_Gallon
+                            Res.Value = CType(Value / 3.331, Double)
+                        Case Scale.Milliliter
+                            Res.Value = CType(Value * 1137, Double)
+                        Case Scale.US_Liquid_Quart
+                            Res.Value = CType(Value * 1.201, Double)
+                        Case Scale.US_Liquid_Pint
+                            Res.Value = CType(Value * 2.402, Double)
+                        Case Scale.US_Legal_Cup
+                            Res.Value = CType(Value * 4.736, Double)
+                        Case Scale.Fluid_Ounce
+                            Res.Value = CType(Value * 38.43, Double)
+                        Case Scale.US_Tablespoon
+                            Res.Value = CType(Value * 76.861, Double)
+                        Case Scale.US_Teaspoon
+                            Res.Value = CType(Value * 230.58, Double)
+                        Case Scale.Cubic_Meter
+                            Res.Value = CType(Value / 880, Double)
+                        Case Scale.Liter
+                            Res.Value = CType(Value * 1.137, Double)
+                        Case Scale.Imperial_Gallon
+                            Res.Value = CType(Value / 4, Double)
+                        Case Scale.Imperial_Pint
+                            Res.Value = CType(Value * 2, Double)
+                        Case Scale.Imperial_Cup
+                            Res.Value = CType(Value * 4, Double)
+                        Case Scale.Imperial_Tablespoon
+                            Res.Value = CType(Value * 64, Double)
+                        Case Scale.Imperial_Teaspoon
+                            Res.Value = CType(Value * 192, Double)
+                        Case Scale.Cubic_Foot
+                            Res.Value = CType(Value / 24.915, Double)
+                        Case Scale.Cubic_Inch
+                            Res.Value = CType(Value * 69.355, Double)
+                    End Select
                 Case Scale.Imperial_Pint
                     Select Case UnitOut
                         Case Scale.US_Liquid_Gallon
-                            Res.Value = CType(Value * 1.201, Double)
+                            Res.Value = CType(Value / 6.661, Double)
                         Case Scale.US_Liquid_Quart
-                            Res.Value = CType(Value * 4.804, Double)
+                            Res.Value = CType(Value / 1.665, Double)
                         Case Scale.US_Liquid_Pint
-                            Res.Value = CType(Value * 9.608, Double)
+                            Res.Value = CType(Value * 1.201, Double)
                         Case Scale.US_Tablespoon
-                            Res.Value = CType(Value * 307, Double)
+                            Res.Value = CType(Value * 38.43, Double)
                         Case Scale.US_Teaspoon
-                            Res.Value = CType(Value * 922, Double)
+                            Res.Value = CType(Value * 115.29, Double)
                         Case Scale.US_Legal_Cup
-                            Res.Value = CType(Value * 18.942, Double)
+                            Res.Value = CType(Value * 2.368, Double)
                         Case Scale.Fluid_Ounce
-                            Res.Value = CType(Value * 154, Double)
+                            Res.Value = CType(Value * 19.215, Double)
                         Case Scale.Liter
-                            Res.Value = CType(Value * 4.546, Double)
+                            Res.Value = CType(Value / 1.76, Double)
                         Case Scale.Milliliter
-                            Res.Value = CType(Value * 4546, Double)
+                            Res.Value = CType(Value * 568, Double)
                         Case Scale.Imperial_Quart
-                            Res.Value = CType(Value * 4, Double)
+                            Res.Value = CType(Value / 2, Double)
                         Case Scale.Imperial_Pint
                             Res.Value = CType(Value * 8, Double)
                         Case Scale.Imperial_Cup
-                            Res.Value = CType(Value * 16, Double)
+                            Res.Value = CType(Value * 2, Double)
                         Case Scale.Cubic_Meter
-                            Res.Value = CType(Value / 220, Double)
+                            Res.Value = CType(Value / 1760, Double)
                         Case Scale.Imperial_Tablespoon
-                            Res.Value = CType(Value * 256, Double)
+                            Res.Value = CType(Value * 32, Double)
                         Case Scale.Imperial_Teaspoon
-                            Res.Value = CType(Value * 768, Double)
+                            Res.Value = CType(Value * 96, Double)
                         Case Scale.Cubic_Foot
-                            Res.Value = CType(Value / 6.229, Double)
+                            Res.Value = CType(Value / 49.831, Double)
                         Case Scale.Cubic_Inch
-                            Res.Value = CType(Value * 277, Double)
+                            Res.Value = CType(Value * 34.677, Double)
                         Case Scale.Imperial_Gallon
                             Res.Value = CType(Value / 8, Double)
                     End Select
@@ -496,7 +570,7 @@ Public Class Volume
                         Case Scale.US_Teaspoon
                             Res.Value = CType(Value * 57.6456, Double)
                         Case Scale.US_Legal_Cup
-                            Res.Value = CType(Value * 18.942, Double)
+                            Res.Value = CType(Value * 1.184, Double)
                         Case Scale.Fluid_Ounce
                             Res.Value = CType(Value * 9.608, Double)
                         Case Scale.Liter
@@ -519,6 +593,80 @@ Public Class Volume
                             Res.Value = CType(Value * 17.339, Double)
                         Case Scale.Imperial_Gallon
                             Res.Value = CType(Value / 16, Double)
+                    End Select
+                Case Scale.Imperial_Tablespoon
+                    Select Case UnitOut
+                        Case Scale.US_Liquid_Gallon
+                            Res.Value = CType(Value / 213, Double)
+                        Case Scale.Milliliter
+                            Res.Value = CType(Value * 17.758, Double)
+                        Case Scale.US_Liquid_Quart
+                            Res.Value = CType(Value / 53.291, Double)
+                        Case Scale.US_Liquid_Pint
+                            Res.Value = CType(Value / 26.646, Double)
+                        Case Scale.US_Legal_Cup
+                            Res.Value = CType(Value / 13.515, Double)
+                        Case Scale.Fluid_Ounce
+                            Res.Value = CType(Value / 1.665, Double)
+                        Case Scale.US_Tablespoon
+                            Res.Value = CType(Value * 1.201, Double)
+                        Case Scale.US_Teaspoon
+                            Res.Value = CType(Value * 3.603, Double)
+                        Case Scale.Cubic_Meter
+                            Res.Value = CType(Value / 56312, Double)
+                        Case Scale.Liter
+                            Res.Value = CType(Value / 56.312, Double)
+                        Case Scale.Imperial_Gallon
+                            Res.Value = CType(Value / 256, Double)
+                        Case Scale.Imperial_Quart
+                            Res.Value = CType(Value / 64, Double)
+                        Case Scale.Imperial_Pint
+                            Res.Value = CType(Value / 32, Double)
+                        Case Scale.Imperial_Cup
+                            Res.Value = CType(Value / 16, Double)
+                        Case Scale.Imperial_Teaspoon
+                            Res.Value = CType(Value * 3, Double)
+                        Case Scale.Cubic_Foot
+                            Res.Value = CType(Value / 1595, Double)
+                        Case Scale.Cubic_Inch
+                            Res.Value = CType(Value * 1.084, Double)
+                    End Select
+                Case Scale.Imperial_Teaspoon
+                    Select Case UnitOut
+                        Case Scale.US_Liquid_Gallon
+                            Res.Value = CType(Value / 639, Double)
+                        Case Scale.Milliliter
+                            Res.Value = CType(Value * 5.919, Double)
+                        Case Scale.US_Liquid_Quart
+                            Res.Value = CType(Value / 160, Double)
+                        Case Scale.US_Liquid_Pint
+                            Res.Value = CType(Value / 79.937, Double)
+                        Case Scale.US_Legal_Cup
+                            Res.Value = CType(Value / 40.545, Double)
+                        Case Scale.Fluid_Ounce
+                            Res.Value = CType(Value / 4.996, Double)
+                        Case Scale.US_Tablespoon
+                            Res.Value = CType(Value / 2.498, Double)
+                        Case Scale.US_Teaspoon
+                            Res.Value = CType(Value * 1.201, Double)
+                        Case Scale.Cubic_Meter
+                            Res.Value = CType(Value / 168936, Double)
+                        Case Scale.Liter
+                            Res.Value = CType(Value / 169, Double)
+                        Case Scale.Imperial_Gallon
+                            Res.Value = CType(Value / 768, Double)
+                        Case Scale.Imperial_Quart
+                            Res.Value = CType(Value / 192, Double)
+                        Case Scale.Imperial_Pint
+                            Res.Value = CType(Value / 96, Double)
+                        Case Scale.Imperial_Cup
+                            Res.Value = CType(Value / 48, Double)
+                        Case Scale.Imperial_Tablespoon
+                            Res.Value = CType(Value / 3, Double)
+                        Case Scale.Cubic_Foot
+                            Res.Value = CType(Value / 4784, Double)
+                        Case Scale.Cubic_Inch
+                            Res.Value = CType(Value / 2.768, Double)
                     End Select
 
                 Case Scale.Cubic_Foot
