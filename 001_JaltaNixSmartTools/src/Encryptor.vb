@@ -369,6 +369,9 @@ Public Class Encryptor
         Return result
     End Function
 
+    Private Sub Write(ByRef Text As String, ByVal Message As String)
+        Text &= Message & vbCrLf
+    End Sub
     Public Function Encrypt(ByVal File As FileInfo) As Boolean
         Write(Log, "Encryption of " & NormalPath & " by " & Environment.UserName)
         ' rename Encryptor.Name to File.Name (basename)
@@ -546,7 +549,7 @@ Public Class Encryptor
                 Me.UseEncryptedExtension = UseEncryptedExtension
                 Me.Password = Password
                 SerializeFile = Dir & "\" & Name & Extension
-                If Test_ifFileIsEncrypted(FilePath) Then
+                If Not Test_ifFileIsEncrypted(FilePath) Then
                     Can_Encrypt = True
                     Can_Decrypt = False
                 Else

@@ -219,7 +219,19 @@ Public Class WordPage
     End Sub
 
     Private Sub Btn_SendToWord_Click(sender As Object, e As EventArgs) Handles Btn_SendToWord.Click
+        ' Word opens the page as rich text, so the formatting goes with it.
+        Dim Word As Object = CreateObject("Word.Application")
+        Dim Page As String = IO.Path.Combine(IO.Path.GetTempPath, "WordPage.rtf")
+        Content.SaveFile(Page)
+        Word.Documents.Open(Page)
+        Word.Visible = True
+    End Sub
 
+    Private Sub Content_SelectionChanged(sender As Object, e As EventArgs) Handles Content.SelectionChanged
+        ' The ribbon items that act on the selection are enabled only while there is one.
+        For Each Item As DevComponents.DotNetBar.BaseItem In {buttonCut, buttonCopy, buttonFontBold, buttonFontItalic, buttonFontUnderline, buttonFontStrike, buttonTextColor, comboFont, comboFontSize}
+            Item.Enabled = Content.SelectionLength > 0
+        Next
     End Sub
 
     Private Sub Content_TextChanged(sender As Object, e As EventArgs) Handles Content.TextChanged
