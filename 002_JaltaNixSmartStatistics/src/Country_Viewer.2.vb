@@ -6,7 +6,7 @@ Partial Public Class Country_Viewer
     ''' Fills the pickers and the country list, opens a summary window of regional averages, then
     ''' builds the growth chart and six region comparison charts from one set of averages.
     ''' </summary>
-    Private Sub Country_Viewer_Load(sender As Object, e As EventArgs)
+    Private Sub Country_Viewer_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         'Load Currencies from Data Source to the COMBO Box
         Input_Currency.DataSource = [Enum].GetValues(GetType(Country.CurrencyCode))
         'Load Regions from Data Source to the COMBO Box
