@@ -2,8 +2,8 @@ Imports JaltaNix.SmartScience
 Imports JaltaNix.SmartScience.Math
 
 Public Class ConverterTests
-    ' Each row goes through UnitConverter.Convert to the measure's own Convert. The last three
-    ' rows pass a unit index above the measure's top and expect it clamped to that top unit.
+    ' Each row goes through UnitConverter.Convert to the measure's own Convert; the same unit on both sides keeps
+    ' the value. The last three rows pass a unit index above the measure's top and expect it clamped to that top unit.
     <Theory>
     <InlineData(Catalogue.Area, 100UL, Area.Scale.foot, Area.Scale.meter, 9.29, "9.29 square meter")>
     <InlineData(Catalogue.Data_Transfert_Rate, 100UL, Data_Transfert_Rate.Scale.Megabit, Data_Transfert_Rate.Scale.Megabyte, 12.5, "12.5 Megabyte per second")>
@@ -27,6 +27,8 @@ Public Class ConverterTests
     <InlineData(Catalogue.Speed, 10UL, Speed.Scale.Knot, Speed.Scale.Kilometer_per_Hour, 18.52, "18.52 Kilometer per hour")>
     <InlineData(Catalogue.Time, 2UL, Time.Scale.Hour, Time.Scale.Minute, 120.0, "120 Minute")>
     <InlineData(Catalogue.Volume, 10UL, Volume.Scale.Liter, Volume.Scale.US_Liquid_Gallon, 2.64, "2.64 US Liquid Gallon")>
+    <InlineData(Catalogue.Area, 5UL, Area.Scale.inch, Area.Scale.inch, 5.0, "5 square inch")>
+    <InlineData(Catalogue.Volume, 5UL, Volume.Scale.Liter, Volume.Scale.Liter, 5.0, "5 Liter")>
     <InlineData(Catalogue.Temperature, 100UL, 0, 9, 373.15, "373.15 Kelvin")>
     <InlineData(Catalogue.Frequency, 1000000000UL, 0, 9, 1.0, "1 Gigahertz")>
     <InlineData(Catalogue.Data_Transfert_Rate, 8000000000000UL, 0, 99, 1.0, "1 Terabyte per second")>

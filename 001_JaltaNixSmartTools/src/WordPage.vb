@@ -227,7 +227,7 @@ Public Class WordPage
         Word.Visible = True
     End Sub
 
-    Private Sub Content_SelectionChanged(sender As Object, e As EventArgs) Handles Content.SelectionChanged
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         ' The ribbon items that act on the selection are enabled only while there is one.
         For Each Item As DevComponents.DotNetBar.BaseItem In {buttonCut, buttonCopy, buttonFontBold, buttonFontItalic, buttonFontUnderline, buttonFontStrike, buttonTextColor, comboFont, comboFontSize}
             Item.Enabled = Content.SelectionLength > 0

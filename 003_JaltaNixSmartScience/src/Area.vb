@@ -32,7 +32,7 @@ Public Class Area
 
         Dim result As New SmartTests.ResultOutput With {.Display = "", .Size = UnitOut, .Value = 0}
         If UnitIn = UnitOut Then
-            'Donothing
+            result.Value = Value
         Else
 
             'inch -> (***) | INCH -> ***

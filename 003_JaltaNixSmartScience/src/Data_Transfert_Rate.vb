@@ -430,6 +430,8 @@ Public Class Data_Transfert_Rate
                             Out.Value = Value * 7.276
                     End Select
             End Select
+        Else
+            Out.Value = Value
         End If
         Out.Size = UnitOut
         ' Rounding happens before Display is built, so the text shows the rounded number.

@@ -54,6 +54,7 @@ Public Class Energy
         Dim ConversionResult As New ResultOutput With {.Display = "", .Size = UnitOut, .Value = 0}
 
         If UnitIn = UnitOut Then
+            ConversionResult.Value = Value
         Else
 
             ' Only the UnitIn/UnitOut pairs listed here assign Value. A Scale cast from an integer

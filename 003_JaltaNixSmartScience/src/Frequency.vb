@@ -35,6 +35,7 @@ Public Class Frequency
         Dim ConversionResult As New ResultOutput With {.Display = "", .Size = UnitOut, .Value = 0}
 
         If UnitIn = UnitOut Then
+            ConversionResult.Value = Value
         Else
 
             Select Case UnitIn

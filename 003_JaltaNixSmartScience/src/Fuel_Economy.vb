@@ -36,6 +36,7 @@ Public Class Fuel_Economy
         Dim ConversionResult As New ResultOutput With {.Display = "", .Size = UnitOut, .Value = 0}
 
         If UnitIn = UnitOut Then
+            ConversionResult.Value = Value
         Else
 
             Select Case UnitIn

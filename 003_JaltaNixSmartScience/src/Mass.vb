@@ -100,7 +100,7 @@ Public Class Mass
             }
 
         If UnitIn = UnitOut Then
-            'Both object already is the same unit
+            result.Value = Value
         Else
 
             ' The outer Select picks the source unit and the inner Select picks the target unit.

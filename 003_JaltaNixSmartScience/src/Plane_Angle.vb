@@ -92,7 +92,7 @@ Public Class Plane_Angle
             .Value = 0}
 
         If UnitIn = UnitOut Then
-            'Both object already is the same unit
+            result.Value = Value
         Else
 
             Select Case UnitIn

@@ -66,6 +66,7 @@ Public Class Time
         End With
 
         If UnitIn = UnitOut Then
+            roTmp.Value = Value
         Else
 
             ' Each divisor or factor is the length of one unit measured in the other. Example: 1

@@ -744,6 +744,8 @@ Public Class Volume
                             Res.Value = CType(Value / 1728, Double)
                     End Select
             End Select
+        Else
+            Res.Value = Value
         End If
         ' Size is assigned here again so Display is always built from UnitOut, whichever branch
         ' ran above.
