@@ -1,13 +1,11 @@
 Imports System.IO
 Imports JaltaNix.SmartTools
 
-' Encryptor keeps its records under Encryptor.Dir, a "C:\..." path that Mono takes as relative: the tests change
-' the working folder, so they run alone.
-<CollectionDefinition("Working folder", DisableParallelization:=True)>
-Public Class WorkingFolderCollection
-End Class
+' The tests run one at a time: Mono's Windows Forms crashes when several threads drive forms at once, and the tests
+' of Encryptor, VirtualDocument and Style change the working folder (their Dir constants are "C:\..." paths that Mono
+' takes as relative).
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
-<Collection("Working folder")>
 Public Class EncryptorTests
     ' Under Mono, Directory.CreateDirectory makes a relative "C:\..." folder literally (backslashes in its name) while
     ' files and searches map "\" to "/"; Directory.Delete cannot reach the literal folder.
