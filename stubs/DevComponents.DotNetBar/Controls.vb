@@ -1,6 +1,7 @@
 ' Stand-in for DevComponents DotNetBar: its controls, each the Windows Forms control of the same kind.
 Imports System.ComponentModel
 Imports System.Drawing.Drawing2D
+Imports System.Text.RegularExpressions
 
 Namespace DevComponents.DotNetBar
     Public Class LabelX
@@ -27,11 +28,15 @@ Namespace DevComponents.DotNetBar
         End Property
 
         ''' <summary>
-        ''' FontBold makes bold the font the label has once it is placed.
+        ''' FontBold makes bold the font the label has once it is placed. A text in markup is drawn without its
+        ''' tags, bold where it has &lt;b&gt;, in the colour of its &lt;font color&gt;.
         ''' </summary>
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
             If FontBold AndAlso Not Font.Bold Then Font = New Font(Font, Font.Style Or FontStyle.Bold)
-            MyBase.OnPaint(e)
+            If Not Text.StartsWith("<") Then MyBase.OnPaint(e) : Return
+            Dim Colour As Match = Regex.Match(Text, "color=""(#\w+)""")
+            TextRenderer.DrawText(e.Graphics, Regex.Replace(Text, "<[^>]*>", ""), If(Text.Contains("<b>"), New Font(Font, FontStyle.Bold), Font), ClientRectangle,
+                                  If(Colour.Success, ColorTranslator.FromHtml(Colour.Groups(1).Value), ForeColor), TextFormatFlags.VerticalCenter)
         End Sub
     End Class
 
