@@ -33,10 +33,10 @@ Public Class MainWindow
     End Sub
 
     ''' <summary>
-    ''' Shows a screen docked Fill in an Office2007Form, as Info.Display does with its grid.
+    ''' Shows a screen docked Fill in an Office2007Form of its designed size, as Info.Display does with its grid.
     ''' </summary>
     Private Shared Function Hosted(Screen As Control, Title As String) As Form
-        Dim F As New DevComponents.DotNetBar.Office2007Form With {.Text = Title}
+        Dim F As New DevComponents.DotNetBar.Office2007Form With {.Text = Title, .ClientSize = Screen.Size}
         Screen.Dock = DockStyle.Fill
         F.Controls.Add(Screen)
         Return F

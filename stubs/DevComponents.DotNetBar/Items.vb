@@ -13,6 +13,7 @@ Namespace DevComponents.DotNetBar
 
         Protected Sub New(Shown As ToolStripItem)
             Me.Shown = Shown
+            Shown.AutoToolTip = True ' an item shown by its image alone tells its text on hover
             AddHandler Shown.Click, Sub(sender, e) RaiseEvent Click(Me, e)
         End Sub
 
