@@ -8,25 +8,10 @@ Imports JaltaNix.SmartTools
 Public Class StyleTests
     Implements IDisposable
 
-    ' Under Mono, Directory.CreateDirectory makes a relative "C:\..." folder literally (backslashes in its name)
-    ' while files and searches map "\" to "/"; Directory.Delete cannot reach the literal folder.
-    <Runtime.InteropServices.DllImport("libc")>
-    Private Shared Function rmdir(Folder As String) As Integer
-    End Function
-
-    Private ReadOnly Before As String = Environment.CurrentDirectory
-    Private ReadOnly Work As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
-    Private ReadOnly Styles As String = Path.Combine(Work, Style.Dir.Replace("\", "/"))
-
-    Public Sub New()
-        Directory.CreateDirectory(Styles)
-        Environment.CurrentDirectory = Work
-    End Sub
+    Private ReadOnly Folder As New WorkingFolder(Style.Dir)
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Environment.CurrentDirectory = Before
-        rmdir(Path.Combine(Work, Style.Dir))
-        Directory.Delete(Work, True)
+        Folder.Dispose()
     End Sub
 
     <Fact>
@@ -84,7 +69,7 @@ Public Class StyleTests
     <Fact>
     Public Sub CreateThemesWritesTheBuiltInsIntoAnEmptyFolder()
         Style.CreateThemes()
-        Assert.Equal(25, Directory.GetFiles(Styles, "*" & Style.Extension).Length)
+        Assert.Equal(25, Directory.GetFiles(Style.Dir.Replace("\", "/"), "*" & Style.Extension).Length)
         Assert.Contains("Office 2007 Blue", Style.List().Select(Function(S) S.Name))
     End Sub
 
