@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports System.Windows.Forms.DataVisualization.Charting
 Imports JaltaNix.SmartStatistics
 
@@ -20,34 +19,29 @@ Public Class CountryViewerTests
         Application.OpenForms.Cast(Of Form).Except(Before).ToList().ForEach(Sub(F) F.Close())
     End Sub
 
-    ' The designer's Friend WithEvents fields, reached through their properties.
-    Private Function Part(Of T)(Name As String) As T
-        Return CType(GetType(Country_Viewer).GetProperty(Name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Viewer), T)
-    End Function
-
     <Fact>
     Public Sub LoadFillsTheListAndTheGlobalCurve()
-        Assert.Equal(Country.GetAllCountries().Select(Function(C) C.Name), Part(Of JaltaNix.SmartTools.NavBar)("NavBar1").DataSource.Select(Function(C) C.ToString))
-        Assert.Equal(11, Part(Of Chart)("Chart1").Series.Single(Function(S) S.Name = "Global").Points.Count)
+        Assert.Equal(Country.GetAllCountries().Select(Function(C) C.Name), Part(Of JaltaNix.SmartTools.NavBar)(Viewer, "NavBar1").DataSource.Select(Function(C) C.ToString))
+        Assert.Equal(11, Part(Of Chart)(Viewer, "Chart1").Series.Single(Function(S) S.Name = "Global").Points.Count)
         Assert.Contains(Application.OpenForms.Cast(Of Form).Except(Before), Function(F) F.Controls.OfType(Of RichTextBox).Any(Function(R) R.Text.StartsWith("Africa")))
     End Sub
 
     <Fact>
     Public Sub MovingToACountryShowsItsFiguresAndCurve()
-        Part(Of JaltaNix.SmartTools.NavBar)("NavBar1").SelectedIndex = 1
+        Part(Of JaltaNix.SmartTools.NavBar)(Viewer, "NavBar1").SelectedIndex = 1
         Dim Kenya = Country.GetAllCountries()(1)
-        Assert.Equal(Kenya.Name, Part(Of TextBox)("Input_Name").Text)
-        Dim Curve = Part(Of Chart)("Chart1").Series(0)
+        Assert.Equal(Kenya.Name, Part(Of TextBox)(Viewer, "Input_Name").Text)
+        Dim Curve = Part(Of Chart)(Viewer, "Chart1").Series(0)
         Assert.Equal(Kenya.Name, Curve.Name)
         Assert.Equal(11, Curve.Points.Count)
     End Sub
 
     <Fact>
     Public Sub PickingARegionFillsItsLabelsAndItsLine()
-        Dim Regions = Part(Of ComboBox)("Input_Region")
-        Dim Chart1 = Part(Of Chart)("Chart1")
+        Dim Regions = Part(Of ComboBox)(Viewer, "Input_Region")
+        Dim Chart1 = Part(Of Chart)(Viewer, "Chart1")
         Regions.SelectedIndex = Country.RegionType.Europe
-        Assert.Equal(System.Math.Round(Country.GetAverageByRegion(Country.RegionType.Europe).Area, 2).ToString, Part(Of Label)("Reg_Area").Text)
+        Assert.Equal(System.Math.Round(Country.GetAverageByRegion(Country.RegionType.Europe).Area, 2).ToString, Part(Of Label)(Viewer, "Reg_Area").Text)
         Assert.Equal({"Series1", "Global", "Europe"}, Chart1.Series.Select(Function(S) S.Name))
         Assert.Equal(11, Chart1.Series(2).Points.Count)
 

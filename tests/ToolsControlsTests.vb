@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports DevComponents.DotNetBar
 Imports JaltaNix.SmartTools
 
@@ -15,7 +14,7 @@ Public Class NavBarTests
     End Function
 
     Private Shared Function Total(Bar As Control) As String
-        Return CType(Bar.GetType().GetProperty("Total_Item", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Bar), LabelItem).Text
+        Return Part(Of LabelItem)(Bar, "Total_Item").Text
     End Function
 
     <Fact>
@@ -111,14 +110,6 @@ Public Class ChronometerTests
     Private Shared Function Shown(Chrono As Chronometer, Name As String) As String
         Return Chrono.Controls.Find(Name, True).Single().Text
     End Function
-
-    Private Shared Sub Wait(Milliseconds As Integer)
-        Dim Until = Now.AddMilliseconds(Milliseconds)
-        Do While Now < Until
-            Application.DoEvents()
-            Threading.Thread.Sleep(5)
-        Loop
-    End Sub
 
     <Fact>
     Public Sub StartRunsTheClockAndPauseStopsIt()
