@@ -7,14 +7,15 @@ Public Class UnitConverterFormTests
     End Function
 
     <Fact>
-    Public Sub PicksConvertCelsiusToFahrenheit()
+    Public Sub ValueTypedAfterTheUnitsConvertsCelsiusToFahrenheit()
         Using Form As New UnitConverterForm
             Ctl(Form, "Input_Type").SelectedIndex = Catalogue.Temperature
-            Ctl(Form, "Input_Value").Value = 100
             Ctl(Form, "Input_Scale").SelectedIndex = Temperature.Scale.Celsius
             Ctl(Form, "Output_Scale").SelectedIndex = Temperature.Scale.Fahrenheit
+            Ctl(Form, "Input_Value").Value = 100
             Assert.Equal("212", Ctl(Form, "Output_Value").Text)
             Assert.Equal("212 Fahrenheit", Ctl(Form, "Output_Display").Text)
+            Assert.Equal("100 Celsius", Ctl(Form, "Input_Display").Text)
         End Using
     End Sub
 

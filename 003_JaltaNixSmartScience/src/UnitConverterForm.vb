@@ -453,9 +453,9 @@ Public Class UnitConverterForm
     End Sub
 
     ''' <summary>
-    ''' Runs whenever the input value changes. Only the categories listed in the Select Case
-    ''' recompute the output here; other categories update only through the scale and decimals
-    ''' handlers.
+    ''' Runs whenever the input value changes. It recomputes the output in every category, through
+    ''' the per-category classes for those listed in the Select Case and through Math.UnitConverter
+    ''' for the others, and then refreshes Input_Display with the new value.
     ''' </summary>
     Private Sub Input_Value_ValueChanged(sender As Object, e As EventArgs) Handles Input_Value.ValueChanged
         ' The raw Integer index is compared with the Info.Catalogue members, which VB widens to
@@ -472,7 +472,12 @@ Public Class UnitConverterForm
                 Dim result As ResultOutput = Data_Transfert_Rate.Convert(CULng(Input_Value.Value), Input_Scale.SelectedIndex, Output_Scale.SelectedIndex, Input_Decimals.Value)
                 Output_Display.Text = result.Display
                 Output_Value.Text = result.Value
+            Case Else
+                Dim result As ResultOutput = Math.UnitConverter.Convert(CULng(Input_Value.Value), Input_Type.SelectedIndex, Input_Scale.SelectedIndex, Output_Scale.SelectedIndex, Input_Decimals.Value)
+                Output_Value.Text = result.Value
+                Output_Display.Text = result.Display
         End Select
+        Input_Display.Text = String.Format("{0} {1}", System.Math.Round(Input_Value.Value, Input_Decimals.Value), Input_Scale.Text)
 
     End Sub
 
@@ -482,7 +487,7 @@ Public Class UnitConverterForm
     ''' </summary>
     Private Sub Input_Decimals_ValueChanged(sender As Object, e As EventArgs) Handles Input_Decimals.ValueChanged
         ' This calls the general Math.UnitConverter with the category index as well as both scale
-        ' indices. Input_Value_ValueChanged instead calls the per-category classes directly. All
+        ' indices. Input_Value_ValueChanged calls the per-category classes for two categories. All
         ' indices are passed as positions, so the list order rules above apply here too.
         Dim result As ResultOutput = Math.UnitConverter.Convert(CULng(Input_Value.Value), Input_Type.SelectedIndex, Input_Scale.SelectedIndex, Output_Scale.SelectedIndex, Input_Decimals.Value)
         Output_Value.Text = result.Value
