@@ -1,4 +1,0 @@
-Partial Class Country_Viewer
-    Inherits System.Windows.Forms.UserControl
-
-End Class
