@@ -34,6 +34,14 @@ Public Class CountryViewerTests
         Dim Curve = Part(Of Chart)(Viewer, "Chart1").Series(0)
         Assert.Equal(Kenya.Name, Curve.Name)
         Assert.Equal(11, Curve.Points.Count)
+
+        ' A country without a capital shows none, not the one of the country shown before.
+        Dim Bar = Part(Of JaltaNix.SmartTools.NavBar)(Viewer, "NavBar1")
+        Dim Countries = Country.GetAllCountries()
+        Countries(2).Capital = Nothing
+        Bar.DataSource = Countries
+        Bar.SelectedIndex = 2
+        Assert.Equal("", Part(Of TextBox)(Viewer, "Input_Capital").Text)
     End Sub
 
     <Fact>

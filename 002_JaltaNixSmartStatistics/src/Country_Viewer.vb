@@ -12,7 +12,8 @@ Partial Public Class Country_Viewer
     Private Sub OpenCountry(C As Country)
         Input_Area.Value = C.Area
         Input_BirthRate.Value = C.BirthRate
-        ' A capital that is Nothing or two characters or fewer leaves the text box as it was.
+        ' A capital that is Nothing or two characters or fewer leaves the text box empty.
+        Input_Capital.Text = ""
         If (Not IsNothing(C.Capital)) Then
             If (C.Capital.Length > 2) Then
                 Input_Capital.Text = C.Capital
