@@ -111,13 +111,13 @@ Public Class Pressure
         ' ULong, so Size is always set.
         Select Case True
             Case (Value <= 143)
-                result.Size = Scale.Bar
-            Case (Value >= 144 And Value <= 1295)
-                result.Size = Scale.Pascal
-            Case (Value >= 1296 And Value <= 1549)
-                result.Size = Scale.Pound_per_SquareInch
-            Case (Value >= 1550 And Value <= 6272638)
                 result.Size = Scale.Standard_Atmosphere
+            Case (Value >= 144 And Value <= 1295)
+                result.Size = Scale.Bar
+            Case (Value >= 1296 And Value <= 1549)
+                result.Size = Scale.Pascal
+            Case (Value >= 1550 And Value <= 6272638)
+                result.Size = Scale.Pound_per_SquareInch
             Case (Value >= 6272639 And Value <= 15500028)
                 result.Size = Scale.Torr
             ' Sizes 5 to 7 have no Scale member, so ScaleToString returns an empty name for them
