@@ -54,8 +54,8 @@ Public Class Data_Transfert_Rate
         ' Size is set to the target unit from the start. Display stays empty until the value
         ' has been rounded.
         Dim Out As New ResultOutput With {.Display = "", .Size = UnitOut, .Value = 0}
-        ' When both units are the same, no branch below runs. Out.Value keeps its initial
-        ' value and is then rounded and formatted.
+        ' When both units are the same, no branch below runs. The Else at the end copies the
+        ' input into Out.Value, which is then rounded and formatted.
         If UnitIn <> UnitOut Then
             ' The outer Select picks the source unit and the inner Select picks the target.
             ' Each inner Select omits its own unit because the equal case was excluded above.

@@ -198,13 +198,13 @@ Public Class Length
                 End Select
             Case Scale.Inch
                 Select Case UnitOut
-                    Case Scale.Nanometre 'in to nm: 1 in = 39,370,078.740157 nm
+                    Case Scale.Nanometre 'in to nm: 1 in = 25,400,000 nm
                         ReturnResult.Value = Value / 0.00000003937007874015748
-                    Case Scale.Micrometre ' in to µm: 1 in = 39,370.078740157 µm
+                    Case Scale.Micrometre ' in to µm: 1 in = 25,400 µm
                         ReturnResult.Value = Value / 0.00003937007874015748
-                    Case Scale.Millimetre 'in to mm: 1 in = 39.370078740157 mm
+                    Case Scale.Millimetre 'in to mm: 1 in = 25.4 mm
                         ReturnResult.Value = Value / 0.039370078740157480
-                    Case Scale.Centimetre 'in to cm: 1 in = 0.39370078740157 cm
+                    Case Scale.Centimetre 'in to cm: 1 in = 2.54 cm
                         ReturnResult.Value = Value / 0.393700787401575
                     Case Scale.Foot 'in to ft: 1 in = 0.083333333333333 ft
                         ' 12 in per foot and 36 in per yard. For example, 30 in gives 2.5 ft.
