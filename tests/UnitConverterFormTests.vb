@@ -20,6 +20,30 @@ Public Class UnitConverterFormTests
     End Sub
 
     <Fact>
+    Public Sub InputUnitPickedAfterTheOutputUnitKeepsTheOutputUnit()
+        Using Form As New UnitConverterForm
+            Ctl(Form, "Input_Type").SelectedIndex = Catalogue.Length
+            Ctl(Form, "Input_Value").Value = 3
+            Ctl(Form, "Output_Scale").SelectedIndex = Length.Scale.Centimetre
+            Ctl(Form, "Input_Scale").SelectedIndex = Length.Scale.Metre
+            Assert.Equal(Length.Scale.Centimetre, CType(Ctl(Form, "Output_Scale").SelectedIndex, Length.Scale))
+            Assert.Equal("300 Centimetre", Ctl(Form, "Output_Display").Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub NegativeAndFractionalValuesConvert()
+        Using Form As New UnitConverterForm
+            Ctl(Form, "Input_Type").SelectedIndex = Catalogue.Temperature
+            Ctl(Form, "Output_Scale").SelectedIndex = Temperature.Scale.Fahrenheit
+            Ctl(Form, "Input_Value").Value = -10
+            Assert.Equal("14 Fahrenheit", Ctl(Form, "Output_Display").Text)
+            Ctl(Form, "Input_Value").Value = 2.5
+            Assert.Equal("36.5 Fahrenheit", Ctl(Form, "Output_Display").Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub VolumePickFillsBothListsAndConverts()
         Using Form As New UnitConverterForm
             Ctl(Form, "Input_Type").SelectedIndex = Catalogue.Volume

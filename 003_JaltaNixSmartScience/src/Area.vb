@@ -1,5 +1,5 @@
 ''' <summary>
-''' Area conversions for whole-number inputs using fixed, rounded factors, plus a pick of unit by
+''' Area conversions for Double inputs using fixed, rounded factors, plus a pick of unit by
 ''' magnitude.
 ''' </summary>
 Public Class Area
@@ -26,7 +26,7 @@ Public Class Area
     ''' Each pair of units has its own factor in each direction, so changing one factor means
     ''' changing its reverse too.
     ''' </summary>
-    Public Shared Function Convert(Value As ULong,
+    Public Shared Function Convert(Value As Double,
                                UnitIn As Scale, UnitOut As Scale,
                                Optional Decimals As Integer = 2) As SmartTests.ResultOutput
 
@@ -56,7 +56,7 @@ Public Class Area
                 'foot -> (***) | FOOT -> ***
             ElseIf UnitIn = Scale.foot Then
                 If UnitOut = Scale.inch Then
-                    ' A ULong times an Integer widens to Decimal, so large inputs don't wrap
+                    ' A Double times an Integer stays a Double, so large inputs don't wrap
                     ' around.
                     result.Value = Value * 144
                 ElseIf UnitOut = Scale.yard Then

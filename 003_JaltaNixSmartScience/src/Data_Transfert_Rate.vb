@@ -47,10 +47,10 @@ Public Class Data_Transfert_Rate
     Public Shared mile As New Range With {.RangeFrom = 4014489278, .RangeTo = 9999999999}
     ''' <summary>
     ''' Returns the converted value, the target unit and a display string. Decimals sets the
-    ''' number of decimal places kept after conversion. Value is unsigned, so negative rates
-    ''' cannot be passed in.
+    ''' number of decimal places kept after conversion. Value is a Double, so negative rates
+    ''' can be passed in.
     ''' </summary>
-    Public Shared Function Convert(Value As ULong, UnitIn As Scale, UnitOut As Scale, Optional Decimals As Integer = 2) As ResultOutput
+    Public Shared Function Convert(Value As Double, UnitIn As Scale, UnitOut As Scale, Optional Decimals As Integer = 2) As ResultOutput
         ' Size is set to the target unit from the start. Display stays empty until the value
         ' has been rounded.
         Dim Out As New ResultOutput With {.Display = "", .Size = UnitOut, .Value = 0}

@@ -86,7 +86,7 @@ Public Class Digital_Storage
     ''' <summary>
     ''' Conversion between digital storage units
     ''' </summary>
-    Public Shared Function Convert(ByVal Value As ULong, ByVal UnitIn As Scale, ByVal UnitOut As Scale, Optional ByVal Decimals As Integer = 2) As ResultOutput
+    Public Shared Function Convert(ByVal Value As Double, ByVal UnitIn As Scale, ByVal UnitOut As Scale, Optional ByVal Decimals As Integer = 2) As ResultOutput
         ' The result starts at 0 with an empty label. If UnitIn or UnitOut is an integer outside
         ' Scale, no Case matches and the value stays 0. An out-of-range UnitOut also gets an empty
         ' label from ScaleToString.
@@ -103,7 +103,7 @@ Public Class Digital_Storage
             ' means editing its factor in every block where it appears, as source and as target.
             Select Case UnitIn
                 ' Each divisor here is exactly the RangeFrom of the target. For example, 5000 bits
-                ' to Kibibit is 5000 / 1024 = 4.8828125, rounded to 4.88. The ULong is widened to
+                ' to Kibibit is 5000 / 1024 = 4.8828125, rounded to 4.88. Value is already a
                 ' Double for the division, so counts above 2^53 lose their lowest digits.
                 Case Scale.Bit
                     Select Case UnitOut

@@ -1,7 +1,7 @@
 Imports JaltaNix.SmartTests
 
 ''' <summary>
-''' Converts whole-number energy amounts between the units in Scale and picks a display unit for a
+''' Converts energy amounts between the units in Scale and picks a display unit for a
 ''' raw amount. Every member is Shared, so callers use the class without creating an instance.
 ''' </summary>
 Public Class Energy
@@ -45,12 +45,12 @@ Public Class Energy
     Public Shared USTherm As New Range With {.RangeFrom = 105500000, .RangeTo = 999999999}
 
     ''' <summary>
-    ''' Value is ULong, so negative amounts cannot be passed, and a fractional amount must first be
-    ''' scaled to a whole one. The / operator on a ULong yields Double, so 1500 J to KiloJoule gives
-    ''' 1.5 rather than 1. Amounts above 2^53 can lose low digits once turned into Double. Decimals
+    ''' Value is Double, so negative amounts can be passed, and a fractional amount need not first be
+    ''' scaled to a whole one. The / operator on a Double yields Double, so 1500 J to KiloJoule gives
+    ''' 1.5 rather than 1. Amounts above 2^53 can lose low digits in a Double. Decimals
     ''' goes to Math.Round, which throws ArgumentOutOfRangeException when it is negative.
     ''' </summary>
-    Public Shared Function Convert(ByVal Value As ULong, ByVal UnitIn As Scale, ByVal UnitOut As Scale, Optional ByVal Decimals As Integer = 2) As ResultOutput
+    Public Shared Function Convert(ByVal Value As Double, ByVal UnitIn As Scale, ByVal UnitOut As Scale, Optional ByVal Decimals As Integer = 2) As ResultOutput
         Dim ConversionResult As New ResultOutput With {.Display = "", .Size = UnitOut, .Value = 0}
 
         If UnitIn = UnitOut Then
@@ -62,8 +62,7 @@ Public Class Energy
             Select Case UnitIn
                 Case Scale.Electronvolt
                     Select Case UnitOut
-                        ' Example: 6242000000000000000 eV / 6.242E+18 gives 1 Joule. The ULong
-                        ' maximum of about 1.8e19 caps this result near 2.95.
+                        ' Example: 6242000000000000000 eV / 6.242E+18 gives 1 Joule.
                         Case Scale.Joule : ConversionResult.Value = Value / 6.242E+18
                         Case Scale.Foot_pound : ConversionResult.Value = Value / 8.462E+18
                         Case Scale.GramCalorie : ConversionResult.Value = Value / 2.611E+19

@@ -1,7 +1,7 @@
 Imports JaltaNix.SmartTests
 
 ''' <summary>
-''' Converts whole-number frequencies between the units in Scale and picks a display unit for a raw
+''' Converts frequencies between the units in Scale and picks a display unit for a raw
 ''' value.
 ''' </summary>
 Public Class Frequency
@@ -31,7 +31,7 @@ Public Class Frequency
     ''' With the default Decimals of 2, small results vanish: 1 Hz to Gigahertz is 1e-9 and rounds
     ''' to 0. Pass a larger Decimals to keep them. A negative Decimals makes Math.Round throw.
     ''' </summary>
-    Public Shared Function Convert(ByVal Value As ULong, ByVal UnitIn As Scale, ByVal UnitOut As Scale, Optional ByVal Decimals As Integer = 2) As ResultOutput
+    Public Shared Function Convert(ByVal Value As Double, ByVal UnitIn As Scale, ByVal UnitOut As Scale, Optional ByVal Decimals As Integer = 2) As ResultOutput
         Dim ConversionResult As New ResultOutput With {.Display = "", .Size = UnitOut, .Value = 0}
 
         If UnitIn = UnitOut Then

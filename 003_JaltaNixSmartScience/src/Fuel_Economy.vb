@@ -1,7 +1,7 @@
 Imports JaltaNix.SmartTests
 
 ''' <summary>
-''' Converts whole-number fuel-economy values between the units in Scale and picks a display unit
+''' Converts fuel-economy values between the units in Scale and picks a display unit
 ''' for a raw value.
 ''' </summary>
 Public Class Fuel_Economy
@@ -28,11 +28,11 @@ Public Class Fuel_Economy
     Public Shared Litre_per_100_kilometres As New Range With {.RangeFrom = 283, .RangeTo = 99999999}
 
     ''' <summary>
-    ''' Value is ULong, so only whole, non-negative inputs are accepted. Division yields Double, and
+    ''' Value is Double, so fractional and negative inputs are accepted. Division yields Double, and
     ''' the fraction survives until Math.Round with Decimals. A negative Decimals throws
     ''' ArgumentOutOfRangeException.
     ''' </summary>
-    Public Shared Function Convert(ByVal Value As ULong, ByVal UnitIn As Scale, ByVal UnitOut As Scale, Optional ByVal Decimals As Integer = 2) As ResultOutput
+    Public Shared Function Convert(ByVal Value As Double, ByVal UnitIn As Scale, ByVal UnitOut As Scale, Optional ByVal Decimals As Integer = 2) As ResultOutput
         Dim ConversionResult As New ResultOutput With {.Display = "", .Size = UnitOut, .Value = 0}
 
         If UnitIn = UnitOut Then

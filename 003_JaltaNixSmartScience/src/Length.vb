@@ -78,7 +78,7 @@ Public Class Length
     ''' <param name="UnitOut">The unit to convert to</param>
     ''' <param name="Decimals">Decimal places default 2</param>
     ''' <returns>ResultOutput</returns>
-    Public Shared Function Convert(Value As ULong, UnitIn As Scale, UnitOut As Scale, Optional Decimals As Integer = 2) As ResultOutput
+    Public Shared Function Convert(Value As Double, UnitIn As Scale, UnitOut As Scale, Optional Decimals As Integer = 2) As ResultOutput
         ' These defaults are what comes back when UnitIn and UnitOut differ and either is not a
         ' defined Scale value. No Case matches, so Value stays 0 and Display ends with an empty
         ' label.
@@ -88,7 +88,7 @@ Public Class Length
             .Size = UnitOut
             .Value = 0
         End With
-        ' The same unit returns the input unchanged. Value is a whole ULong, so callers cannot
+        ' The same unit returns the input unchanged. Value is a Double, so callers can
         ' pass fractional or negative lengths.
         If UnitIn = UnitOut Then
             ReturnResult.Value = Value

@@ -91,7 +91,7 @@ Public Class Mass
     ''' <remarks>
     ''' Convert the mass.
     ''' </remarks>
-    Public Shared Function Convert(Value As UInt64, UnitIn As Scale, UnitOut As Scale, Optional Decimals As Integer = 2) As JaltaNix.SmartTests.ResultOutput
+    Public Shared Function Convert(Value As Double, UnitIn As Scale, UnitOut As Scale, Optional Decimals As Integer = 2) As JaltaNix.SmartTests.ResultOutput
 
         ' Size starts as the target unit; Value starts at 0 and only a matching inner case below
         ' overwrites it.
@@ -109,7 +109,7 @@ Public Class Mass
                 Case Scale.Microgram
                     Select Case UnitOut
                         Case Scale.Milligram
-                            ' Dividing a UInt64 with "/" yields a Double in Visual Basic, so 2500
+                            ' Dividing a Double with "/" yields a Double in Visual Basic, so 2500
                             ' micrograms to milligrams gives 2.5 rather than a truncated 2.
                             result.Value = Value / 1000
                         Case Scale.Gram

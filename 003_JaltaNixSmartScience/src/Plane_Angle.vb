@@ -82,7 +82,7 @@ Public Class Plane_Angle
     ''' <remarks>
     ''' Convert the Plane Angle.
     ''' </remarks>
-    Public Shared Function Convert(Value As UInt64, UnitIn As Scale, UnitOut As Scale, Optional Decimals As Integer = 2) As JaltaNix.SmartTests.ResultOutput
+    Public Shared Function Convert(Value As Double, UnitIn As Scale, UnitOut As Scale, Optional Decimals As Integer = 2) As JaltaNix.SmartTests.ResultOutput
 
         ' Size starts as the target unit; Value starts at 0 and only a matching inner case below
         ' overwrites it.

@@ -26,10 +26,10 @@ Public Class Pressure
     Public Shared Pound_per_SquareInch As New Info.Range With {.RangeFrom = 1550, .RangeTo = 6272638}
     Public Shared Torr As New Info.Range With {.RangeFrom = 6272639, .RangeTo = 15500028}
     ''' <summary>
-    ''' Value is ULong, so inputs are whole numbers and never negative; fractions appear only in the
-    ''' result. When UnitIn equals UnitOut the value is only rounded.
+    ''' Value is Double, so inputs may be fractional or negative, as may the result. When UnitIn
+    ''' equals UnitOut the value is only rounded.
     ''' </summary>
-    Public Shared Function Convert(Value As ULong, UnitIn As Scale, UnitOut As Scale, Optional Decimals As Integer = 2) As JaltaNix.SmartTests.ResultOutput
+    Public Shared Function Convert(Value As Double, UnitIn As Scale, UnitOut As Scale, Optional Decimals As Integer = 2) As JaltaNix.SmartTests.ResultOutput
         Dim result As New JaltaNix.SmartTests.ResultOutput() With {.Display = "", .[Size] = UnitOut, .Value = 0}
         If UnitIn = UnitOut Then
             result.Value = Value

@@ -25,10 +25,10 @@ Public Class Speed
     Public Shared kilometer As New Info.Range With {.RangeFrom = 1550002976, .RangeTo = 4014489277}
     Public Shared mile As New Info.Range With {.RangeFrom = 4014489278, .RangeTo = 9999999999}
     ''' <summary>
-    ''' Value is ULong, so inputs are whole numbers and never negative. When UnitIn equals UnitOut
+    ''' Value is Double, so inputs may be fractional or negative. When UnitIn equals UnitOut
     ''' the value is only rounded.
     ''' </summary>
-    Public Shared Function Convert(Value As ULong, UnitIn As Scale, UnitOut As Scale, Optional Decimals As Integer = 2) As JaltaNix.SmartTests.ResultOutput
+    Public Shared Function Convert(Value As Double, UnitIn As Scale, UnitOut As Scale, Optional Decimals As Integer = 2) As JaltaNix.SmartTests.ResultOutput
         Dim result As New JaltaNix.SmartTests.ResultOutput() With {.Display = "", .[Size] = UnitOut, .Value = 0}
         If UnitIn = UnitOut Then
             result.Value = Value

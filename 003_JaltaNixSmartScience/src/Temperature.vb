@@ -17,7 +17,7 @@ Public Class Temperature
  143}
     Public Shared Farenheit As New Info.Range With {.RangeFrom = 144, .RangeTo = 1295}
     Public Shared Kelvin As New Info.Range With {.RangeFrom = 1296, .RangeTo = 1549}
-    Public Shared Function Convert(Value As ULong, UnitIn As Scale, UnitOut As Scale, Optional Decimals As Integer = 2) As JaltaNix.SmartTests.ResultOutput
+    Public Shared Function Convert(Value As Double, UnitIn As Scale, UnitOut As Scale, Optional Decimals As Integer = 2) As JaltaNix.SmartTests.ResultOutput
         Dim result As New JaltaNix.SmartTests.ResultOutput() With {.Display = "", .[Size] = UnitOut, .Value = 0}
         If UnitIn = UnitOut Then
             result.Value = Value
@@ -43,8 +43,7 @@ Public Class Temperature
                 Case Scale.Kelvin
                     Select Case UnitOut
                         Case Scale.Celsius
-                            ' Subtracting a Double yields a Double, so 0 K gives -273.15 °C even
-                            ' though Value is ULong.
+                            ' Subtracting a Double yields a Double, so 0 K gives -273.15 °C.
                             result.Value = Value - (273.15)
                         Case Scale.Fahrenheit
                             result.Value = (Value - (273.15)) * 1.8 + 32

@@ -57,7 +57,7 @@ Public Class Time
     ''' <param name="UnitOut"> Enumeration of the formal Time Scale to convert to.</param>
     ''' <param name="Decimals"> Round the decimal output, default is 2 places past the decimal point. </param>
     ''' <returns> ResultOutput object. </returns>
-    Public Shared Function Convert(Value As ULong, UnitIn As Scale, UnitOut As Scale, Optional Decimals As Integer = 2) As ResultOutput
+    Public Shared Function Convert(Value As Double, UnitIn As Scale, UnitOut As Scale, Optional Decimals As Integer = 2) As ResultOutput
         Dim roTmp As New ResultOutput
         With roTmp
             .Display = ""
@@ -97,7 +97,7 @@ Public Class Time
                     roTmp.Value = Value / 2628000000000000.0
 
                 ElseIf UnitOut = Scale.Year Then
-                    ' Value is converted to Double before dividing. Above 2^53 the low digits are
+                    ' Value is already a Double before dividing. Above 2^53 the low digits are
                     ' no longer exact, which is far below anything the 2 default decimals show.
                     roTmp.Value = Value / 31540000000000000.0
 
@@ -111,10 +111,10 @@ Public Class Time
 
             ElseIf UnitIn = Scale.Microsecond Then
                 If UnitOut = Scale.Nanosecond Then
-                    ' Value * 1000 is ULong arithmetic, not Double. Under Visual Basic's default
-                    ' overflow checking, a Value above 18446744073709551 throws OverflowException.
+                    ' Value * 1000 is Double arithmetic, not ULong. Even under Visual Basic's default
+                    ' overflow checking, a Value above 18446744073709551 throws no OverflowException.
                     ' Every factor written without ".0" in the branches below behaves the same
-                    ' way, with a lower limit for larger factors.
+                    ' way.
                     roTmp.Value = Value * 1000
 
                 ElseIf UnitOut = Scale.Millisecond Then

@@ -298,10 +298,13 @@ Public Class UnitConverterForm
     End Sub
     ''' <summary>
     ''' Runs on every change of the input unit, including the one set by the category handler. It
-    ''' rebuilds the output list for the current category and then refreshes Input_Display with the
-    ''' chosen value and unit name.
+    ''' rebuilds the output list for the current category, selects the output unit picked before
+    ''' again, and then refreshes Input_Display with the chosen value and unit name.
     ''' </summary>
     Private Sub Input_Scale_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Input_Scale.SelectedIndexChanged
+        ' After a category change the category handler has already cleared Output_Scale, so this
+        ' is -1 then and no unit is selected again.
+        Dim Chosen As Integer = Output_Scale.SelectedIndex
         ' The list is cleared before refilling so that entries from an earlier rebuild do not pile
         ' up. Indices restart at 0, which keeps Output_Scale.SelectedIndex aligned with the Add
         ' order below.
@@ -443,6 +446,9 @@ Public Class UnitConverterForm
                     Output_Scale.Items.Add(Volume.ScaleToString(Unit))
                 Next
         End Select
+        ' Selecting it again raises Output_Scale_SelectedIndexChanged, which converts with the new
+        ' input unit.
+        Output_Scale.SelectedIndex = Chosen
         ' System.Math is written out in full because Math in this namespace binds to the type that
         ' holds UnitConverter (see Input_Decimals_ValueChanged), which would hide
         ' System.Math.Round. Round takes 0 to 15 digits; Input_Decimals is held to that range by
@@ -465,15 +471,15 @@ Public Class UnitConverterForm
             Case Info.Catalogue.Area
                 ' Both scale arguments are list positions, not Scale values read by name. The
                 ' positions follow the Add order in the two SelectedIndexChanged handlers above.
-                Dim result As ResultOutput = Area.Convert(CULng(Input_Value.Value), Input_Scale.SelectedIndex, Output_Scale.SelectedIndex, Input_Decimals.Value)
+                Dim result As ResultOutput = Area.Convert(Input_Value.Value, Input_Scale.SelectedIndex, Output_Scale.SelectedIndex, Input_Decimals.Value)
                 Output_Value.Text = result.Value
                 Output_Display.Text = result.Display
             Case Info.Catalogue.Data_Transfert_Rate
-                Dim result As ResultOutput = Data_Transfert_Rate.Convert(CULng(Input_Value.Value), Input_Scale.SelectedIndex, Output_Scale.SelectedIndex, Input_Decimals.Value)
+                Dim result As ResultOutput = Data_Transfert_Rate.Convert(Input_Value.Value, Input_Scale.SelectedIndex, Output_Scale.SelectedIndex, Input_Decimals.Value)
                 Output_Display.Text = result.Display
                 Output_Value.Text = result.Value
             Case Else
-                Dim result As ResultOutput = Math.UnitConverter.Convert(CULng(Input_Value.Value), Input_Type.SelectedIndex, Input_Scale.SelectedIndex, Output_Scale.SelectedIndex, Input_Decimals.Value)
+                Dim result As ResultOutput = Math.UnitConverter.Convert(Input_Value.Value, Input_Type.SelectedIndex, Input_Scale.SelectedIndex, Output_Scale.SelectedIndex, Input_Decimals.Value)
                 Output_Value.Text = result.Value
                 Output_Display.Text = result.Display
         End Select
@@ -489,7 +495,7 @@ Public Class UnitConverterForm
         ' This calls the general Math.UnitConverter with the category index as well as both scale
         ' indices. Input_Value_ValueChanged calls the per-category classes for two categories. All
         ' indices are passed as positions, so the list order rules above apply here too.
-        Dim result As ResultOutput = Math.UnitConverter.Convert(CULng(Input_Value.Value), Input_Type.SelectedIndex, Input_Scale.SelectedIndex, Output_Scale.SelectedIndex, Input_Decimals.Value)
+        Dim result As ResultOutput = Math.UnitConverter.Convert(Input_Value.Value, Input_Type.SelectedIndex, Input_Scale.SelectedIndex, Output_Scale.SelectedIndex, Input_Decimals.Value)
         Output_Value.Text = result.Value
         Output_Display.Text = result.Display
     End Sub
@@ -498,7 +504,7 @@ Public Class UnitConverterForm
         ' This is the same call as in Input_Decimals_ValueChanged. It runs for user picks and also
         ' when the category handler sets Output_Scale.SelectedIndex to 0, so it is what produces
         ' the first result shown for a new category.
-        Dim result As ResultOutput = Math.UnitConverter.Convert(CULng(Input_Value.Value), Input_Type.SelectedIndex, Input_Scale.SelectedIndex, Output_Scale.SelectedIndex, Input_Decimals.Value)
+        Dim result As ResultOutput = Math.UnitConverter.Convert(Input_Value.Value, Input_Type.SelectedIndex, Input_Scale.SelectedIndex, Output_Scale.SelectedIndex, Input_Decimals.Value)
         Output_Value.Text = result.Value
         Output_Display.Text = result.Display
     End Sub

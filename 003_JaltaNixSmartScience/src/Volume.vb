@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Holds only Shared members, so callers use Volume.Convert and the others without an instance.
-''' Every entry point takes a UInt64 amount, so only whole, non-negative quantities can be passed
-''' in.
+''' Convert takes a Double amount, but DetectScale takes a UInt64, so only whole, non-negative
+''' quantities can be passed to DetectScale.
 ''' </summary>
 Public Class Volume
     ''' <summary>
@@ -45,7 +45,7 @@ Public Class Volume
     ''' under a culture that uses a decimal point. Decimals goes straight to Math.Round, so a
     ''' negative value makes it throw.
     ''' </summary>
-    Public Shared Function Convert(Value As UInt64, UnitIn As Scale, UnitOut As Scale, Optional Decimals As Integer = 2) As JaltaNix.SmartTests.ResultOutput
+    Public Shared Function Convert(Value As Double, UnitIn As Scale, UnitOut As Scale, Optional Decimals As Integer = 2) As JaltaNix.SmartTests.ResultOutput
         ' These are starting values. The block after the Select sets Size again, rounds Value and
         ' rebuilds Display from whatever Value holds at that point.
         Dim Res As New JaltaNix.SmartTests.ResultOutput
@@ -62,17 +62,17 @@ Public Class Volume
                 Case Scale.US_Liquid_Gallon
                     Select Case UnitOut
                         Case Scale.US_Liquid_Quart
-                            ' UInt64 times an Integer literal widens to Decimal in Visual Basic,
-                            ' so whole-number factors cannot overflow here. Even UInt64.MaxValue ×
-                            ' 768 is about 1.4E+22, well inside Decimal, before CType turns it
-                            ' into a Double.
+                            ' Double times an Integer literal stays a Double in Visual Basic,
+                            ' so whole-number factors cannot throw here. Even UInt64.MaxValue ×
+                            ' 768 is about 1.4E+22, well inside Double, and CType leaves it
+                            ' unchanged.
                             Res.Value = CType(Value * 4, Double)
                         Case Scale.US_Liquid_Pint
                             Res.Value = CType(Value * 8, Double)
                         Case Scale.US_Legal_Cup
                             ' A literal with a fraction is a Double, so this product is computed
-                            ' in Double arithmetic. Amounts above 2^53 are not held exactly once
-                            ' converted.
+                            ' in Double arithmetic. Amounts above 2^53 are not held exactly as
+                            ' Doubles.
                             Res.Value = CType(Value * 15.773, Double)
                         Case Scale.Fluid_Ounce
                             Res.Value = CType(Value * 128, Double)
@@ -308,8 +308,8 @@ Public Class Volume
                         Case Scale.Liter
                             Res.Value = CType(Value * 1000, Double)
                         Case Scale.Milliliter
-                            ' 1000000.0 is a Double literal, so this product is a Double rather
-                            ' than a Decimal. Above 2^53, which is reached once Value passes about
+                            ' 1000000.0 is a Double literal, so this product is a Double. Above
+                            ' 2^53, which is reached once Value passes about
                             ' 9.0 billion, the millilitre count is no longer an exact integer.
                             Res.Value = CType(Value * 1000000.0, Double)
                         Case Scale.Imperial_Gallon

@@ -24,7 +24,7 @@ Public Class UnitConverter
     ''' Hands the value to the converter for the chosen measure. UnitIn and UnitOut are indices into
     ''' that measure's Scale enum, and only values above the top index are clamped.
     ''' </summary>
-    Public Shared Function Convert(Value As ULong,
+    Public Shared Function Convert(Value As Double,
                                    From As Info.Catalogue,
                                    UnitIn As Integer, UnitOut As Integer,
                                    Optional Decimals As Integer = 2) As SmartTests.ResultOutput
