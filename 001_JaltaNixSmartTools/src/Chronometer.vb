@@ -8,10 +8,18 @@ Public Class Chronometer
         StartTime = New TimeSpan(0, 0, 0)
         PauseDuration = TimeSpan.Zero
         HasStarted = False
+        ' The clock stops and shows zero until Start.
+        Timer2.Stop()
+        ElapsedTime = TimeSpan.Zero
+        E_HH.Text = "00"
+        E_MN.Text = "00"
+        E_SS.Text = "00"
+        E_MS.Text = "000"
     End Sub
 
     Private Sub Btn_Pause_Click(sender As System.Object, e As System.EventArgs) Handles Btn_Pause.Click
-        If HasStarted Then
+        ' A second Pause keeps the time of the first.
+        If HasStarted And Timer2.Enabled Then
             PauseTime = Now
             Timer2.Stop()
         End If
@@ -24,10 +32,10 @@ Public Class Chronometer
             Dim CurrentTime = Now.Subtract(PauseDuration)
             Dim CurrentStartTime = CurrentTime.Subtract(StartTime)
             ' Only the time-of-day parts are elapsed time, so the display wraps every 24 hours.
-            ElapsedTime = New TimeSpan(CurrentStartTime.Day, CurrentStartTime.Hour, CurrentStartTime.Minute, CurrentStartTime.Second, CurrentStartTime.Millisecond)
+            ElapsedTime = New TimeSpan(0, CurrentStartTime.Hour, CurrentStartTime.Minute, CurrentStartTime.Second, CurrentStartTime.Millisecond)
         Else
             Dim CurrentTime = Now.Subtract(StartTime)
-            ElapsedTime = New TimeSpan(CurrentTime.Day, CurrentTime.Hour, CurrentTime.Minute, CurrentTime.Second, CurrentTime.Millisecond)
+            ElapsedTime = New TimeSpan(0, CurrentTime.Hour, CurrentTime.Minute, CurrentTime.Second, CurrentTime.Millisecond)
         End If
 
         E_HH.Text = If(ElapsedTime.Hours < 10, "0" & ElapsedTime.Hours, ElapsedTime.Hours)
@@ -39,8 +47,8 @@ Public Class Chronometer
 
     Private Sub Btn_Start_Click(sender As System.Object, e As System.EventArgs) Handles Btn_Start.Click
         If HasStarted Then
-            ' Adds the interval since the last pause.
-            PauseDuration = PauseDuration.Add(Now.Subtract(PauseTime))
+            ' Adds the interval since the last pause; Start while running adds nothing.
+            If Not Timer2.Enabled Then PauseDuration = PauseDuration.Add(Now.Subtract(PauseTime))
             Timer2.Start()
 
         Else
