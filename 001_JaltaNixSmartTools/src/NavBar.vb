@@ -496,6 +496,8 @@ Public Class NavBar
     Private Sub Btn_Help_Click(sender As Object, e As EventArgs) Handles Btn_Help.Click
         If IsNothing(HelpForm) Then
         Else
+            ' Closing the help window disposed it, so a new one of the same kind is shown.
+            If HelpForm.IsDisposed Then HelpForm = Activator.CreateInstance(HelpForm.GetType())
             HelpForm.Show()
         End If
 
@@ -521,7 +523,8 @@ Public Class NavBar
 
                     If IsNothing(_Object) Then
                     Else
-                        Input_Data.Items.Add(_Object)
+                        ' The combo belongs to the UI thread, so the item is added there.
+                        Invoke(New MethodInvoker(Sub() Input_Data.Items.Add(_Object)))
                     End If
 
                     i += 1

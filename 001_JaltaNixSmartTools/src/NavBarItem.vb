@@ -144,8 +144,9 @@ Public Class NavBarItem
                 End If
 
                 ' Setting the combo index raises Input_Data_SelectedIndexChanged, which sets
-                ' SelectedIndex again; the check ends that loop.
-                If Not Input_Data.SelectedIndex = value Then
+                ' SelectedIndex again; the check ends that loop. Before Refresh has filled the
+                ' combo it has no item at that index, and only the index box moves.
+                If Not Input_Data.SelectedIndex = value And value < Input_Data.Items.Count Then
                     Input_Data.SelectedIndex = value
                 End If
                 ' This raises Input_Index_TextChanged, which only sets SelectedIndex again when
@@ -303,6 +304,8 @@ Public Class NavBarItem
 
     Private Sub Btn_Help_Click(sender As System.Object, e As System.EventArgs) Handles Btn_Help.Click
         If Not IsNothing(HelpForm) Then
+            ' Closing the help window disposed it, so a new one of the same kind is shown.
+            If HelpForm.IsDisposed Then HelpForm = Activator.CreateInstance(HelpForm.GetType())
             HelpForm.Show()
         End If
         RaiseEvent HelpClick(sender, e)
@@ -324,7 +327,8 @@ Public Class NavBarItem
             Dim itm As Object = DataSource(idx)
 
             If Not IsNothing(itm) Then
-                Input_Data.Items.Add(itm)
+                ' The combo belongs to the UI thread, so the item is added there.
+                Me.Invoke(New MethodInvoker(Sub() Input_Data.Items.Add(itm)))
             End If
 
             idx += 1
