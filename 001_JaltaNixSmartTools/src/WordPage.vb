@@ -151,7 +151,8 @@ Public Class WordPage
 
     Private Sub buttonFontBold_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonFontBold.Click, Btni_Bold.Click
         ' SelectionFont is Nothing when the selection mixes fonts, so these toggles need one font
-        ' across the selection.
+        ' across the selection and leave a mixed one as it is.
+        If IsNothing(Content.SelectionFont) Then Exit Sub
         If Content.SelectionFont.Bold Then
             ' Only the bold bit is cleared and other styles are kept. For example, Bold Or Italic
             ' becomes Italic.
@@ -164,6 +165,7 @@ Public Class WordPage
 
 
     Private Sub buttonFontItalic_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonFontItalic.Click, Btni_Italic.Click
+        If IsNothing(Content.SelectionFont) Then Exit Sub
         If Content.SelectionFont.Italic Then
             Content.SelectionFont = New Font(Content.SelectionFont, Content.SelectionFont.Style And (Not (Content.SelectionFont.Style And FontStyle.Italic)))
         Else
@@ -173,6 +175,7 @@ Public Class WordPage
 
 
     Private Sub buttonFontUnderline_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonFontUnderline.Click
+        If IsNothing(Content.SelectionFont) Then Exit Sub
         If Content.SelectionFont.Underline Then
             Content.SelectionFont = New Font(Content.SelectionFont, Content.SelectionFont.Style And (Not (Content.SelectionFont.Style And FontStyle.Underline)))
         Else
@@ -183,6 +186,7 @@ Public Class WordPage
 
 
     Private Sub buttonFontStrike_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonFontStrike.Click, Btni_Strikeout.Click
+        If IsNothing(Content.SelectionFont) Then Exit Sub
         If Content.SelectionFont.Strikeout Then
             Content.SelectionFont = New Font(Content.SelectionFont, Content.SelectionFont.Style And (Not (Content.SelectionFont.Style And FontStyle.Strikeout)))
         Else
@@ -211,7 +215,9 @@ Public Class WordPage
     Private Sub comboFontSize_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comboFontSize.SelectedIndexChanged
         Dim combo As DevComponents.DotNetBar.ComboBoxItem = TryCast(sender, DevComponents.DotNetBar.ComboBoxItem)
         If Not combo Is Nothing AndAlso Not combo.SelectedItem Is Nothing Then
-            ' The size items are whole numbers from 6 to 14, so they can be parsed as Integer.
+            ' The size items are whole numbers from 6 to 14, so they can be parsed as Integer. A
+            ' selection that mixes fonts has no SelectionFont and is left as it is.
+            If IsNothing(Content.SelectionFont) Then Exit Sub
             Dim newFont As New Font(Content.SelectionFont.FontFamily, _
             Integer.Parse(combo.SelectedItem.ToString, CultureInfo.CurrentCulture))
             Content.SelectionFont = newFont
