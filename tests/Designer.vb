@@ -21,4 +21,22 @@ Public Module Designer
             Threading.Thread.Sleep(5)
         Loop
     End Sub
+
+    ''' <summary>
+    ''' Runs Action and clicks away each message box that it shows; returns how many there were.
+    ''' </summary>
+    Public Function Dismissing(Action As Action) As Integer
+        Dim Shown As Integer = 0
+        Using Clicker As New Timer With {.Interval = 50}
+            AddHandler Clicker.Tick, Sub()
+                                         For Each Box In Application.OpenForms.Cast(Of Form)().Where(Function(F) F.GetType().Name = "MessageBoxForm").ToList()
+                                             Shown += 1
+                                             Box.Close()
+                                         Next
+                                     End Sub
+            Clicker.Start()
+            Action()
+        End Using
+        Return Shown
+    End Function
 End Module

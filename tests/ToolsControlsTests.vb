@@ -57,18 +57,18 @@ Public Class NavBarTests
     End Sub
 
     ' NavBarItem sets its combo's index on every move, so its combo is filled first, as a program does, by Refresh.
-    ' Without a synchronization context the worker's completion comes on a pool thread, after NavBarItem's own handler.
+    ' The worker hands each item to the bar's window thread, and its completion comes there too, after the bar's own
+    ' handler: the messages are let through until then.
     Private Shared Sub Refresh(Bar As NavBarItem)
-        Dim Before = Threading.SynchronizationContext.Current
-        Threading.SynchronizationContext.SetSynchronizationContext(Nothing)
-        Dim Done As New Threading.ManualResetEventSlim
-        AddHandler Bar.BW_Initialisor.RunWorkerCompleted, Sub() Done.Set()
-        Try
-            Click(Bar.Btn_Refresh)
-        Finally
-            Threading.SynchronizationContext.SetSynchronizationContext(Before)
-        End Try
-        Assert.True(Done.Wait(10000))
+        Dim Done As Boolean = False
+        AddHandler Bar.BW_Initialisor.RunWorkerCompleted, Sub() Done = True
+        Bar.CreateControl()
+        Click(Bar.Btn_Refresh)
+        Dim Until = Now.AddSeconds(10)
+        Do Until Done OrElse Now > Until
+            Wait(10)
+        Loop
+        Assert.True(Done)
     End Sub
 
     <Fact>
@@ -90,6 +90,30 @@ Public Class NavBarTests
             Assert.Equal("a", Bar.SelectedItem)
             Assert.Equal({False, False, True, True}, States(Bar))
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub NavBarItemMovesBeforeARefresh()
+        Using Bar As New NavBarItem With {.DataSource = New List(Of Object) From {"a", "b", "c"}}
+            Click(Bar.Btn_Next)
+            Assert.Equal("b", Bar.SelectedItem)
+            Click(Bar.Btn_Last)
+            Assert.Equal("c", Bar.SelectedItem)
+        End Using
+    End Sub
+
+    ' Closing the help window disposes it; Help shows one again.
+    <Fact>
+    Public Sub HelpOpensAgainAfterItIsClosed()
+        For Each Bar As Object In {New NavBar, New NavBarItem}
+            Bar.HelpForm = New Form
+            Bar.Btn_Help.RaiseClick()
+            Bar.HelpForm.Close()
+            Bar.Btn_Help.RaiseClick()
+            Assert.True(Bar.HelpForm.Visible)
+            Bar.HelpForm.Close()
+            Bar.Dispose()
+        Next
     End Sub
 
     <Fact>
@@ -117,11 +141,13 @@ Public Class ChronometerTests
             Host.Controls.Add(Chrono)
             Host.Show()
             Click(Chrono, "Btn_Start")
+            ' A second Start while running, never paused, changes nothing.
+            Click(Chrono, "Btn_Start")
             Assert.True(Chrono.HasStarted)
             Assert.Equal(Chrono.StartTime.Hours.ToString("00") & Chrono.StartTime.Minutes.ToString("00") & Chrono.StartTime.Seconds.ToString("00"),
                          Shown(Chrono, "S_HH") & Shown(Chrono, "S_MN") & Shown(Chrono, "S_SS"))
             Wait(100)
-            Assert.NotEqual(TimeSpan.Zero, Chrono.ElapsedTime)
+            Assert.InRange(Chrono.ElapsedTime.TotalSeconds, 0.05, 60)
             Assert.Equal(Chrono.ElapsedTime.Milliseconds.ToString("000"), Shown(Chrono, "E_MS"))
             Click(Chrono, "Btn_Pause")
             Dim Paused = Chrono.ElapsedTime
@@ -143,6 +169,27 @@ Public Class ChronometerTests
             Assert.InRange(Chrono.PauseDuration.TotalMilliseconds, 200, 2000)
             Wait(50)
             Assert.NotEqual(TimeSpan.Zero, Chrono.ElapsedTime)
+            ' A second Pause while paused keeps the pause counted from the first.
+            Click(Chrono, "Btn_Pause")
+            Threading.Thread.Sleep(200)
+            Click(Chrono, "Btn_Pause")
+            Click(Chrono, "Btn_Start")
+            Assert.InRange(Chrono.PauseDuration.TotalMilliseconds, 400, 2000)
+            Host.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ResetWhileRunningStopsAtZero()
+        Using Host As New Form, Chrono As New Chronometer
+            Host.Controls.Add(Chrono)
+            Host.Show()
+            Click(Chrono, "Btn_Start")
+            Wait(100)
+            Click(Chrono, "Btn_Reset")
+            Wait(100)
+            Assert.Equal(TimeSpan.Zero, Chrono.ElapsedTime)
+            Assert.Equal("000000000", Shown(Chrono, "E_HH") & Shown(Chrono, "E_MN") & Shown(Chrono, "E_SS") & Shown(Chrono, "E_MS"))
             Host.Close()
         End Using
     End Sub

@@ -10,9 +10,10 @@ Public Class Encryptor
 #Region " Properties "
     Private _Name As String
     Private _NormalPath As String
-    Private _Password As String
-    Private _Encrypt_BytKey() As Byte
-    Private _Encrypt_BytKey2() As Byte
+    ' The password and the keys stay out of the saved record: the password is given again to decrypt.
+    <NonSerialized()> Private _Password As String
+    <NonSerialized()> Private _Encrypt_BytKey() As Byte
+    <NonSerialized()> Private _Encrypt_BytKey2() As Byte
     Private _Log As String
     Private _SerializeFile As String
     Private _UseEncryptedExtension As Boolean
@@ -48,7 +49,7 @@ Public Class Encryptor
         Get
             Dim out As String = ""
             If Not IsNothing(NormalPath) Then
-                If File.Exists(NormalPath) Then
+                If NormalPath.Length > 0 Then
                     out = Folder & "\" & Me.Name & EncryptedExtension
                 End If
             End If
@@ -62,7 +63,7 @@ Public Class Encryptor
         Get
             Dim out As String = ""
             If Not IsNothing(NormalPath) Then
-                If File.Exists(NormalPath) Then
+                If NormalPath.Length > 0 Then
                     out = Path.GetDirectoryName(NormalPath)
                 End If
             End If
@@ -78,7 +79,7 @@ Public Class Encryptor
         End Get
         Set(ByVal value As String)
             _Password = value
-            If value.Length > 0 Then
+            If Len(value) > 0 Then
                 Encrypt_BytKey = Create_ByteKey(value)
                 Encrypt_BytKey2 = Create_ByteKey1(value)
             End If
@@ -231,12 +232,15 @@ Public Class Encryptor
     Public Sub Clear()
     End Sub
     ''' <summary>
-    ''' Saves the Encryptor to its SerializeFile.
+    ''' Saves the Encryptor to its SerializeFile. The old record comes back when the new one cannot
+    ''' be written, and the result tells whether it was.
     ''' </summary>
-    Public Sub Save()
-        Delete()
-        Serialize(New FileInfo(SerializeFile))
-    End Sub
+    Public Function Save() As Boolean
+        Return Serialization.Rewrite(SerializeFile, Function()
+                                                        Delete()
+                                                        Return Serialize(New FileInfo(SerializeFile))
+                                                    End Function)
+    End Function
     Public Sub Delete()
         If File.Exists(SerializeFile) Then File.Delete(SerializeFile)
     End Sub
@@ -427,13 +431,15 @@ Public Class Encryptor
                 result = False
                 MsgBox(ex.Message)
             Finally
-                cs.Close()
-                fsIn.Close()
-                fsCrypt.Close()
+                ' After a failure the last block is not written: closing cs would only throw again.
+                If result Then cs.Close()
+                If Not IsNothing(fsIn) Then fsIn.Close()
+                If Not IsNothing(fsCrypt) Then fsCrypt.Close()
             End Try
 
 
-            If IO.File.Exists(SourceFilePath) Then
+            ' A failed encryption leaves the original file as it was.
+            If result AndAlso IO.File.Exists(SourceFilePath) Then
                 Try
                     IO.File.Delete(NormalPath)
                 Catch ex As Exception
@@ -484,24 +490,29 @@ Public Class Encryptor
                     cs.Write(bin, 0, len)
                     rdlen = rdlen + len
                 End While
-
+                ' A wrong key shows here, as invalid padding in the last block.
+                cs.FlushFinalBlock()
                 result = True
             Catch ex As Exception
                 result = False
                 MsgBox(ex.Message)
             Finally
-                cs.Close()
-                fsIn.Close()
-                fsCrypt.Close()
+                ' After a failure the last block is not written: closing cs would only throw again.
+                If result Then cs.Close()
+                If Not IsNothing(fsIn) Then fsIn.Close()
+                If Not IsNothing(fsCrypt) Then fsCrypt.Close()
             End Try
 
 
-            ' Then Cerebro deletes the encrypted file
-            File.Delete(EncryptedFilePath)
-            ' And copies the decrypted Source file back
-            File.Copy(SourceFilePath, NormalFilePath)
-            ' Then deletes the Source file
-            File.Delete(SourceFilePath)
+            ' A failed decryption leaves the encrypted file as it was.
+            If result Then
+                ' Then Cerebro deletes the encrypted file
+                File.Delete(EncryptedFilePath)
+                ' And copies the decrypted Source file back
+                File.Copy(SourceFilePath, NormalFilePath)
+                ' Then deletes the Source file
+                File.Delete(SourceFilePath)
+            End If
 
             Return result
         Else
@@ -550,7 +561,9 @@ Public Class Encryptor
                 Me.Password = Password
                 SerializeFile = Dir & "\" & Name & Extension
                 If Not Test_ifFileIsEncrypted(FilePath) Then
-                    Can_Encrypt = True
+                    ' Without a password of its own nothing is encrypted: the default one is kept
+                    ' only to decrypt files that were encrypted with it.
+                    Can_Encrypt = DefinedPassword
                     Can_Decrypt = False
                 Else
                     Can_Decrypt = True

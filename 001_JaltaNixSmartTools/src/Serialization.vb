@@ -129,4 +129,19 @@ Public Module Serialization
         Return [OF]
     End Function
 
+    ''' <summary>
+    ''' Runs Write, which writes the file Target anew, and puts the former Target back when Write
+    ''' returns False; returns what Write returned.
+    ''' </summary>
+    Public Function Rewrite(Target As String, Write As Func(Of Boolean)) As Boolean
+        Dim Kept As String = Target & ".Old"
+        If File.Exists(Target) Then File.Copy(Target, Kept, True)
+        Dim Result As Boolean = Write()
+        If File.Exists(Kept) Then
+            If Not Result Then File.Copy(Kept, Target, True)
+            File.Delete(Kept)
+        End If
+        Return Result
+    End Function
+
 End Module

@@ -785,13 +785,16 @@ Public Class Style
     ''' Save recomputes the path from the current Name, so saving after a rename writes a new file
     ''' and leaves the old one in place. Delete must run first because Serialize is called without
     ''' Overwrite and will not write over an existing file. Two styles with the same Name share one
-    ''' file, and the later Save replaces the earlier.
+    ''' file, and the later Save replaces the earlier. The old file comes back when the new one
+    ''' cannot be written, and the result tells whether it was.
     ''' </summary>
-    Public Sub Save()
+    Public Function Save() As Boolean
         SerializeFile = Style.Dir & "\" & Name & Style.Extension
-        Delete()
-        Me.Serialize(New IO.FileInfo(SerializeFile))
-    End Sub
+        Return Serialization.Rewrite(SerializeFile, Function()
+                                                        Delete()
+                                                        Return Me.Serialize(New IO.FileInfo(SerializeFile))
+                                                    End Function)
+    End Function
     ''' <summary>
     ''' Does nothing when SerializeFile is Nothing, empty or names no existing file, since
     ''' File.Exists returns False for all of these.

@@ -164,7 +164,7 @@ Public Class VirtualDocument
             Directory.CreateDirectory(AppDataPath)
         End If
     End Sub
-    Public Sub Save(Optional FolderPath As String = "")
+    Public Function Save(Optional FolderPath As String = "") As Boolean
         Dim Folder As String = ""
         If Not IsNothing(FolderPath) Then
             If FolderPath.Length > 0 Then
@@ -184,10 +184,13 @@ Public Class VirtualDocument
         ' "report" gives "<Folder>\report.Document".
         SerializeFile = Folder + "\" + Name + Extension
         ' The old record is removed first because Serialize, called without Overwrite, returns
-        ' False and writes nothing when the file already exists.
-        Delete()
-        Serialize(New FileInfo(SerializeFile))
-    End Sub
+        ' False and writes nothing when the file already exists. A copy of it is put back when
+        ' the new one cannot be written, and the result tells whether it was.
+        Return Serialization.Rewrite(SerializeFile, Function()
+                                                        Delete()
+                                                        Return Serialize(New FileInfo(SerializeFile))
+                                                    End Function)
+    End Function
     Public Sub Delete()
         If File.Exists(SerializeFile) Then
             File.Delete(SerializeFile)
