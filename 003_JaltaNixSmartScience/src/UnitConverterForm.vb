@@ -1,4 +1,3 @@
-Imports JaltaNix.SmartScience.Physics
 Imports JaltaNix.SmartTests
 
 ''' <summary>
