@@ -440,7 +440,6 @@ Public Class UnitConverterForm
                 Output_Scale.Items.Add(Time.ScaleToString(Time.Scale.Decade))
                 Output_Scale.Items.Add(Time.ScaleToString(Time.Scale.Century))
             Case Info.Catalogue.Volume
-                Dim scale As Volume.Scale = Input_Scale.SelectedIndex
                 For Each Unit As Volume.Scale In [Enum].GetValues(GetType(Volume.Scale))
                     Output_Scale.Items.Add(Volume.ScaleToString(Unit))
                 Next
