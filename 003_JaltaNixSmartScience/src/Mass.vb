@@ -342,7 +342,7 @@ Public Class Mass
         End If
 
         'Return result
-        result.Size = CInt(UnitOut)
+        result.Size = UnitOut
         ' Math.Round rounds midpoints to even by default, so 2.125 becomes 2.12. A negative
         ' Decimals throws ArgumentOutOfRangeException. Small results vanish at the default of 2
         ' decimals: 1 microgram to grams is 0.000001, which rounds to 0.

@@ -197,7 +197,7 @@ Public Class Plane_Angle
         End If
 
         'Return result
-        result.Size = CInt(UnitOut)
+        result.Size = UnitOut
         ' Math.Round rounds midpoints to even by default, and a negative Decimals throws
         ' ArgumentOutOfRangeException. With the default of 2 decimals, 1 second of arc to degrees
         ' (about 0.000278) rounds to 0.
