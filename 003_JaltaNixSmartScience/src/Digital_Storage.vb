@@ -10,8 +10,8 @@ Public Class Digital_Storage
     ''' </summary>
     Public Enum Scale
         ''' <summary>
-        ''' Member order fixes the values 0 to 21 that DetectScale writes into Size as plain
-        ''' integers. From Kilobit upward each prefix level runs decimal bit, binary bit, decimal
+        ''' Member order fixes the values 0 to 21 that DetectScale writes into Size. From Kilobit
+        ''' upward each prefix level runs decimal bit, binary bit, decimal
         ''' byte, binary byte.
         ''' </summary>
         Bit
@@ -1168,54 +1168,53 @@ Public Class Digital_Storage
                 ' For an unsigned count this covers 0 through 7, so a count of zero reports as
                 ' Bit.
                 Case Is <= Bit.RangeTo
-                    ' The integers written to Size follow the member order of Scale, from 0 for
-                    ' Bit to 21 for Pebibyte. Reordering or inserting enum members changes which
-                    ' unit each range reports.
-                    .Size = 0
+                    ' Size holds the Scale member of each range, from 0 for Bit to 21 for
+                    ' Pebibyte.
+                    .Size = Scale.Bit
                 Case Bytes.RangeFrom To Bytes.RangeTo
-                    .Size = 1
+                    .Size = Scale.Bytes
                 Case Kilobit.RangeFrom To Kilobit.RangeTo
-                    .Size = 2
+                    .Size = Scale.Kilobit
                 Case Kibibit.RangeFrom To Kibibit.RangeTo
-                    .Size = 3
+                    .Size = Scale.Kibibit
                 Case Kilobyte.RangeFrom To Kilobyte.RangeTo
-                    .Size = 4
+                    .Size = Scale.Kilobyte
                 Case Kibibbyte.RangeFrom To Kibibbyte.RangeTo
-                    .Size = 5
+                    .Size = Scale.Kibibbyte
                 Case Megabit.RangeFrom To Megabit.RangeTo
-                    .Size = 6
+                    .Size = Scale.Megabit
                 Case Mebibit.RangeFrom To Mebibit.RangeTo
-                    .Size = 7
+                    .Size = Scale.Mebibit
                 Case Megabyte.RangeFrom To Megabyte.RangeTo
-                    .Size = 8
+                    .Size = Scale.Megabyte
                 Case Mebibyte.RangeFrom To Mebibyte.RangeTo
-                    .Size = 9
+                    .Size = Scale.Mebibyte
                 Case Gigabit.RangeFrom To Gigabit.RangeTo
-                    .Size = 10
+                    .Size = Scale.Gigabit
                 Case Gibibit.RangeFrom To Gibibit.RangeTo
-                    .Size = 11
+                    .Size = Scale.Gibibit
                 Case Gigabyte.RangeFrom To Gigabyte.RangeTo
-                    .Size = 12
+                    .Size = Scale.Gigabyte
                 Case Gibibyte.RangeFrom To Gibibyte.RangeTo
-                    .Size = 13
+                    .Size = Scale.Gibibyte
                 Case Terabit.RangeFrom To Terabit.RangeTo
-                    .Size = 14
+                    .Size = Scale.Terabit
                 Case Tebibit.RangeFrom To Tebibit.RangeTo
-                    .Size = 15
+                    .Size = Scale.Tebibit
                 Case Terabyte.RangeFrom To Terabyte.RangeTo
-                    .Size = 16
+                    .Size = Scale.Terabyte
                 Case Tebibyte.RangeFrom To Tebibyte.RangeTo
-                    .Size = 17
+                    .Size = Scale.Tebibyte
                 Case Petabit.RangeFrom To Petabit.RangeTo
-                    .Size = 18
+                    .Size = Scale.Petabit
                 Case Pebibit.RangeFrom To Pebibit.RangeTo
-                    .Size = 19
+                    .Size = Scale.Pebibit
                 Case Petabyte.RangeFrom To Petabyte.RangeTo
-                    .Size = 20
+                    .Size = Scale.Petabyte
                 ' This Case is open-ended, so every count past the Petabyte range up to
                 ' ULong.MaxValue reports as Pebibyte, including values above Pebibyte.RangeTo.
                 Case Is >= Pebibyte.RangeFrom
-                    .Size = 21
+                    .Size = Scale.Pebibyte
             End Select
             .Display = String.Format("{0} {1}", System.Math.Round(.Value, 2), ScaleToString(.Size))
         End With

@@ -10,8 +10,7 @@ Public Class Length
     ''' </summary>
     Public Enum Scale
         ''' <summary>
-        ''' Declaration order fixes the values 0 to 10, and DetectScale assigns Size by those raw
-        ''' numbers, so inserting or reordering members makes it report the wrong unit.
+        ''' Declaration order fixes the values 0 to 10, which DetectScale stores in Size.
         ''' </summary>
         Nanometre
         Micrometre
@@ -404,30 +403,30 @@ Public Class Length
             ' non-overlapping, so every ULong matches exactly one case, and case order affects
             ' only how many tests run, not the result.
             Case (Value >= Nanometre.RangeFrom) And (Value <= Nanometre.RangeTo)
-                ReturnResult.Size = 0
+                ReturnResult.Size = Scale.Nanometre
             Case (Value >= Micrometre.RangeFrom) And (Value <= Micrometre.RangeTo)
-                ReturnResult.Size = 1
+                ReturnResult.Size = Scale.Micrometre
             Case (Value >= Millimetre.RangeFrom) And (Value <= Millimetre.RangeTo)
-                ReturnResult.Size = 2
+                ReturnResult.Size = Scale.Millimetre
             Case (Value >= Centimetre.RangeFrom) And (Value <= Centimetre.RangeTo)
-                ReturnResult.Size = 3
+                ReturnResult.Size = Scale.Centimetre
             Case (Value >= Inch.RangeFrom) And (Value <= Inch.RangeTo)
-                ReturnResult.Size = 4
+                ReturnResult.Size = Scale.Inch
             Case (Value >= Foot.RangeFrom) And (Value <= Foot.RangeTo)
-                ReturnResult.Size = 5
+                ReturnResult.Size = Scale.Foot
             Case (Value >= Yard.RangeFrom) And (Value <= Yard.RangeTo)
-                ReturnResult.Size = 6
+                ReturnResult.Size = Scale.Yard
             Case (Value >= Metre.RangeFrom) And (Value <= Metre.RangeTo)
-                ReturnResult.Size = 7
+                ReturnResult.Size = Scale.Metre
             Case (Value >= Kilometre.RangeFrom) And (Value <= Kilometre.RangeTo)
-                ReturnResult.Size = 8
+                ReturnResult.Size = Scale.Kilometre
             Case (Value >= Mile.RangeFrom) And (Value <= Mile.RangeTo)
-                ReturnResult.Size = 9
+                ReturnResult.Size = Scale.Mile
             ' No upper bound is checked here. Anything from 1,852,000,000,000 nm up to
             ' ULong.MaxValue is labelled Nautical Mile, including values above
             ' Nautical_Mile.RangeTo.
             Case Value >= Nautical_Mile.RangeFrom
-                ReturnResult.Size = 10
+                ReturnResult.Size = Scale.Nautical_Mile
         End Select
         ReturnResult.Display = String.Format("{0} {1}", System.Math.Round(ReturnResult.Value, 2), ScaleToString(ReturnResult.Size))
         Return ReturnResult
