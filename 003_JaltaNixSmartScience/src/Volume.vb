@@ -64,684 +64,683 @@ Public Class Volume
                         Case Scale.US_Liquid_Quart
                             ' Double times an Integer literal stays a Double in Visual Basic,
                             ' so whole-number factors cannot throw here. Even UInt64.MaxValue ×
-                            ' 768 is about 1.4E+22, well inside Double, and CType leaves it
-                            ' unchanged.
-                            Res.Value = CType(Value * 4, Double)
+                            ' 768 is about 1.4E+22, well inside Double.
+                            Res.Value = Value * 4
                         Case Scale.US_Liquid_Pint
-                            Res.Value = CType(Value * 8, Double)
+                            Res.Value = Value * 8
                         Case Scale.US_Legal_Cup
                             ' A literal with a fraction is a Double, so this product is computed
                             ' in Double arithmetic. Amounts above 2^53 are not held exactly as
                             ' Doubles.
-                            Res.Value = CType(Value * 15.773, Double)
+                            Res.Value = Value * 15.773
                         Case Scale.Fluid_Ounce
-                            Res.Value = CType(Value * 128, Double)
+                            Res.Value = Value * 128
                         Case Scale.US_Tablespoon
-                            Res.Value = CType(Value * 256, Double)
+                            Res.Value = Value * 256
                         Case Scale.Cubic_Meter
                             ' The / operator on integral operands always yields a Double in Visual
                             ' Basic, so 1 / 264 is about 0.0038 rather than 0. At the default 2
                             ' decimals that result still rounds to 0, so small targets need a
                             ' larger Decimals.
-                            Res.Value = CType(Value / 264, Double)
+                            Res.Value = Value / 264
                         Case Scale.Liter
-                            Res.Value = CType(Value * 3.785, Double)
+                            Res.Value = Value * 3.785
                         Case Scale.Milliliter
-                            Res.Value = CType(Value * 3785, Double)
+                            Res.Value = Value * 3785
                         Case Scale.Imperial_Gallon
-                            Res.Value = CType(Value / 1.201, Double)
+                            Res.Value = Value / 1.201
                         Case Scale.Imperial_Quart
-                            Res.Value = CType(Value * 3.331, Double)
+                            Res.Value = Value * 3.331
                         Case Scale.Imperial_Pint
-                            Res.Value = CType(Value * 6.661, Double)
+                            Res.Value = Value * 6.661
                         Case Scale.Imperial_Cup
-                            Res.Value = CType(Value * 13.323, Double)
+                            Res.Value = Value * 13.323
                         Case Scale.Imperial_Tablespoon
-                            Res.Value = CType(Value * 213, Double)
+                            Res.Value = Value * 213
                         Case Scale.Imperial_Teaspoon
-                            Res.Value = CType(Value * 639, Double)
+                            Res.Value = Value * 639
                         Case Scale.Cubic_Foot
-                            Res.Value = CType(Value / 7.481, Double)
+                            Res.Value = Value / 7.481
                         Case Scale.Cubic_Inch
-                            Res.Value = CType(Value * 231, Double)
+                            Res.Value = Value * 231
                         Case Scale.US_Teaspoon
-                            Res.Value = CType(Value * 768, Double)
+                            Res.Value = Value * 768
                     End Select
                 Case Scale.US_Liquid_Quart
                     Select Case UnitOut
                         Case Scale.US_Liquid_Gallon
-                            Res.Value = CType(Value / 4, Double)
+                            Res.Value = Value / 4
                         Case Scale.US_Liquid_Pint
-                            Res.Value = CType(Value * 2, Double)
+                            Res.Value = Value * 2
                         Case Scale.US_Legal_Cup
-                            Res.Value = CType(Value * 3.943, Double)
+                            Res.Value = Value * 3.943
                         Case Scale.US_Tablespoon
-                            Res.Value = CType(Value * 64, Double)
+                            Res.Value = Value * 64
                         Case Scale.Cubic_Meter
-                            Res.Value = CType(Value / 1057, Double)
+                            Res.Value = Value / 1057
                         Case Scale.Liter
-                            Res.Value = CType(Value / 1.057, Double)
+                            Res.Value = Value / 1.057
                         Case Scale.Milliliter
-                            Res.Value = CType(Value * 946, Double)
+                            Res.Value = Value * 946
                         Case Scale.Imperial_Gallon
-                            Res.Value = CType(Value / 4.804, Double)
+                            Res.Value = Value / 4.804
                         Case Scale.Imperial_Quart
-                            Res.Value = CType(Value / 1.201, Double)
+                            Res.Value = Value / 1.201
                         Case Scale.Imperial_Pint
-                            Res.Value = CType(Value * 1.665, Double)
+                            Res.Value = Value * 1.665
                         Case Scale.Imperial_Cup
-                            Res.Value = CType(Value * 3.331, Double)
+                            Res.Value = Value * 3.331
                         Case Scale.Fluid_Ounce
-                            Res.Value = CType(Value * 32, Double)
+                            Res.Value = Value * 32
                         Case Scale.Imperial_Tablespoon
-                            Res.Value = CType(Value * 53.291, Double)
+                            Res.Value = Value * 53.291
                         Case Scale.Imperial_Teaspoon
-                            Res.Value = CType(Value * 160, Double)
+                            Res.Value = Value * 160
                         Case Scale.Cubic_Foot
-                            Res.Value = CType(Value / 29.922, Double)
+                            Res.Value = Value / 29.922
                         Case Scale.Cubic_Inch
-                            Res.Value = CType(Value * 57.75, Double)
+                            Res.Value = Value * 57.75
                         Case Scale.US_Teaspoon
-                            Res.Value = CType(Value * 192, Double)
+                            Res.Value = Value * 192
                     End Select
                 Case Scale.US_Liquid_Pint
                     Select Case UnitOut
                         Case Scale.US_Liquid_Gallon
-                            Res.Value = CType(Value / 8, Double)
+                            Res.Value = Value / 8
                         Case Scale.US_Liquid_Quart
-                            Res.Value = CType(Value / 2, Double)
+                            Res.Value = Value / 2
                         Case Scale.US_Legal_Cup
-                            Res.Value = CType(Value * 1.972, Double)
+                            Res.Value = Value * 1.972
                         Case Scale.US_Tablespoon
-                            Res.Value = CType(Value * 32, Double)
+                            Res.Value = Value * 32
                         Case Scale.Cubic_Meter
-                            Res.Value = CType(Value / 2113, Double)
+                            Res.Value = Value / 2113
                         Case Scale.Liter
-                            Res.Value = CType(Value / 2.113, Double)
+                            Res.Value = Value / 2.113
                         Case Scale.Milliliter
-                            Res.Value = CType(Value * 473, Double)
+                            Res.Value = Value * 473
                         Case Scale.Imperial_Gallon
-                            Res.Value = CType(Value / 9.608, Double)
+                            Res.Value = Value / 9.608
                         Case Scale.Imperial_Quart
-                            Res.Value = CType(Value / 2.402, Double)
+                            Res.Value = Value / 2.402
                         Case Scale.Imperial_Pint
-                            Res.Value = CType(Value / 1.201, Double)
+                            Res.Value = Value / 1.201
                         Case Scale.Imperial_Cup
-                            Res.Value = CType(Value * 1.665, Double)
+                            Res.Value = Value * 1.665
                         Case Scale.Fluid_Ounce
-                            Res.Value = CType(Value * 16, Double)
+                            Res.Value = Value * 16
                         Case Scale.Imperial_Tablespoon
-                            Res.Value = CType(Value * 26.646, Double)
+                            Res.Value = Value * 26.646
                         Case Scale.Imperial_Teaspoon
-                            Res.Value = CType(Value * 79.937, Double)
+                            Res.Value = Value * 79.937
                         Case Scale.Cubic_Foot
-                            Res.Value = CType(Value / 59.844, Double)
+                            Res.Value = Value / 59.844
                         Case Scale.Cubic_Inch
-                            Res.Value = CType(Value * 28.875, Double)
+                            Res.Value = Value * 28.875
                         Case Scale.US_Teaspoon
-                            Res.Value = CType(Value * 96, Double)
+                            Res.Value = Value * 96
                     End Select
 
                 Case Scale.US_Legal_Cup
                     Select Case UnitOut
                         Case Scale.US_Liquid_Gallon
-                            Res.Value = CType(Value / 15.773, Double)
+                            Res.Value = Value / 15.773
                         Case Scale.US_Liquid_Quart
-                            Res.Value = CType(Value / 3.943, Double)
+                            Res.Value = Value / 3.943
                         Case Scale.US_Liquid_Pint
-                            Res.Value = CType(Value / 1.972, Double)
+                            Res.Value = Value / 1.972
                         Case Scale.US_Tablespoon
-                            Res.Value = CType(Value * 16.231, Double)
+                            Res.Value = Value * 16.231
                         Case Scale.Cubic_Meter
-                            Res.Value = CType(Value / 4167, Double)
+                            Res.Value = Value / 4167
                         Case Scale.Liter
-                            Res.Value = CType(Value / 4.167, Double)
+                            Res.Value = Value / 4.167
                         Case Scale.Milliliter
-                            Res.Value = CType(Value * 240, Double)
+                            Res.Value = Value * 240
                         Case Scale.Imperial_Gallon
-                            Res.Value = CType(Value / 18.942, Double)
+                            Res.Value = Value / 18.942
                         Case Scale.Imperial_Quart
-                            Res.Value = CType(Value / 4.736, Double)
+                            Res.Value = Value / 4.736
                         Case Scale.Imperial_Pint
-                            Res.Value = CType(Value / 2.368, Double)
+                            Res.Value = Value / 2.368
                         Case Scale.Imperial_Cup
-                            Res.Value = CType(Value / 1.184, Double)
+                            Res.Value = Value / 1.184
                         Case Scale.Fluid_Ounce
-                            Res.Value = CType(Value * 8.115, Double)
+                            Res.Value = Value * 8.115
                         Case Scale.Imperial_Tablespoon
-                            Res.Value = CType(Value * 13.515, Double)
+                            Res.Value = Value * 13.515
                         Case Scale.Imperial_Teaspoon
-                            Res.Value = CType(Value * 40.545, Double)
+                            Res.Value = Value * 40.545
                         Case Scale.Cubic_Foot
-                            Res.Value = CType(Value / 118, Double)
+                            Res.Value = Value / 118
                         Case Scale.Cubic_Inch
-                            Res.Value = CType(Value * 14.6457, Double)
+                            Res.Value = Value * 14.6457
                         Case Scale.US_Teaspoon
-                            Res.Value = CType(Value * 48.692, Double)
+                            Res.Value = Value * 48.692
                     End Select
                 Case Scale.US_Tablespoon
                     Select Case UnitOut
                         Case Scale.US_Liquid_Gallon
-                            Res.Value = CType(Value / 256, Double)
+                            Res.Value = Value / 256
                         Case Scale.US_Liquid_Quart
-                            Res.Value = CType(Value / 64, Double)
+                            Res.Value = Value / 64
                         Case Scale.US_Liquid_Pint
-                            Res.Value = CType(Value / 32, Double)
+                            Res.Value = Value / 32
                         Case Scale.Cubic_Meter
-                            Res.Value = CType(Value / 67628, Double)
+                            Res.Value = Value / 67628
                         Case Scale.US_Legal_Cup
-                            Res.Value = CType(Value / 16.231, Double)
+                            Res.Value = Value / 16.231
                         Case Scale.Liter
-                            Res.Value = CType(Value / 67.628, Double)
+                            Res.Value = Value / 67.628
                         Case Scale.Milliliter
-                            Res.Value = CType(Value * 14.787, Double)
+                            Res.Value = Value * 14.787
                         Case Scale.Imperial_Gallon
-                            Res.Value = CType(Value / 307, Double)
+                            Res.Value = Value / 307
                         Case Scale.Imperial_Quart
-                            Res.Value = CType(Value / 76.861, Double)
+                            Res.Value = Value / 76.861
                         Case Scale.Imperial_Pint
-                            Res.Value = CType(Value / 38.43, Double)
+                            Res.Value = Value / 38.43
                         Case Scale.Imperial_Cup
-                            Res.Value = CType(Value / 19.215, Double)
+                            Res.Value = Value / 19.215
                         Case Scale.Fluid_Ounce
-                            Res.Value = CType(Value / 2, Double)
+                            Res.Value = Value / 2
                         Case Scale.Imperial_Tablespoon
-                            Res.Value = CType(Value / 1.201, Double)
+                            Res.Value = Value / 1.201
                         Case Scale.Imperial_Teaspoon
-                            Res.Value = CType(Value * 2.498, Double)
+                            Res.Value = Value * 2.498
                         Case Scale.Cubic_Foot
-                            Res.Value = CType(Value / 1915, Double)
+                            Res.Value = Value / 1915
                         Case Scale.Cubic_Inch
-                            Res.Value = CType(Value / 1.108, Double)
+                            Res.Value = Value / 1.108
                         Case Scale.US_Teaspoon
-                            Res.Value = CType(Value * 3, Double)
+                            Res.Value = Value * 3
                     End Select
                 Case Scale.US_Teaspoon
                     Select Case UnitOut
                         Case Scale.US_Liquid_Gallon
-                            Res.Value = CType(Value / 768, Double)
+                            Res.Value = Value / 768
                         Case Scale.Milliliter
-                            Res.Value = CType(Value * 4.929, Double)
+                            Res.Value = Value * 4.929
                         Case Scale.US_Liquid_Quart
-                            Res.Value = CType(Value / 192, Double)
+                            Res.Value = Value / 192
                         Case Scale.US_Liquid_Pint
-                            Res.Value = CType(Value / 96, Double)
+                            Res.Value = Value / 96
                         Case Scale.US_Legal_Cup
-                            Res.Value = CType(Value / 48.692, Double)
+                            Res.Value = Value / 48.692
                         Case Scale.Fluid_Ounce
-                            Res.Value = CType(Value / 6, Double)
+                            Res.Value = Value / 6
                         Case Scale.US_Tablespoon
-                            Res.Value = CType(Value / 3, Double)
+                            Res.Value = Value / 3
                         Case Scale.Cubic_Meter
-                            Res.Value = CType(Value / 202884, Double)
+                            Res.Value = Value / 202884
                         Case Scale.Liter
-                            Res.Value = CType(Value / 203, Double)
+                            Res.Value = Value / 203
                         Case Scale.Imperial_Gallon
-                            Res.Value = CType(Value / 922, Double)
+                            Res.Value = Value / 922
                         Case Scale.Imperial_Quart
-                            Res.Value = CType(Value / 230.58, Double)
+                            Res.Value = Value / 230.58
                         Case Scale.Imperial_Pint
-                            Res.Value = CType(Value / 115.29, Double)
+                            Res.Value = Value / 115.29
                         Case Scale.Imperial_Cup
-                            Res.Value = CType(Value / 57.6456, Double)
+                            Res.Value = Value / 57.6456
                         Case Scale.Imperial_Tablespoon
-                            Res.Value = CType(Value / 3.603, Double)
+                            Res.Value = Value / 3.603
                         Case Scale.Imperial_Teaspoon
-                            Res.Value = CType(Value / 1.201, Double)
+                            Res.Value = Value / 1.201
                         Case Scale.Cubic_Foot
-                            Res.Value = CType(Value / 5745, Double)
+                            Res.Value = Value / 5745
                         Case Scale.Cubic_Inch
-                            Res.Value = CType(Value / 3.325, Double)
+                            Res.Value = Value / 3.325
                     End Select
                 Case Scale.Cubic_Meter
                     Select Case UnitOut
                         Case Scale.US_Liquid_Gallon
-                            Res.Value = CType(Value * 264, Double)
+                            Res.Value = Value * 264
                         Case Scale.US_Liquid_Quart
-                            Res.Value = CType(Value * 1057, Double)
+                            Res.Value = Value * 1057
                         Case Scale.US_Liquid_Pint
-                            Res.Value = CType(Value * 2113, Double)
+                            Res.Value = Value * 2113
                         Case Scale.US_Tablespoon
-                            Res.Value = CType(Value * 67628, Double)
+                            Res.Value = Value * 67628
                         Case Scale.US_Legal_Cup
-                            Res.Value = CType(Value * 4167, Double)
+                            Res.Value = Value * 4167
                         Case Scale.Liter
-                            Res.Value = CType(Value * 1000, Double)
+                            Res.Value = Value * 1000
                         Case Scale.Milliliter
                             ' 1000000.0 is a Double literal, so this product is a Double. Above
                             ' 2^53, which is reached once Value passes about
                             ' 9.0 billion, the millilitre count is no longer an exact integer.
-                            Res.Value = CType(Value * 1000000.0, Double)
+                            Res.Value = Value * 1000000.0
                         Case Scale.Imperial_Gallon
-                            Res.Value = CType(Value * 220, Double)
+                            Res.Value = Value * 220
                         Case Scale.Imperial_Quart
-                            Res.Value = CType(Value * 880, Double)
+                            Res.Value = Value * 880
                         Case Scale.Imperial_Pint
-                            Res.Value = CType(Value * 1760, Double)
+                            Res.Value = Value * 1760
                         Case Scale.Imperial_Cup
-                            Res.Value = CType(Value * 3520, Double)
+                            Res.Value = Value * 3520
                         Case Scale.Fluid_Ounce
-                            Res.Value = CType(Value * 33814, Double)
+                            Res.Value = Value * 33814
                         Case Scale.Imperial_Tablespoon
-                            Res.Value = CType(Value * 56312, Double)
+                            Res.Value = Value * 56312
                         Case Scale.Imperial_Teaspoon
-                            Res.Value = CType(Value * 168936, Double)
+                            Res.Value = Value * 168936
                         Case Scale.Cubic_Foot
-                            Res.Value = CType(Value * 35.315, Double)
+                            Res.Value = Value * 35.315
                         Case Scale.Cubic_Inch
-                            Res.Value = CType(Value * 61024, Double)
+                            Res.Value = Value * 61024
                         Case Scale.US_Teaspoon
-                            Res.Value = CType(Value * 202884, Double)
+                            Res.Value = Value * 202884
                     End Select
                 Case Scale.Liter
                     Select Case UnitOut
                         Case Scale.US_Liquid_Gallon
-                            Res.Value = CType(Value / 3.785, Double)
+                            Res.Value = Value / 3.785
                         Case Scale.US_Liquid_Quart
-                            Res.Value = CType(Value * 1.057, Double)
+                            Res.Value = Value * 1.057
                         Case Scale.US_Liquid_Pint
-                            Res.Value = CType(Value * 2.113, Double)
+                            Res.Value = Value * 2.113
                         Case Scale.US_Tablespoon
-                            Res.Value = CType(Value * 67.628, Double)
+                            Res.Value = Value * 67.628
                         Case Scale.US_Legal_Cup
-                            Res.Value = CType(Value * 4.167, Double)
+                            Res.Value = Value * 4.167
                         Case Scale.Fluid_Ounce
-                            Res.Value = CType(Value * 33.814, Double)
+                            Res.Value = Value * 33.814
                         Case Scale.Milliliter
-                            Res.Value = CType(Value * 1000, Double)
+                            Res.Value = Value * 1000
                         Case Scale.Imperial_Gallon
-                            Res.Value = CType(Value / 4.546, Double)
+                            Res.Value = Value / 4.546
                         Case Scale.Imperial_Quart
-                            Res.Value = CType(Value / 1.137, Double)
+                            Res.Value = Value / 1.137
                         Case Scale.Imperial_Pint
-                            Res.Value = CType(Value * 1.76, Double)
+                            Res.Value = Value * 1.76
                         Case Scale.Imperial_Cup
-                            Res.Value = CType(Value * 3.52, Double)
+                            Res.Value = Value * 3.52
                         Case Scale.Cubic_Meter
-                            Res.Value = CType(Value / 1000, Double)
+                            Res.Value = Value / 1000
                         Case Scale.Imperial_Tablespoon
-                            Res.Value = CType(Value * 56.312, Double)
+                            Res.Value = Value * 56.312
                         Case Scale.Imperial_Teaspoon
-                            Res.Value = CType(Value * 169, Double)
+                            Res.Value = Value * 169
                         Case Scale.Cubic_Foot
-                            Res.Value = CType(Value / 28.317, Double)
+                            Res.Value = Value / 28.317
                         Case Scale.Cubic_Inch
-                            Res.Value = CType(Value * 61.024, Double)
+                            Res.Value = Value * 61.024
                         Case Scale.US_Teaspoon
-                            Res.Value = CType(Value * 203, Double)
+                            Res.Value = Value * 203
                     End Select
                 Case Scale.Fluid_Ounce
                     Select Case UnitOut
                         Case Scale.US_Liquid_Gallon
-                            Res.Value = CType(Value / 128, Double)
+                            Res.Value = Value / 128
                         Case Scale.US_Liquid_Quart
-                            Res.Value = CType(Value / 32, Double)
+                            Res.Value = Value / 32
                         Case Scale.US_Liquid_Pint
-                            Res.Value = CType(Value / 16, Double)
+                            Res.Value = Value / 16
                         Case Scale.US_Tablespoon
-                            Res.Value = CType(Value * 2, Double)
+                            Res.Value = Value * 2
                         Case Scale.US_Legal_Cup
-                            Res.Value = CType(Value / 8.115, Double)
+                            Res.Value = Value / 8.115
                         Case Scale.Liter
-                            Res.Value = CType(Value / 33.814, Double)
+                            Res.Value = Value / 33.814
                         Case Scale.Milliliter
-                            Res.Value = CType(Value * 29.574, Double)
+                            Res.Value = Value * 29.574
                         Case Scale.Imperial_Gallon
-                            Res.Value = CType(Value / 154, Double)
+                            Res.Value = Value / 154
                         Case Scale.Imperial_Quart
-                            Res.Value = CType(Value / 38.43, Double)
+                            Res.Value = Value / 38.43
                         Case Scale.Imperial_Pint
-                            Res.Value = CType(Value / 19.215, Double)
+                            Res.Value = Value / 19.215
                         Case Scale.Imperial_Cup
-                            Res.Value = CType(Value / 9.608, Double)
+                            Res.Value = Value / 9.608
                         Case Scale.Cubic_Meter
-                            Res.Value = CType(Value / 33814, Double)
+                            Res.Value = Value / 33814
                         Case Scale.Imperial_Tablespoon
-                            Res.Value = CType(Value * 1.665, Double)
+                            Res.Value = Value * 1.665
                         Case Scale.Imperial_Teaspoon
-                            Res.Value = CType(Value * 4.996, Double)
+                            Res.Value = Value * 4.996
                         Case Scale.Cubic_Foot
-                            Res.Value = CType(Value / 958, Double)
+                            Res.Value = Value / 958
                         Case Scale.Cubic_Inch
-                            Res.Value = CType(Value * 1.805, Double)
+                            Res.Value = Value * 1.805
                         Case Scale.US_Teaspoon
-                            Res.Value = CType(Value * 6, Double)
+                            Res.Value = Value * 6
                     End Select
                 Case Scale.Milliliter
                     Select Case UnitOut
                         Case Scale.US_Liquid_Gallon
-                            Res.Value = CType(Value / 3785, Double)
+                            Res.Value = Value / 3785
                         Case Scale.US_Liquid_Quart
-                            Res.Value = CType(Value / 946, Double)
+                            Res.Value = Value / 946
                         Case Scale.US_Liquid_Pint
-                            Res.Value = CType(Value / 473, Double)
+                            Res.Value = Value / 473
                         Case Scale.US_Tablespoon
-                            Res.Value = CType(Value / 14.787, Double)
+                            Res.Value = Value / 14.787
                         Case Scale.US_Legal_Cup
-                            Res.Value = CType(Value / 240, Double)
+                            Res.Value = Value / 240
                         Case Scale.Fluid_Ounce
-                            Res.Value = CType(Value / 29.574, Double)
+                            Res.Value = Value / 29.574
                         Case Scale.Liter
-                            Res.Value = CType(Value / 1000, Double)
+                            Res.Value = Value / 1000
                         Case Scale.Imperial_Gallon
-                            Res.Value = CType(Value / 4546, Double)
+                            Res.Value = Value / 4546
                         Case Scale.Imperial_Quart
-                            Res.Value = CType(Value / 1137, Double)
+                            Res.Value = Value / 1137
                         Case Scale.Imperial_Pint
-                            Res.Value = CType(Value / 568, Double)
+                            Res.Value = Value / 568
                         Case Scale.Imperial_Cup
-                            Res.Value = CType(Value / 284, Double)
+                            Res.Value = Value / 284
                         Case Scale.Cubic_Meter
-                            Res.Value = CType(Value / 1000000, Double)
+                            Res.Value = Value / 1000000
                         Case Scale.Imperial_Tablespoon
-                            Res.Value = CType(Value / 17.758, Double)
+                            Res.Value = Value / 17.758
                         Case Scale.Imperial_Teaspoon
-                            Res.Value = CType(Value / 5.919, Double)
+                            Res.Value = Value / 5.919
                         Case Scale.Cubic_Foot
-                            Res.Value = CType(Value / 28317, Double)
+                            Res.Value = Value / 28317
                         Case Scale.Cubic_Inch
-                            Res.Value = CType(Value / 16.387, Double)
+                            Res.Value = Value / 16.387
                         Case Scale.US_Teaspoon
-                            Res.Value = CType(Value / 4.929, Double)
+                            Res.Value = Value / 4.929
                     End Select
                 Case Scale.Imperial_Gallon
                     Select Case UnitOut
                         Case Scale.US_Liquid_Gallon
-                            Res.Value = CType(Value * 1.201, Double)
+                            Res.Value = Value * 1.201
                         Case Scale.US_Liquid_Quart
-                            Res.Value = CType(Value * 4.804, Double)
+                            Res.Value = Value * 4.804
                         Case Scale.US_Liquid_Pint
-                            Res.Value = CType(Value * 9.608, Double)
+                            Res.Value = Value * 9.608
                         Case Scale.US_Tablespoon
-                            Res.Value = CType(Value * 307, Double)
+                            Res.Value = Value * 307
                         Case Scale.US_Teaspoon
-                            Res.Value = CType(Value * 922, Double)
+                            Res.Value = Value * 922
                         Case Scale.US_Legal_Cup
-                            Res.Value = CType(Value * 18.942, Double)
+                            Res.Value = Value * 18.942
                         Case Scale.Fluid_Ounce
-                            Res.Value = CType(Value * 154, Double)
+                            Res.Value = Value * 154
                         Case Scale.Liter
-                            Res.Value = CType(Value * 4.546, Double)
+                            Res.Value = Value * 4.546
                         Case Scale.Milliliter
-                            Res.Value = CType(Value * 4546, Double)
+                            Res.Value = Value * 4546
                         Case Scale.Imperial_Quart
-                            Res.Value = CType(Value * 4, Double)
+                            Res.Value = Value * 4
                         Case Scale.Imperial_Pint
-                            Res.Value = CType(Value * 8, Double)
+                            Res.Value = Value * 8
                         Case Scale.Imperial_Cup
-                            Res.Value = CType(Value * 16, Double)
+                            Res.Value = Value * 16
                         Case Scale.Cubic_Meter
-                            Res.Value = CType(Value / 220, Double)
+                            Res.Value = Value / 220
                         Case Scale.Imperial_Tablespoon
-                            Res.Value = CType(Value * 256, Double)
+                            Res.Value = Value * 256
                         Case Scale.Imperial_Teaspoon
-                            Res.Value = CType(Value * 768, Double)
+                            Res.Value = Value * 768
                         Case Scale.Cubic_Foot
-                            Res.Value = CType(Value / 6.229, Double)
+                            Res.Value = Value / 6.229
                         Case Scale.Cubic_Inch
-                            Res.Value = CType(Value * 277, Double)
+                            Res.Value = Value * 277
                     End Select
                 Case Scale.Imperial_Quart
                     Select Case UnitOut
                         Case Scale.US_Liquid_Gallon
-                            Res.Value = CType(Value / 3.331, Double)
+                            Res.Value = Value / 3.331
                         Case Scale.Milliliter
-                            Res.Value = CType(Value * 1137, Double)
+                            Res.Value = Value * 1137
                         Case Scale.US_Liquid_Quart
-                            Res.Value = CType(Value * 1.201, Double)
+                            Res.Value = Value * 1.201
                         Case Scale.US_Liquid_Pint
-                            Res.Value = CType(Value * 2.402, Double)
+                            Res.Value = Value * 2.402
                         Case Scale.US_Legal_Cup
-                            Res.Value = CType(Value * 4.736, Double)
+                            Res.Value = Value * 4.736
                         Case Scale.Fluid_Ounce
-                            Res.Value = CType(Value * 38.43, Double)
+                            Res.Value = Value * 38.43
                         Case Scale.US_Tablespoon
-                            Res.Value = CType(Value * 76.861, Double)
+                            Res.Value = Value * 76.861
                         Case Scale.US_Teaspoon
-                            Res.Value = CType(Value * 230.58, Double)
+                            Res.Value = Value * 230.58
                         Case Scale.Cubic_Meter
-                            Res.Value = CType(Value / 880, Double)
+                            Res.Value = Value / 880
                         Case Scale.Liter
-                            Res.Value = CType(Value * 1.137, Double)
+                            Res.Value = Value * 1.137
                         Case Scale.Imperial_Gallon
-                            Res.Value = CType(Value / 4, Double)
+                            Res.Value = Value / 4
                         Case Scale.Imperial_Pint
-                            Res.Value = CType(Value * 2, Double)
+                            Res.Value = Value * 2
                         Case Scale.Imperial_Cup
-                            Res.Value = CType(Value * 4, Double)
+                            Res.Value = Value * 4
                         Case Scale.Imperial_Tablespoon
-                            Res.Value = CType(Value * 64, Double)
+                            Res.Value = Value * 64
                         Case Scale.Imperial_Teaspoon
-                            Res.Value = CType(Value * 192, Double)
+                            Res.Value = Value * 192
                         Case Scale.Cubic_Foot
-                            Res.Value = CType(Value / 24.915, Double)
+                            Res.Value = Value / 24.915
                         Case Scale.Cubic_Inch
-                            Res.Value = CType(Value * 69.355, Double)
+                            Res.Value = Value * 69.355
                     End Select
                 Case Scale.Imperial_Pint
                     Select Case UnitOut
                         Case Scale.US_Liquid_Gallon
-                            Res.Value = CType(Value / 6.661, Double)
+                            Res.Value = Value / 6.661
                         Case Scale.US_Liquid_Quart
-                            Res.Value = CType(Value / 1.665, Double)
+                            Res.Value = Value / 1.665
                         Case Scale.US_Liquid_Pint
-                            Res.Value = CType(Value * 1.201, Double)
+                            Res.Value = Value * 1.201
                         Case Scale.US_Tablespoon
-                            Res.Value = CType(Value * 38.43, Double)
+                            Res.Value = Value * 38.43
                         Case Scale.US_Teaspoon
-                            Res.Value = CType(Value * 115.29, Double)
+                            Res.Value = Value * 115.29
                         Case Scale.US_Legal_Cup
-                            Res.Value = CType(Value * 2.368, Double)
+                            Res.Value = Value * 2.368
                         Case Scale.Fluid_Ounce
-                            Res.Value = CType(Value * 19.215, Double)
+                            Res.Value = Value * 19.215
                         Case Scale.Liter
-                            Res.Value = CType(Value / 1.76, Double)
+                            Res.Value = Value / 1.76
                         Case Scale.Milliliter
-                            Res.Value = CType(Value * 568, Double)
+                            Res.Value = Value * 568
                         Case Scale.Imperial_Quart
-                            Res.Value = CType(Value / 2, Double)
+                            Res.Value = Value / 2
                         Case Scale.Imperial_Pint
-                            Res.Value = CType(Value * 8, Double)
+                            Res.Value = Value * 8
                         Case Scale.Imperial_Cup
-                            Res.Value = CType(Value * 2, Double)
+                            Res.Value = Value * 2
                         Case Scale.Cubic_Meter
-                            Res.Value = CType(Value / 1760, Double)
+                            Res.Value = Value / 1760
                         Case Scale.Imperial_Tablespoon
-                            Res.Value = CType(Value * 32, Double)
+                            Res.Value = Value * 32
                         Case Scale.Imperial_Teaspoon
-                            Res.Value = CType(Value * 96, Double)
+                            Res.Value = Value * 96
                         Case Scale.Cubic_Foot
-                            Res.Value = CType(Value / 49.831, Double)
+                            Res.Value = Value / 49.831
                         Case Scale.Cubic_Inch
-                            Res.Value = CType(Value * 34.677, Double)
+                            Res.Value = Value * 34.677
                         Case Scale.Imperial_Gallon
-                            Res.Value = CType(Value / 8, Double)
+                            Res.Value = Value / 8
                     End Select
                 Case Scale.Imperial_Cup
                     Select Case UnitOut
                         Case Scale.US_Liquid_Gallon
-                            Res.Value = CType(Value / 13.323, Double)
+                            Res.Value = Value / 13.323
                         Case Scale.US_Liquid_Quart
-                            Res.Value = CType(Value / 3.331, Double)
+                            Res.Value = Value / 3.331
                         Case Scale.US_Liquid_Pint
-                            Res.Value = CType(Value / 1.665, Double)
+                            Res.Value = Value / 1.665
                         Case Scale.US_Tablespoon
-                            Res.Value = CType(Value * 19.2152, Double)
+                            Res.Value = Value * 19.2152
                         Case Scale.US_Teaspoon
-                            Res.Value = CType(Value * 57.6456, Double)
+                            Res.Value = Value * 57.6456
                         Case Scale.US_Legal_Cup
-                            Res.Value = CType(Value * 1.184, Double)
+                            Res.Value = Value * 1.184
                         Case Scale.Fluid_Ounce
-                            Res.Value = CType(Value * 9.608, Double)
+                            Res.Value = Value * 9.608
                         Case Scale.Liter
-                            Res.Value = CType(Value / 3.52, Double)
+                            Res.Value = Value / 3.52
                         Case Scale.Milliliter
-                            Res.Value = CType(Value * 284, Double)
+                            Res.Value = Value * 284
                         Case Scale.Imperial_Quart
-                            Res.Value = CType(Value / 4, Double)
+                            Res.Value = Value / 4
                         Case Scale.Imperial_Pint
-                            Res.Value = CType(Value / 2, Double)
+                            Res.Value = Value / 2
                         Case Scale.Cubic_Meter
-                            Res.Value = CType(Value / 3520, Double)
+                            Res.Value = Value / 3520
                         Case Scale.Imperial_Tablespoon
-                            Res.Value = CType(Value * 16, Double)
+                            Res.Value = Value * 16
                         Case Scale.Imperial_Teaspoon
-                            Res.Value = CType(Value * 48, Double)
+                            Res.Value = Value * 48
                         Case Scale.Cubic_Foot
-                            Res.Value = CType(Value / 99.661, Double)
+                            Res.Value = Value / 99.661
                         Case Scale.Cubic_Inch
-                            Res.Value = CType(Value * 17.339, Double)
+                            Res.Value = Value * 17.339
                         Case Scale.Imperial_Gallon
-                            Res.Value = CType(Value / 16, Double)
+                            Res.Value = Value / 16
                     End Select
                 Case Scale.Imperial_Tablespoon
                     Select Case UnitOut
                         Case Scale.US_Liquid_Gallon
-                            Res.Value = CType(Value / 213, Double)
+                            Res.Value = Value / 213
                         Case Scale.Milliliter
-                            Res.Value = CType(Value * 17.758, Double)
+                            Res.Value = Value * 17.758
                         Case Scale.US_Liquid_Quart
-                            Res.Value = CType(Value / 53.291, Double)
+                            Res.Value = Value / 53.291
                         Case Scale.US_Liquid_Pint
-                            Res.Value = CType(Value / 26.646, Double)
+                            Res.Value = Value / 26.646
                         Case Scale.US_Legal_Cup
-                            Res.Value = CType(Value / 13.515, Double)
+                            Res.Value = Value / 13.515
                         Case Scale.Fluid_Ounce
-                            Res.Value = CType(Value / 1.665, Double)
+                            Res.Value = Value / 1.665
                         Case Scale.US_Tablespoon
-                            Res.Value = CType(Value * 1.201, Double)
+                            Res.Value = Value * 1.201
                         Case Scale.US_Teaspoon
-                            Res.Value = CType(Value * 3.603, Double)
+                            Res.Value = Value * 3.603
                         Case Scale.Cubic_Meter
-                            Res.Value = CType(Value / 56312, Double)
+                            Res.Value = Value / 56312
                         Case Scale.Liter
-                            Res.Value = CType(Value / 56.312, Double)
+                            Res.Value = Value / 56.312
                         Case Scale.Imperial_Gallon
-                            Res.Value = CType(Value / 256, Double)
+                            Res.Value = Value / 256
                         Case Scale.Imperial_Quart
-                            Res.Value = CType(Value / 64, Double)
+                            Res.Value = Value / 64
                         Case Scale.Imperial_Pint
-                            Res.Value = CType(Value / 32, Double)
+                            Res.Value = Value / 32
                         Case Scale.Imperial_Cup
-                            Res.Value = CType(Value / 16, Double)
+                            Res.Value = Value / 16
                         Case Scale.Imperial_Teaspoon
-                            Res.Value = CType(Value * 3, Double)
+                            Res.Value = Value * 3
                         Case Scale.Cubic_Foot
-                            Res.Value = CType(Value / 1595, Double)
+                            Res.Value = Value / 1595
                         Case Scale.Cubic_Inch
-                            Res.Value = CType(Value * 1.084, Double)
+                            Res.Value = Value * 1.084
                     End Select
                 Case Scale.Imperial_Teaspoon
                     Select Case UnitOut
                         Case Scale.US_Liquid_Gallon
-                            Res.Value = CType(Value / 639, Double)
+                            Res.Value = Value / 639
                         Case Scale.Milliliter
-                            Res.Value = CType(Value * 5.919, Double)
+                            Res.Value = Value * 5.919
                         Case Scale.US_Liquid_Quart
-                            Res.Value = CType(Value / 160, Double)
+                            Res.Value = Value / 160
                         Case Scale.US_Liquid_Pint
-                            Res.Value = CType(Value / 79.937, Double)
+                            Res.Value = Value / 79.937
                         Case Scale.US_Legal_Cup
-                            Res.Value = CType(Value / 40.545, Double)
+                            Res.Value = Value / 40.545
                         Case Scale.Fluid_Ounce
-                            Res.Value = CType(Value / 4.996, Double)
+                            Res.Value = Value / 4.996
                         Case Scale.US_Tablespoon
-                            Res.Value = CType(Value / 2.498, Double)
+                            Res.Value = Value / 2.498
                         Case Scale.US_Teaspoon
-                            Res.Value = CType(Value * 1.201, Double)
+                            Res.Value = Value * 1.201
                         Case Scale.Cubic_Meter
-                            Res.Value = CType(Value / 168936, Double)
+                            Res.Value = Value / 168936
                         Case Scale.Liter
-                            Res.Value = CType(Value / 169, Double)
+                            Res.Value = Value / 169
                         Case Scale.Imperial_Gallon
-                            Res.Value = CType(Value / 768, Double)
+                            Res.Value = Value / 768
                         Case Scale.Imperial_Quart
-                            Res.Value = CType(Value / 192, Double)
+                            Res.Value = Value / 192
                         Case Scale.Imperial_Pint
-                            Res.Value = CType(Value / 96, Double)
+                            Res.Value = Value / 96
                         Case Scale.Imperial_Cup
-                            Res.Value = CType(Value / 48, Double)
+                            Res.Value = Value / 48
                         Case Scale.Imperial_Tablespoon
-                            Res.Value = CType(Value / 3, Double)
+                            Res.Value = Value / 3
                         Case Scale.Cubic_Foot
-                            Res.Value = CType(Value / 4784, Double)
+                            Res.Value = Value / 4784
                         Case Scale.Cubic_Inch
-                            Res.Value = CType(Value / 2.768, Double)
+                            Res.Value = Value / 2.768
                     End Select
 
                 Case Scale.Cubic_Foot
                     Select Case UnitOut
                         Case Scale.US_Liquid_Gallon
-                            Res.Value = CType(Value * 7.481, Double)
+                            Res.Value = Value * 7.481
                         Case Scale.US_Liquid_Quart
-                            Res.Value = CType(Value * 29.922, Double)
+                            Res.Value = Value * 29.922
                         Case Scale.US_Liquid_Pint
-                            Res.Value = CType(Value * 59.844, Double)
+                            Res.Value = Value * 59.844
                         Case Scale.US_Tablespoon
-                            Res.Value = CType(Value * 1915, Double)
+                            Res.Value = Value * 1915
                         Case Scale.US_Teaspoon
-                            Res.Value = CType(Value * 5745, Double)
+                            Res.Value = Value * 5745
                         Case Scale.US_Legal_Cup
-                            Res.Value = CType(Value * 118, Double)
+                            Res.Value = Value * 118
                         Case Scale.Fluid_Ounce
-                            Res.Value = CType(Value * 958, Double)
+                            Res.Value = Value * 958
                         Case Scale.Liter
-                            Res.Value = CType(Value * 28.317, Double)
+                            Res.Value = Value * 28.317
                         Case Scale.Milliliter
-                            Res.Value = CType(Value * 28317, Double)
+                            Res.Value = Value * 28317
                         Case Scale.Imperial_Quart
-                            Res.Value = CType(Value * 24.915, Double)
+                            Res.Value = Value * 24.915
                         Case Scale.Imperial_Cup
-                            Res.Value = CType(Value * 99.661, Double)
+                            Res.Value = Value * 99.661
                         Case Scale.Cubic_Meter
-                            Res.Value = CType(Value / 35.315, Double)
+                            Res.Value = Value / 35.315
                         Case Scale.Imperial_Tablespoon
-                            Res.Value = CType(Value * 1595, Double)
+                            Res.Value = Value * 1595
                         Case Scale.Imperial_Teaspoon
-                            Res.Value = CType(Value * 4784, Double)
+                            Res.Value = Value * 4784
                         Case Scale.Imperial_Pint
-                            Res.Value = CType(Value * 49.831, Double)
+                            Res.Value = Value * 49.831
                         Case Scale.Cubic_Inch
-                            Res.Value = CType(Value * 1728, Double)
+                            Res.Value = Value * 1728
                         Case Scale.Imperial_Gallon
-                            Res.Value = CType(Value * 6.229, Double)
+                            Res.Value = Value * 6.229
                     End Select
                 Case Scale.Cubic_Inch
                     Select Case UnitOut
                         Case Scale.US_Liquid_Gallon
-                            Res.Value = CType(Value / 231, Double)
+                            Res.Value = Value / 231
                         Case Scale.US_Liquid_Quart
-                            Res.Value = CType(Value / 57.75, Double)
+                            Res.Value = Value / 57.75
                         Case Scale.US_Liquid_Pint
-                            Res.Value = CType(Value / 28.875, Double)
+                            Res.Value = Value / 28.875
                         Case Scale.US_Tablespoon
-                            Res.Value = CType(Value * 1.108, Double)
+                            Res.Value = Value * 1.108
                         Case Scale.US_Teaspoon
-                            Res.Value = CType(Value * 3.325, Double)
+                            Res.Value = Value * 3.325
                         Case Scale.US_Legal_Cup
-                            Res.Value = CType(Value / 14.646, Double)
+                            Res.Value = Value / 14.646
                         Case Scale.Fluid_Ounce
-                            Res.Value = CType(Value / 1.805, Double)
+                            Res.Value = Value / 1.805
                         Case Scale.Cubic_Meter
-                            Res.Value = CType(Value / 61024, Double)
+                            Res.Value = Value / 61024
                         Case Scale.Liter
-                            Res.Value = CType(Value / 61.024, Double)
+                            Res.Value = Value / 61.024
                         Case Scale.Milliliter
-                            Res.Value = CType(Value * 16.387, Double)
+                            Res.Value = Value * 16.387
                         Case Scale.Imperial_Quart
-                            Res.Value = CType(Value / 69.355, Double)
+                            Res.Value = Value / 69.355
                         Case Scale.Imperial_Cup
-                            Res.Value = CType(Value / 17.339, Double)
+                            Res.Value = Value / 17.339
                         Case Scale.Imperial_Gallon
-                            Res.Value = CType(Value / 277, Double)
+                            Res.Value = Value / 277
                         Case Scale.Imperial_Tablespoon
-                            Res.Value = CType(Value / 1.084, Double)
+                            Res.Value = Value / 1.084
                         Case Scale.Imperial_Teaspoon
-                            Res.Value = CType(Value * 2.768, Double)
+                            Res.Value = Value * 2.768
                         Case Scale.Imperial_Pint
-                            Res.Value = CType(Value / 34.677, Double)
+                            Res.Value = Value / 34.677
                         Case Scale.Cubic_Foot
-                            Res.Value = CType(Value / 1728, Double)
+                            Res.Value = Value / 1728
                     End Select
             End Select
         Else
