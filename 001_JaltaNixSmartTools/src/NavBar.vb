@@ -132,7 +132,7 @@ Public Class NavBar
 #End Region
 
 #Region "Functions"
-    Private Sub NavBarItem_Load(sender As System.Object, e As EventArgs) Handles MyBase.Load
+    Private Sub NavBar_Load(sender As System.Object, e As EventArgs) Handles MyBase.Load
         System.Windows.Forms.Control.CheckForIllegalCrossThreadCalls = False
     End Sub
 #End Region
@@ -540,9 +540,9 @@ Public Class NavBar
         Else
             Input_Data.Items.Clear()
 
-            For Each _Ce_Group As Object In DataSource
+            For Each _Object As Object In DataSource
                 Try
-                    Input_Data.Items.Add(_Ce_Group)
+                    Input_Data.Items.Add(_Object)
                 Catch ex As Exception
 
                 End Try
