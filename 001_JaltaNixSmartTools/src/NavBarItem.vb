@@ -364,12 +364,12 @@ Public Class NavBarItem
     ''' </summary>
     Private Sub RefreshInterface()
         Me.Bar1.SuspendLayout()
-        Dim tmpIsNothing As Boolean = Not IsNothing(DataSource)
+        Dim tmpIsNotNothing As Boolean = Not IsNothing(DataSource)
         ' Reading Count here also resets the total label, including to 0 when there is no
         ' DataSource.
         Dim tmpContainteam As Boolean = Count() > 0
 
-        If tmpIsNothing And tmpContainteam Then
+        If tmpIsNotNothing And tmpContainteam Then
             Me.Btn_Add.Enabled = True
             Me.Btn_Save.Enabled = True
             Me.Btn_Delete.Enabled = True
@@ -398,7 +398,7 @@ Public Class NavBarItem
             Me.Btn_Info.Visible = True
             Me.Btn_Refresh.Visible = True
 
-        ElseIf tmpIsNothing And Not tmpContainteam Then
+        ElseIf tmpIsNotNothing And Not tmpContainteam Then
             Me.Btn_Add.Enabled = True
             Me.Btn_Save.Enabled = True
             Me.Btn_Delete.Enabled = True
@@ -427,7 +427,7 @@ Public Class NavBarItem
             Me.Btn_Info.Visible = True
             Me.Btn_Refresh.Visible = True
 
-        ElseIf Not tmpIsNothing And Not tmpContainteam Then
+        ElseIf Not tmpIsNotNothing And Not tmpContainteam Then
             Me.Btn_Add.Enabled = False
             Me.Btn_Save.Enabled = False
             Me.Btn_Delete.Enabled = False
