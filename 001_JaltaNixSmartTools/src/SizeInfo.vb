@@ -90,8 +90,8 @@ Public Class SizeInfo
 
             If Not IsNothing(value) Then
 
-                If value > CType(0, ULong) Then
-                    Select Case CType(value, ULong)
+                If value > 0UL Then
+                    Select Case value
                         Case Is >= Tera_Scale
                             Scale = Scales.Terabyte
 
@@ -127,7 +127,7 @@ Public Class SizeInfo
         Get
             Dim _Output As Double = 0
             If Not IsNothing(Raw) Then
-                If Raw > CType(0, ULong) Then _Output = Math.Round(Raw / CDbl(Octa_Scale), 2)
+                If Raw > 0UL Then _Output = Math.Round(Raw / CDbl(Octa_Scale), 2)
             End If
             Return _Output
         End Get
@@ -141,7 +141,7 @@ Public Class SizeInfo
         Get
             Dim _Output As Double = 0
             If Not IsNothing(Raw) Then
-                If Raw > CType(0, ULong) Then _Output = Math.Round(Raw / CDbl(Kilo_Scale), 2)
+                If Raw > 0UL Then _Output = Math.Round(Raw / CDbl(Kilo_Scale), 2)
             End If
             Return _Output
         End Get
@@ -155,7 +155,7 @@ Public Class SizeInfo
         Get
             Dim _Output As Double = 0
             If Not IsNothing(Raw) Then
-                If Raw > CType(0, ULong) Then _Output = Math.Round(Raw / CDbl(Mega_Scale), 2)
+                If Raw > 0UL Then _Output = Math.Round(Raw / CDbl(Mega_Scale), 2)
             End If
             Return _Output
         End Get
@@ -169,7 +169,7 @@ Public Class SizeInfo
         Get
             Dim _Output As Double = 0
             If Not IsNothing(Raw) Then
-                If Raw > CType(0, ULong) Then _Output = Math.Round(Raw / CDbl(Giga_Scale), 2)
+                If Raw > 0UL Then _Output = Math.Round(Raw / CDbl(Giga_Scale), 2)
             End If
             Return _Output
         End Get
@@ -184,7 +184,7 @@ Public Class SizeInfo
         Get
             Dim _Output As Double = 0
             If Not IsNothing(Raw) Then
-                If Raw > CType(0, ULong) Then _Output = Math.Round(Raw / CDbl(Tera_Scale), 2)
+                If Raw > 0UL Then _Output = Math.Round(Raw / CDbl(Tera_Scale), 2)
             End If
             Return _Output
         End Get
@@ -301,16 +301,16 @@ Public Class SizeInfo
 
             Case Is >= Tera_Scale
                 _Value.Scale = Scales.Terabyte
-                _Converted = CType(Raw / CDbl(Tera_Scale), Double)
+                _Converted = Raw / CDbl(Tera_Scale)
             Case Giga_Scale To Tera_Scale - 1UL
                 _Value.Scale = Scales.Gigabyte
-                _Converted = CType(Raw / CDbl(Giga_Scale), Double)
+                _Converted = Raw / CDbl(Giga_Scale)
             Case Mega_Scale To Giga_Scale - 1UL
                 _Value.Scale = Scales.Megabyte
-                _Converted = CType(Raw / CDbl(Mega_Scale), Double)
+                _Converted = Raw / CDbl(Mega_Scale)
             Case Kilo_Scale To Mega_Scale - 1UL
                 _Value.Scale = Scales.Kilobyte
-                _Converted = CType(Raw / CDbl(Kilo_Scale), Double)
+                _Converted = Raw / CDbl(Kilo_Scale)
             Case Octa_Scale To Kilo_Scale - 1UL
                 _Value.Scale = Scales.Bytes
                 _Converted = Raw
@@ -324,16 +324,16 @@ Public Class SizeInfo
                 _Converted = Raw
             ElseIf Format = Scales.Kilobyte Then
                 _Value.Scale = Scales.Kilobyte
-                _Converted = CType(Raw / CDbl(Kilo_Scale), Double)
+                _Converted = Raw / CDbl(Kilo_Scale)
             ElseIf Format = Scales.Megabyte Then
                 _Value.Scale = Scales.Megabyte
-                _Converted = CType(Raw / CDbl(Mega_Scale), Double)
+                _Converted = Raw / CDbl(Mega_Scale)
             ElseIf Format = Scales.Gigabyte Then
                 _Value.Scale = Scales.Gigabyte
-                _Converted = CType(Raw / CDbl(Giga_Scale), Double)
+                _Converted = Raw / CDbl(Giga_Scale)
             ElseIf Format = Scales.Terabyte Then
                 _Value.Scale = Scales.Terabyte
-                _Converted = CType(Raw / CDbl(Tera_Scale), Double)
+                _Converted = Raw / CDbl(Tera_Scale)
             End If
 
         End If
