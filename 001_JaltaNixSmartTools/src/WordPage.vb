@@ -40,11 +40,9 @@ Public Class WordPage
 
     End Function
     Public Function wordCount(ByVal str As String)
-        Dim wrd As Object
         ' A single Replace pass halves runs of spaces, so four spaces in a row still leave two and
         ' add one empty entry to the count.
-        wrd = UBound(Split(Trim(Replace(str, Space(2), Space(1))), " ")) + 1
-        Return wrd
+        Return UBound(Split(Trim(Replace(str, Space(2), Space(1))), " ")) + 1
     End Function
     Public Function ConverSentencesToWords(ByVal sentence As String) As List(Of String)
         Dim output As New List(Of String)
@@ -94,13 +92,13 @@ Public Class WordPage
                 For i As Integer = 0 To Excluded.Count - 1
                     ' Words shorter than 4 characters are always dropped, so only the
                     ' 4-letter-or-longer entries in Excluded change the result.
-                    If wordsList.ToList()(w).Length < 4 Then
+                    If wordsList(w).Length < 4 Then
                         IsWord = False
                         Exit For
                     End If
                     ' Both sides are trimmed, so the spaces around each Excluded entry play no
                     ' part in matching. Punctuation is kept, so "dans." is still counted.
-                    If Trim(wordsList.ToList()(w).ToLower) = Trim(Excluded(i).ToLower) Then
+                    If Trim(wordsList(w).ToLower) = Trim(Excluded(i).ToLower) Then
                         IsWord = False
                         Exit For
                     End If
