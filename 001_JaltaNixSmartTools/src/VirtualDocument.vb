@@ -159,9 +159,8 @@ Public Class VirtualDocument
         End If
     End Sub
     Public Sub CreateDir()
-        Dim AppDataPath As String = Dir
-        If Not Directory.Exists(AppDataPath) Then
-            Directory.CreateDirectory(AppDataPath)
+        If Not Directory.Exists(Dir) Then
+            Directory.CreateDirectory(Dir)
         End If
     End Sub
     Public Function Save(Optional FolderPath As String = "") As Boolean
