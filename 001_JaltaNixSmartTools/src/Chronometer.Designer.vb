@@ -136,7 +136,7 @@ Partial Class Chronometer
         'Btn_Pause
         '
         Me.Btn_Pause.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
-        Me.Btn_Pause.ColorTable = CType(7, DevComponents.DotNetBar.eButtonColor)
+        Me.Btn_Pause.ColorTable = DevComponents.DotNetBar.eButtonColor.BlueOrb
         Me.Btn_Pause.Location = New System.Drawing.Point(47, 32)
         Me.Btn_Pause.Name = "Btn_Pause"
         Me.Btn_Pause.Size = New System.Drawing.Size(48, 23)
@@ -148,7 +148,7 @@ Partial Class Chronometer
         'Btn_Start
         '
         Me.Btn_Start.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
-        Me.Btn_Start.ColorTable = CType(7, DevComponents.DotNetBar.eButtonColor)
+        Me.Btn_Start.ColorTable = DevComponents.DotNetBar.eButtonColor.BlueOrb
         Me.Btn_Start.Location = New System.Drawing.Point(3, 32)
         Me.Btn_Start.Name = "Btn_Start"
         Me.Btn_Start.Size = New System.Drawing.Size(38, 23)
@@ -160,7 +160,7 @@ Partial Class Chronometer
         'Btn_Reset
         '
         Me.Btn_Reset.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
-        Me.Btn_Reset.ColorTable = CType(7, DevComponents.DotNetBar.eButtonColor)
+        Me.Btn_Reset.ColorTable = DevComponents.DotNetBar.eButtonColor.BlueOrb
         Me.Btn_Reset.Location = New System.Drawing.Point(3, 3)
         Me.Btn_Reset.Name = "Btn_Reset"
         Me.Btn_Reset.Size = New System.Drawing.Size(38, 23)
