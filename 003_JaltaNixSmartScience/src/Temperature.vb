@@ -84,10 +84,8 @@ Public Class Temperature
         Return result
     End Function
     Public Shared Function ScaleToString(Value As Scale) As String
-        Dim result As String = ""
         ' Enum.ToString returns the member name, such as "Kelvin". A value with no member comes
         ' out as its number.
-        result = Value.ToString
-        Return result
+        Return Value.ToString
     End Function
 End Class

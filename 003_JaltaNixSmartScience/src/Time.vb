@@ -573,12 +573,8 @@ Public Class Time
     ''' <param name="Value">Time.Scale object. </param>
     ''' <returns>String object. </returns>
     Public Shared Function ScaleToString(Value As Time.Scale) As String
-        Dim RetVal As String = ""
-
         ' Enum.ToString returns the member name, so Scale.Week becomes "Week". A number with no
         ' matching member comes back as its digits.
-        RetVal = Value.ToString
-
-        Return RetVal
+        Return Value.ToString
     End Function
 End Class

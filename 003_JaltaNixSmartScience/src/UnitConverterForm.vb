@@ -21,7 +21,7 @@ Public Class UnitConverterForm
         ' The selected position is turned straight into an Info.Catalogue value. The item at
         ' position n in Input_Type must therefore be the member whose value is n. Reordering,
         ' inserting or removing items in the designer changes which Case runs, with no error.
-        Select Case DirectCast([Enum].ToObject(GetType(Info.Catalogue), Input_Type.SelectedIndex), Info.Catalogue)
+        Select Case CType(Input_Type.SelectedIndex, Info.Catalogue)
             Case Info.Catalogue.Area
                 ' The text of each entry comes from ScaleToString. Only Input_Scale.SelectedIndex
                 ' reaches the converters, so the order of these Add calls is the only link between
@@ -310,7 +310,7 @@ Public Class UnitConverterForm
         Output_Scale.Items.Clear()
         ' This maps the category the same way as Input_Type_SelectedIndexChanged, so it depends on
         ' the same order between Input_Type items and Info.Catalogue values.
-        Select Case DirectCast([Enum].ToObject(GetType(Info.Catalogue), Input_Type.SelectedIndex), Info.Catalogue)
+        Select Case CType(Input_Type.SelectedIndex, Info.Catalogue)
             Case Info.Catalogue.Area
                 ' The order of these entries is what Output_Scale.SelectedIndex means to the
                 ' converters. Keep each category's order in step with what its Convert expects.
